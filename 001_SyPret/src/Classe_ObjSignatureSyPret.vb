@@ -158,7 +158,7 @@ Public Class Classe_ObjSignatureSyPret
     Private Sub AjouterTexte()
 
         Dim lintValeurLong As Integer
-        Dim i, X, y As Integer
+        Dim i, j, X, y As Integer
         Dim lintTabPChar(7) As Integer
         Dim lintTabPCharPuissance() As Integer = {128, 64, 32, 16, 8, 4, 2, 1}
         Dim lintTLTaillePChar(15) As Integer
@@ -224,6 +224,7 @@ Public Class Classe_ObjSignatureSyPret
         Try
 
             Dim intTailleChaine As Integer = 0
+            Dim j As Integer
 
             'récup la longeur de la chaine qui est dans les 16 premier bit du bt 
             For lintIndice1 = 0 To 15

@@ -221,7 +221,7 @@ Module Declarations
     End Function
 
     '0=Date / 1=Date et heure / autre=Heure
-    Public Function AfficheDate(ByVal iType As Integer, ByVal varChamp As Date) As String
+    Public Function AfficheDate(Optional ByVal iType As Integer = 0, Optional ByVal varChamp As Date = Nothing) As String
         Select Case iType
             Case 0
                 Return varChamp.ToString(FD_Ecr)
@@ -231,7 +231,7 @@ Module Declarations
         End Select
     End Function
 
-    Public Function AfficheDate(ByVal iType As Integer, ByVal varChamp As System.DBNull) As String
+    Public Function AfficheDate(Optional ByVal iType As Integer = 0, Optional ByVal varChamp As System.DBNull = Nothing) As String
         Return ""
     End Function
     '========================================================
@@ -482,14 +482,15 @@ L1:
     '========================================================
     '= Ouverture d'un dataset sur une requete sql           =
     '========================================================
-    Public Sub OuvrirDataSet(ByVal strRequete As String, ByRef ODataSet As System.Data.DataSet)
+    Public Function OuvrirDataSet(ByVal strRequete As String, ByRef ODataSet As System.Data.DataSet) As Boolean
         ODataSet = New DataSet
         Dim ODataAdapter As System.Data.OleDb.OleDbDataAdapter
         ODataAdapter = New System.Data.OleDb.OleDbDataAdapter(strRequete, vgConnexion)
         If Not IsNothing(vgTransaction) Then ODataAdapter.SelectCommand.Transaction = vgTransaction
         ODataAdapter.Fill(ODataSet)
         ODataAdapter.Dispose()
-    End Sub
+        Return True
+    End Function
 
     '========================================================
     '= Execute une requete sql standard                     =
@@ -505,7 +506,7 @@ L1:
     '========================================================
     '= Remplit un combo avec une requete sql                =
     '========================================================
-    Public Sub RemplirCbo(ByVal vNomTable As String, ByVal vNomChamp As String, ByVal ClauseWhere As String, ByRef vCbo As System.Windows.Forms.ComboBox, ByVal Rien As Boolean, ByVal Tout As Boolean, ByVal Nouveau As Boolean)
+    Public Sub RemplirCbo(ByVal vNomTable As String, ByVal vNomChamp As String, ByVal ClauseWhere As String, ByRef vCbo As System.Windows.Forms.ComboBox, Optional ByVal Rien As Boolean = True, Optional ByVal Tout As Boolean = False, Optional ByVal Nouveau As Boolean = True)
         vCbo.Items.Clear()
         If Rien Then vCbo.Items.Add(LireChaine(109))
         If Tout Then vCbo.Items.Add(LireChaine(55))
@@ -523,7 +524,7 @@ L1:
     '========================================================
     '= Remplit un c1combo avec une requete sql                  =
     '========================================================
-    Public Sub RemplirC1Combo(ByRef C1vCombo As C1.Win.C1List.C1Combo, ByVal strTitre As String, ByVal vNomTable As String, ByVal NbChamp As Short, ByVal strTitreCols As String, ByVal strListeChamps As String, ByVal ClauseWhere As String, ByVal strOrderBy As String, ByVal Rien As Boolean, ByVal Tout As Boolean, ByVal Nouveau As Boolean, ByVal Chercher As Boolean)
+    Public Sub RemplirC1Combo(ByRef C1vCombo As C1.Win.C1List.C1Combo, ByVal strTitre As String, ByVal vNomTable As String, ByVal NbChamp As Short, ByVal strTitreCols As String, ByVal strListeChamps As String, ByVal ClauseWhere As String, ByVal strOrderBy As String, Optional ByVal Rien As Boolean = True, Optional ByVal Tout As Boolean = False, Optional ByVal Nouveau As Boolean = False, Optional ByVal Chercher As Boolean = False)
         'Initialise le combo
         With C1vCombo
             .ComboStyle = C1.Win.C1List.ComboStyleEnum.DropdownCombo
@@ -1256,7 +1257,7 @@ L1:
     '========================================================
     '= Fonction qui lit le champ Reférent des Mvts pieces   =
     '========================================================
-    Public Function LireReferent(ByVal iUnique As Short, ByVal strIdPiece As String, ByVal strNs As String) As String
+    Public Function LireReferent(ByVal iUnique As Short, ByVal strIdPiece As String, Optional ByVal strNs As String = "") As String
         Dim objDataSet As DataSet
         Try
             If iUnique = 1 Then
@@ -1447,4 +1448,31 @@ L1:
         End With
         ObjImpression.StructMessagerie = objMessagerie
     End Sub
+    'Catégories de FrmDElem lues par AfficheDonnee (valeurs de NumDElem)
+    Public Enum SousCategorieDElem
+        frais = 0
+        tva = 2
+        emprunt = 3
+        inflation = 4
+        dureesemaine = 5
+        intervalle = 7
+        duree = 8
+        prod = 9
+        empruntactif = 16
+        Prix = 20
+        graph = 21
+        SauvegardeGraphe = 22
+        Prt = 23
+        CoupeOVE = 24
+    End Enum
+
+    'Types de FcDate : 1=Date / 2=Date et heure
+    Public Enum ModeDate
+        ModDate = 1
+        ModDateHeur = 2
+    End Enum
+
+    Public Function CSingle(ByVal varChamp As Object) As Single
+        Return CSng(varChamp)
+    End Function
 End Module

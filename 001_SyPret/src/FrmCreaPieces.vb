@@ -149,7 +149,7 @@ Partial Friend Class FrmCreaPieces
                         LireChaine(28) & ";" & LireChaine(88) & ";" & LireChaine(142), _
                        "idinterv,nominterv,printerv", _
                        "where present=1", _
-                       "idinterv" _
+                       "idinterv", True, False, True _
                        )
 
         ' "*" starts the list unfiltered.
@@ -940,7 +940,7 @@ L0:
                            LireChaine(28) & ";" & LireChaine(88) & ";" & LireChaine(142), _
                           "idinterv,nominterv,printerv", _
                           "where present=1", _
-                          "idinterv" _
+                          "idinterv", True, False, True _
                           )
             C1Cbo_Referent.Text = LireChaine(109) ' "Neant"
             strInterv = "" '("Aucun intervenant")

@@ -8,6 +8,7 @@ Partial Friend Class FrmDElem
     ''' files. The DataSet stays Nothing until it is created, so it must be built before any read.
     ''' </summary>
     Dim oDataSetDElem As DataSet
+    Dim bp As Boolean
 	''' <summary>
 	''' This starts at 0, so before the first assignment it cannot be told apart from a real value
 	''' of 0.

@@ -26,6 +26,8 @@ Partial Class FrmEditionLigne
 		Me.FraEdition3 = New System.Windows.Forms.GroupBox
 		Me.TxtPU10 = New System.Windows.Forms.TextBox
 		Me.lblPU14 = New System.Windows.Forms.Label
+		Me.lblLFourVal = New System.Windows.Forms.Label
+		Me.LblLigneForfait = New System.Windows.Forms.Label
 		Me.chkLoc = New System.Windows.Forms.CheckBox
 		Me.TxtPU6 = New System.Windows.Forms.TextBox
 		Me.lblPU6 = New System.Windows.Forms.Label
@@ -452,6 +454,8 @@ Partial Class FrmEditionLigne
         Me.FraEdition3.BackColor = System.Drawing.SystemColors.Control
         Me.FraEdition3.Controls.Add(Me.TxtPU10)
         Me.FraEdition3.Controls.Add(Me.lblPU14)
+        Me.FraEdition3.Controls.Add(Me.lblLFourVal)
+        Me.FraEdition3.Controls.Add(Me.LblLigneForfait)
         Me.FraEdition3.Controls.Add(Me.chkLoc)
         Me.FraEdition3.Controls.Add(Me.TxtPU6)
         Me.FraEdition3.Controls.Add(Me.lblPU6)

@@ -458,15 +458,15 @@ Partial Friend Class FrmEditionLigne
                 Select Case Adocomm.Tables(0).Rows(0).Item(1)
 
                     Case 0 'JOURS
-                        Me.TxtPU8.Text = AfficheDate(0, DateAdd(DateInterval.Day, Adocomm.Tables(0).Rows(0).Item(0), Me.TxtPU7.Text))
+                        Me.TxtPU8.Text = AfficheDate(0, DateAdd(DateInterval.Day, Adocomm.Tables(0).Rows(0).Item(0), CDate(Me.TxtPU7.Text)))
 
                     Case 1 'SEMAINES
-                        Me.TxtPU8.Text = AfficheDate(0, DateAdd(DateInterval.Day, Adocomm.Tables(0).Rows(0).Item(0) * 7, Me.TxtPU7.Text))
+                        Me.TxtPU8.Text = AfficheDate(0, DateAdd(DateInterval.Day, Adocomm.Tables(0).Rows(0).Item(0) * 7, CDate(Me.TxtPU7.Text)))
 
                     Case 2 'MOIS
                         ' DateAdd by months clamps to the last day of the target month, so 31/01
                         ' plus 1 month gives 28/02, or 29/02 in a leap year.
-                        Me.TxtPU8.Text = AfficheDate(0, DateAdd(DateInterval.Month, Adocomm.Tables(0).Rows(0).Item(0), Me.TxtPU7.Text))
+                        Me.TxtPU8.Text = AfficheDate(0, DateAdd(DateInterval.Month, Adocomm.Tables(0).Rows(0).Item(0), CDate(Me.TxtPU7.Text)))
 
                 End Select
 

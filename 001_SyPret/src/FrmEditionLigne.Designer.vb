@@ -29,6 +29,8 @@ Partial Class FrmEditionLigne
     Public WithEvents TxtTaches27 As System.Windows.Forms.TextBox
     Public WithEvents TxtTaches28 As System.Windows.Forms.TextBox
     Public WithEvents lblTaches38 As System.Windows.Forms.Label
+    Public WithEvents lblLFourVal As System.Windows.Forms.Label
+    Public WithEvents LblLigneForfait As System.Windows.Forms.Label
     Public WithEvents lblTaches37 As System.Windows.Forms.Label
     Public WithEvents lblTaches36 As System.Windows.Forms.Label
     Public WithEvents lblTaches35 As System.Windows.Forms.Label

@@ -5,6 +5,7 @@ Imports C1.Win.C1List
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Friend Class FrmEditionLigne
     Inherits System.Windows.Forms.Form
+    Dim br As Boolean
 
     ''' <summary>
     ''' Components that the designer creates with a container are tracked here. The attribute above

@@ -270,7 +270,7 @@ Friend Class FrmLigneCde
                            "prix_cat=" & FcNum(TxtPieces3.Text) & "," & _
                            "v_remise=" & FcNum(TxtPieces4.Text) & "," & _
                            "devise=" & FcStr(vgDeviseCde) & "," & _
-                           "delai=" & DateDiff(DateInterval.Day, vgDateCreaCde, TxtPieces8.Text) & "," & _
+                           "delai=" & DateDiff(DateInterval.Day, vgDateCreaCde, CDate(TxtPieces8.Text)) & "," & _
                            "ref_tiers=" & FcStr(TxtPieces5.Text) & "," & _
                            "id_unite=" & lUnit & "," & _
                            "vconv_u=" & FcNum(TxtPieces6.Text) & "," & _
@@ -280,7 +280,7 @@ Friend Class FrmLigneCde
                     ExecuteSQL("insert into catalogues values(" & _
                            FcStr(vgIdTiers) & "," & FcStr(vgIdPiece) & "," & _
                            FcNum(TxtPieces3.Text) & "," & FcNum(TxtPieces4.Text) & "," & _
-                           FcStr(vgDeviseCde) & "," & DateDiff(DateInterval.Day, vgDateCreaCde, TxtPieces8.Text) & "," & _
+                           FcStr(vgDeviseCde) & "," & DateDiff(DateInterval.Day, vgDateCreaCde, CDate(TxtPieces8.Text)) & "," & _
                            FcStr(TxtPieces5.Text) & "," & lUnit & "," & _
                            FcNum(TxtPieces6.Text) & "," & FcNum(TxtPieces21.Text) & ",'',0)")
                 End If

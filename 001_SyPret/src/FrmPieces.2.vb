@@ -125,7 +125,7 @@ Partial Friend Class FrmPieces
 		' The grid reloads on activation only when the flag is set and the grid is enabled; errors
 		' here are ignored by On Error Resume Next.
 		If vgBoolCalcEcrPiece And C1FGPieces1.Enabled = True Then
-			LecturePieces()
+			LecturePieces("")
 		End If
 		C1FGPieces1.Select()
 	End Sub

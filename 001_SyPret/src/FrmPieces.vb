@@ -8,6 +8,7 @@ Imports SyPret.Commun
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Friend Class FrmPieces
     Inherits System.Windows.Forms.Form
+    Dim ck As Boolean
 
     'Requise par le Concepteur Windows Form
     Private components As System.ComponentModel.IContainer

@@ -39,10 +39,10 @@ Friend Class frmPlanning
 		Obj_Res_SYP.InitBouton(CmdPiece, 46)
 
 		' chargement des affaires de l'utilisateur
-		RemplirC1Combo(C1Cbo_Affaires, LireChaine(835), "affaires", 2, LireChaine(28) & ";" & LireChaine(29), "id_affaire,lib_affaire", "", "id_affaire")
+		RemplirC1Combo(C1Cbo_Affaires, LireChaine(835), "affaires", 2, LireChaine(28) & ";" & LireChaine(29), "id_affaire,lib_affaire", "", "id_affaire", True, True)
 
 		' chargement des intervenants
-		RemplirC1Combo(C1Cbo_Dem, LireChaine(489), "intervenants", 3, LireChaine(28) & ";" & LireChaine(88) & ";" & LireChaine(142), "idinterv,nominterv,printerv", "", "idinterv")
+		RemplirC1Combo(C1Cbo_Dem, LireChaine(489), "intervenants", 3, LireChaine(28) & ";" & LireChaine(88) & ";" & LireChaine(142), "idinterv,nominterv,printerv", "", "idinterv", True, True)
 
         ' Type 4 adds no equipment condition, so the planning opens unfiltered.
         vlTypeElem = 4

@@ -1,0 +1,70 @@
+''' <summary>
+''' Named numbers of FrmInformationPiece: TAB_ names index strTabVocab (the vocab row read at sign-in),
+''' _Ll names are string numbers of the ObjNet_API_SyPret string table.
+''' </summary>
+Module ConstantesRes
+
+    ' strTabVocab indexes, by the data each caption heads: 11 part reference (nom_idpiece),
+    ' 7 part family (nom_famp), 2 store (nom_mag), 3 address (nom_adr), 12 serial number
+    ' (nom_num_serie, the numserie columns), 13 configuration (nom_configuration, the numconfig columns).
+    Public Const TAB_REF As Short = 11
+    Public Const TAB_DESIGN As Short = 7
+    Public Const TAB_MAGASIN As Short = 2
+    Public Const TAB_ADRESSE As Short = 3
+    Public Const TAB_QTE As Short = 12
+    Public Const TAB_ETAT As Short = 13
+
+    ' String numbers (LireChaine)
+    Public Const _LlRefFabricantPiece As Short = 1001 ' Réf. fabricant
+    Public Const _LlQteMoyQte As Short = 1002 ' Quantité moyenne
+    Public Const _LlPieVolMin As Short = 1003 ' Volume minimum
+    Public Const _LlPieXDeleg As Short = 1004 ' Quantité en délégation
+    Public Const _LlPieXSiegeDg As Short = 1005 ' Quantité au siège
+    Public Const _LlMiniMini As Short = 1006 ' Minimum
+    Public Const _LlMiniTel As Short = 1007 ' Seuil d'alerte
+    Public Const _LlPieMagDat As Short = 1008 ' Date d'entrée en magasin
+    Public Const _LlNumNomencla As Short = 1009 ' N° de nomenclature
+    Public Const _Lpiecotigra As Short = 1010 ' Cotation
+    Public Const _LlListDepotStocke As Short = 1011 ' Emplacements où la pièce est stockée
+    Public Const _LlNumDelegation As Short = 1012 ' Délégation
+    Public Const _LlPretConsultPiece As Short = 1013 ' Prêts de la pièce
+    Public Const _LlNumLigne As Short = 1014 ' N° de ligne
+    Public Const _LlPortLigPret As Short = 1015 ' Porteur
+    Public Const _LlNumElemPret As Short = 1016 ' N° d'élément
+    Public Const _LlPiecYDest As Short = 1017 ' Destination
+    Public Const _LlPieCDemPre As Short = 1018 ' Date de prêt demandée
+    Public Const _LlPieCDemRet As Short = 1019 ' Date de retour demandée
+    Public Const _LlPieCRetAr As Short = 1020 ' Date de retour réelle
+    Public Const _LlNumCmande As Short = 1021 ' N° de commande
+    Public Const _LlLibeCdep As Short = 1022 ' Commentaire au départ
+    Public Const _LlLibeCdes As Short = 1023 ' Commentaire au retour
+    Public Const _LlPieRprCommAppro As Short = 1024 ' Commentaire approvisionnement
+    Public Const _LlPieRprCommSiegDlg As Short = 1025 ' Commentaire siège / délégation
+    Public Const _LlCatLibeTier As Short = 1026 ' Tiers
+    Public Const _LlCatRefCdtTi As Short = 1027 ' Référence chez le tiers
+    Public Const _LlNumUnit As Short = 1028 ' Unité
+    Public Const _LlUnitDevis As Short = 1029 ' Prix unitaire (devis)
+    Public Const _LlEffeDelaLivr As Short = 1030 ' Délai de livraison effectif
+    Public Const _LlCdeNumCde As Short = 1031 ' N° de commande
+    Public Const _LlDelivCde As Short = 1032 ' Date de livraison
+    Public Const _LlCmdeVotrNumCd As Short = 1033 ' Votre n° de commande
+    Public Const _LlPieNumLigne As Short = 1034 ' N° de ligne
+    Public Const _LlQtePPieces As Short = 1035 ' Quantité de pièces
+    Public Const _LlPieLigCmdQteLivr As Short = 1036 ' Quantité livrée
+    Public Const _LlNumReparation As Short = 1037 ' N° de réparation
+    Public Const _LlLibelRepar As Short = 1038 ' Libellé de la réparation
+    Public Const _LlObjeReparat As Short = 1039 ' Objet de la réparation
+    Public Const _LlDemaRepar As Short = 1040 ' Demandeur
+    Public Const _LlRepaPrevu As Short = 1041 ' Date prévue
+    Public Const _LlQteAvantRepa As Short = 1042 ' Quantité avant réparation
+    Public Const _LlLibeUniqMvts As Short = 1043 ' N° de série
+    Public Const _LlLibeUniqMvts_1 As Short = 1044 ' Configuration
+    Public Const _LlNumIntUniq As Short = 1045 ' N° interne
+    Public Const _LlUniqCreation As Short = 1046 ' Date de création
+    Public Const _LlNumCarteElec As Short = 1047 ' N° de carte électronique
+    Public Const _LlNumFabri As Short = 1048 ' N° de fabrication
+    Public Const _LlPieDoDFabr As Short = 1049 ' Date de fabrication
+    Public Const _LlPieInve As Short = 1050 ' Inventorié
+    Public Const _LlPieDtInv As Short = 1051 ' Date d'inventaire
+
+End Module

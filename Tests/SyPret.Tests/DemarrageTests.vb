@@ -1,0 +1,30 @@
+''' <summary>J1 : démarrage de SyPret, lecture de SyPret.ini, connexion.</summary>
+Public Class DemarrageTests
+
+    <Fact>
+    Public Sub J1_ConnexionSYP_AfficheLesModules()
+        Using p As New Pilote(GetType(SyPret.FrmPrincipale))
+            Dim f = p.Fenetre("FrmPrincipale")
+            Assert.Equal("SYP", p.Lire(f, Function() Pilote.Ctl(f, "TxtMdP0").Text))
+            p.Cliquer(f, "CmdVA0")
+            Dim fin = DateTime.Now.AddSeconds(30)
+            Do Until p.Lire(f, Function() Pilote.Ctl(f, "CmdPiec1").Visible) OrElse DateTime.Now > fin
+                Threading.Thread.Sleep(200)
+            Loop
+            Assert.True(p.Lire(f, Function() Pilote.Ctl(f, "CmdPiec1").Visible AndAlso Pilote.Ctl(f, "CmdPiec1").Enabled))
+            Assert.False(p.Lire(f, Function() Pilote.Ctl(f, "FraMdp").Visible))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J1_MauvaisMotDePasse_Message11()
+        Using p As New Pilote(GetType(SyPret.FrmPrincipale))
+            Dim f = p.Fenetre("FrmPrincipale")
+            p.Saisir(f, "TxtMdP1", "FAUX")
+            p.Cliquer(f, "CmdVA0")
+            Dim texte = p.Repondre()
+            Assert.Contains(SyPret.LireChaine(11), texte)
+            Assert.True(p.Lire(f, Function() Pilote.Ctl(f, "FraMdp").Visible))
+        End Using
+    End Sub
+End Class

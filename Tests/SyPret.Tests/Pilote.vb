@@ -1,0 +1,181 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Pilote un programme comme le fait un utilisateur : le démarre par son propre point d'entrée
+''' (My.MyApplication) sur un fil STA, depuis un dossier de travail qui contient SyPret.ini,
+''' trouve ses fenêtres, remplit les champs, presse les boutons et répond aux fenêtres modales.
+''' </summary>
+Public Class Pilote
+    Implements IDisposable
+
+    Public Shared ReadOnly Racine As String = TrouverRacine()
+    Private Shared baseCreee As Boolean
+    Private ReadOnly fil As Thread
+    Public ReadOnly Dossier As String
+
+    Private Shared Function TrouverRacine() As String
+        Dim d As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until File.Exists(Path.Combine(d, "SyPret.sln"))
+            d = Path.GetDirectoryName(d.TrimEnd(Path.DirectorySeparatorChar))
+        Loop
+        Return d
+    End Function
+
+    ''' <summary>Recrée la base sypret depuis sypret.sql, une fois par exécution des tests.</summary>
+    Public Shared Sub BaseNeuve()
+        If baseCreee Then Return
+        Dim p = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(Racine, "001_SyPret", "sql", "creer_base.sh") & """") With {.UseShellExecute = False})
+        p.WaitForExit()
+        If p.ExitCode <> 0 Then Throw New Exception("creer_base.sh a échoué")
+        baseCreee = True
+    End Sub
+
+    ''' <summary>Démarre le programme dont le type donné fait partie (SyPret ou AdminSyPret).</summary>
+    Public Sub New(typeDuProgramme As Type)
+        BaseNeuve()
+        Dossier = Path.Combine(Path.GetTempPath(), "sypret-test-" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Directory.CreateDirectory(Dossier)
+        File.Copy(Path.Combine(Racine, "001_SyPret", "SyPret.ini"), Path.Combine(Dossier, "SyPret.ini"))
+        Directory.SetCurrentDirectory(Dossier)
+        Dim entree As MethodInfo = typeDuProgramme.Assembly.EntryPoint
+        fil = New Thread(Sub() entree.Invoke(Nothing, If(entree.GetParameters().Length = 0, Nothing, New Object() {New String() {}})))
+        fil.SetApartmentState(ApartmentState.STA)
+        fil.IsBackground = True
+        fil.Start()
+    End Sub
+
+    Private Shared Function Formes() As List(Of Form)
+        Dim l As New List(Of Form)
+        Try
+            For Each f As Form In Application.OpenForms
+                l.Add(f)
+            Next
+        Catch ex As InvalidOperationException
+        End Try
+        Return l
+    End Function
+
+    ''' <summary>Attend une fenêtre visible dont le nom ou le type est donné, et la rend.</summary>
+    Public Function Fenetre(nom As String, Optional secondes As Integer = 30) As Form
+        Dim fin = DateTime.Now.AddSeconds(secondes)
+        Do
+            For Each f In Formes()
+                If (f.Name = nom OrElse f.GetType().Name = nom) AndAlso f.Visible Then
+                    Application.DoEvents()
+                    Thread.Sleep(150)
+                    Return f
+                End If
+            Next
+            Thread.Sleep(100)
+        Loop While DateTime.Now < fin
+        Throw New TimeoutException("Fenêtre " & nom & " absente ; ouvertes : " & String.Join(", ", Formes().Where(Function(f) f.Visible).Select(Function(f) f.Name)))
+    End Function
+
+    ''' <summary>Vrai quand la fenêtre nommée n'est plus visible dans le délai donné.</summary>
+    Public Function Fermee(nom As String, Optional secondes As Integer = 30) As Boolean
+        Dim fin = DateTime.Now.AddSeconds(secondes)
+        Do
+            If Not Formes().Any(Function(f) (f.Name = nom OrElse f.GetType().Name = nom) AndAlso f.Visible) Then Return True
+            Thread.Sleep(100)
+        Loop While DateTime.Now < fin
+        Return False
+    End Function
+
+    ''' <summary>Exécute sur le fil de la fenêtre et attend la fin.</summary>
+    Public Sub Sur(f As Form, a As Action)
+        f.Invoke(a)
+    End Sub
+
+    Public Function Lire(Of T)(f As Form, fn As Func(Of T)) As T
+        Return DirectCast(f.Invoke(fn), T)
+    End Function
+
+    Public Shared Function Ctl(f As Control, nom As String) As Control
+        Dim t = f.Controls.Find(nom, True)
+        If t.Length = 0 Then Throw New ArgumentException("Contrôle " & nom & " absent de " & f.Name)
+        Return t(0)
+    End Function
+
+    ''' <summary>Saisit un texte dans un contrôle, comme au clavier.</summary>
+    Public Sub Saisir(f As Form, nom As String, texte As String)
+        Sur(f, Sub()
+                   Dim c = Ctl(f, nom)
+                   c.Focus()
+                   c.Text = texte
+               End Sub)
+    End Sub
+
+    ''' <summary>Presse un bouton (ou un élément de barre d'outils) sans attendre : il peut ouvrir une fenêtre modale.</summary>
+    Public Sub Cliquer(f As Form, nom As String)
+        f.BeginInvoke(New Action(Sub()
+                                     Dim t = f.Controls.Find(nom, True)
+                                     If t.Length > 0 Then
+                                         DirectCast(t(0), Object).PerformClick()
+                                     Else
+                                         ElementOutil(f, nom).PerformClick()
+                                     End If
+                                 End Sub))
+        Thread.Sleep(300)
+    End Sub
+
+    Private Shared Function ElementOutil(c As Control, nom As String) As ToolStripItem
+        For Each s In c.Controls.OfType(Of ToolStrip)()
+            Dim t = s.Items.Find(nom, True)
+            If t.Length > 0 Then Return t(0)
+        Next
+        For Each e As Control In c.Controls
+            Dim r = ElementOutil(e, nom)
+            If r IsNot Nothing Then Return r
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Attend le message ou la question du programme, rend son texte et presse le bouton donné.</summary>
+    Public Function Repondre(Optional bouton As String = "BtnOK", Optional secondes As Integer = 30) As String
+        Dim fin = DateTime.Now.AddSeconds(secondes)
+        Do
+            For Each f In Formes()
+                If f.Visible AndAlso f.Controls.Find(bouton, True).Length > 0 AndAlso (f.Name = "FrmMessageSyP" OrElse f.Name = "FrmDialogueSyP" OrElse f.Name = "FrmMessage") Then
+                    Thread.Sleep(150)
+                    Dim texte = Lire(f, Function() String.Join(" ", f.Controls.OfType(Of Label)().Select(Function(l) l.Text)))
+                    Cliquer(f, bouton)
+                    Fermee(f.Name, 10)
+                    Return texte
+                End If
+            Next
+            Thread.Sleep(100)
+        Loop While DateTime.Now < fin
+        Throw New TimeoutException("Aucun message (" & bouton & ") ; ouvertes : " & String.Join(", ", Formes().Where(Function(f) f.Visible).Select(Function(f) f.Name)))
+    End Function
+
+    ''' <summary>Une valeur lue dans la base, requête paramétrée (@p0, @p1 ...).</summary>
+    Public Shared Function Valeur(sql As String, ParamArray valeurs() As Object) As Object
+        Using cn As New Npgsql.NpgsqlConnection("Host=localhost;Port=5432;Database=sypret;Username=sypret;Password=sypret")
+            cn.Open()
+            Using cmd As New Npgsql.NpgsqlCommand(sql, cn)
+                For i = 0 To valeurs.Length - 1
+                    cmd.Parameters.AddWithValue("p" & i, valeurs(i))
+                Next
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Cache les fenêtres de ce programme (fermer FrmPrincipale termine le processus par End) ;
+    ''' son fil, en arrière-plan, reste inactif.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dim l = Formes()
+        l.Reverse()
+        For Each f In l
+            Try
+                If f.Visible Then f.Invoke(New Action(Sub() f.Hide()))
+            Catch
+            End Try
+        Next
+    End Sub
+End Class
