@@ -12,6 +12,8 @@ Public Class Pilote
     Implements IDisposable
 
     Public Shared ReadOnly Racine As String = TrouverRacine()
+    ''' <summary>Port de PostgreSQL : PGPORT s'il est donné (creer_base.sh le suit aussi), sinon 5432.</summary>
+    Public Shared ReadOnly Port As String = If(Environment.GetEnvironmentVariable("PGPORT"), "5432")
     Private Shared baseCreee As Boolean
     Private ReadOnly fil As Thread
     Public ReadOnly Dossier As String
@@ -38,7 +40,7 @@ Public Class Pilote
         BaseNeuve()
         Dossier = Path.Combine(Path.GetTempPath(), "sypret-test-" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(Dossier)
-        File.Copy(Path.Combine(Racine, "001_SyPret", "SyPret.ini"), Path.Combine(Dossier, "SyPret.ini"))
+        File.WriteAllText(Path.Combine(Dossier, "SyPret.ini"), File.ReadAllText(Path.Combine(Racine, "001_SyPret", "SyPret.ini")).Replace("localhost:5432", "localhost:" & Port))
         Directory.SetCurrentDirectory(Dossier)
         Dim entree As MethodInfo = typeDuProgramme.Assembly.EntryPoint
         fil = New Thread(Sub() entree.Invoke(Nothing, If(entree.GetParameters().Length = 0, Nothing, New Object() {New String() {}})))
@@ -153,7 +155,7 @@ Public Class Pilote
 
     ''' <summary>Une valeur lue dans la base, requête paramétrée (@p0, @p1 ...).</summary>
     Public Shared Function Valeur(sql As String, ParamArray valeurs() As Object) As Object
-        Using cn As New Npgsql.NpgsqlConnection("Host=localhost;Port=5432;Database=sypret;Username=sypret;Password=sypret")
+        Using cn As New Npgsql.NpgsqlConnection("Host=localhost;Port=" & Port & ";Database=sypret;Username=sypret;Password=sypret")
             cn.Open()
             Using cmd As New Npgsql.NpgsqlCommand(sql, cn)
                 For i = 0 To valeurs.Length - 1

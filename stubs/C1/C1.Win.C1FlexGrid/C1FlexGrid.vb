@@ -641,10 +641,10 @@ Namespace C1.Win.C1FlexGrid
 #End Region
 
 #Region "Layout"
+        ' Layout is worked out again when next needed (painting, hit testing, scrolling to a cell).
         Friend Sub Changed()
             _layoutDirty = True
             If Not _ready OrElse _initializing OrElse Not _redraw Then Return
-            UpdateScrollBars()
             Invalidate()
         End Sub
 
@@ -728,6 +728,11 @@ Namespace C1.Win.C1FlexGrid
             If ExtendLastCol AndAlso last >= 0 AndAlso _totalW < ViewWidth() Then
                 _colW(last) += ViewWidth() - _totalW : _totalW = ViewWidth()
             End If
+            Dim vw As Integer = ViewWidth(), vh As Integer = ViewHeight()
+            _vbar.SetBounds(ClientSize.Width - _vbar.Width, 0, _vbar.Width, vh)
+            _hbar.SetBounds(0, ClientSize.Height - _hbar.Height, vw, _hbar.Height)
+            SetBar(_vbar, _totalH, vh, _fixedH, _rows.DefaultSize)
+            SetBar(_hbar, _totalW, vw, _fixedW, 20)
         End Sub
 
         Private Function ViewWidth() As Integer
@@ -737,15 +742,6 @@ Namespace C1.Win.C1FlexGrid
         Private Function ViewHeight() As Integer
             Return ClientSize.Height - If(_hbar.Visible, _hbar.Height, 0)
         End Function
-
-        Private Sub UpdateScrollBars()
-            DoLayout()
-            Dim vw As Integer = ViewWidth(), vh As Integer = ViewHeight()
-            _vbar.SetBounds(ClientSize.Width - _vbar.Width, 0, _vbar.Width, vh)
-            _hbar.SetBounds(0, ClientSize.Height - _hbar.Height, vw, _hbar.Height)
-            SetBar(_vbar, _totalH, vh, _fixedH, _rows.DefaultSize)
-            SetBar(_hbar, _totalW, vw, _fixedW, 20)
-        End Sub
 
         Private Shared Sub SetBar(bar As ScrollBar, total As Integer, view As Integer, fixedSize As Integer, small As Integer)
             If Not bar.Visible Then

@@ -192,6 +192,12 @@ Namespace C1.Win.C1List
             End Set
         End Property
 
+        ' Typed text that is an item's first column selects that item before LostFocus is raised.
+        Protected Overrides Sub OnLostFocus(e As EventArgs)
+            If SelectedIndex < 0 OrElse Not String.Equals(Items(SelectedIndex).ToString(), MyBase.Text, StringComparison.OrdinalIgnoreCase) Then Text = MyBase.Text
+            MyBase.OnLostFocus(e)
+        End Sub
+
         Protected Overrides Sub OnDropDownClosed(e As EventArgs)
             MyBase.OnDropDownClosed(e)
             RaiseEvent Close(Me, EventArgs.Empty)
