@@ -3,12 +3,10 @@ Public Class AdminDemarrageTests
 
     <Fact>
     Public Sub A1_ConnexionAdministrateur_OuvreLaFenetreAdmin()
-        Using p As New Pilote(GetType(Admin_SyPret.PasswordForm))
-            Dim f = p.Fenetre("PasswordForm")
-            p.Saisir(f, "PasswordTextBox0", "syp")
-            p.Saisir(f, "PasswordTextBox1", "syp")
-            p.Cliquer(f, "CmdVA0")
-            p.Fenetre("FrmAdmin_Sypret")
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.AdminConnecte(p)
+        Using p
+            Assert.True(p.Lire(f, Function() f.Visible))
         End Using
     End Sub
 

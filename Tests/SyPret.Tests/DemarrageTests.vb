@@ -3,15 +3,10 @@ Public Class DemarrageTests
 
     <Fact>
     Public Sub J1_ConnexionSYP_AfficheLesModules()
-        Using p As New Pilote(GetType(SyPret.FrmPrincipale))
-            Dim f = p.Fenetre("FrmPrincipale")
-            Assert.Equal("SYP", p.Lire(f, Function() Pilote.Ctl(f, "TxtMdP0").Text))
-            p.Cliquer(f, "CmdVA0")
-            Dim fin = DateTime.Now.AddSeconds(30)
-            Do Until p.Lire(f, Function() Pilote.Ctl(f, "CmdPiec1").Visible) OrElse DateTime.Now > fin
-                Threading.Thread.Sleep(200)
-            Loop
-            Assert.True(p.Lire(f, Function() Pilote.Ctl(f, "CmdPiec1").Visible AndAlso Pilote.Ctl(f, "CmdPiec1").Enabled))
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.SyPretConnecte(p)
+        Using p
+            Assert.True(p.Lire(f, Function() Pilote.Ctl(f, "CmdPiec1").Enabled AndAlso Pilote.Ctl(f, "CmdAnalyses0").Enabled))
             Assert.False(p.Lire(f, Function() Pilote.Ctl(f, "FraMdp").Visible))
         End Using
     End Sub

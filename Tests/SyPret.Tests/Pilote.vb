@@ -153,6 +153,55 @@ Public Class Pilote
         Throw New TimeoutException("Aucun message (" & bouton & ") ; ouvertes : " & String.Join(", ", Formes().Where(Function(f) f.Visible).Select(Function(f) f.Name)))
     End Function
 
+    ''' <summary>Attend qu'une condition (lue sur le fil de la fenêtre) devienne vraie.</summary>
+    Public Function Attendre(f As Form, cond As Func(Of Boolean), Optional secondes As Integer = 30) As Boolean
+        Dim fin = DateTime.Now.AddSeconds(secondes)
+        Do
+            If Lire(f, cond) Then Return True
+            Thread.Sleep(150)
+        Loop While DateTime.Now < fin
+        Return False
+    End Function
+
+    ''' <summary>Démarre SyPret et se connecte en SYP/SYP ; rend FrmPrincipale avec ses modules affichés.</summary>
+    Public Shared Function SyPretConnecte(ByRef p As Pilote) As Form
+        p = New Pilote(GetType(SyPret.FrmPrincipale))
+        Dim f = p.Fenetre("FrmPrincipale")
+        p.Cliquer(f, "CmdVA0")
+        If Not p.Attendre(f, Function() Ctl(f, "CmdPiec1").Visible) Then Throw New TimeoutException("connexion SYP")
+        Return f
+    End Function
+
+    ''' <summary>Démarre AdminSyPret et se connecte en SYP/SYP ; rend FrmAdmin_Sypret.</summary>
+    Public Shared Function AdminConnecte(ByRef p As Pilote) As Form
+        p = New Pilote(GetType(Admin_SyPret.PasswordForm))
+        Dim f = p.Fenetre("PasswordForm")
+        p.Saisir(f, "PasswordTextBox0", "SYP")
+        p.Saisir(f, "PasswordTextBox1", "SYP")
+        p.Cliquer(f, "CmdVA0")
+        Return p.Fenetre("FrmAdmin_Sypret")
+    End Function
+
+    ''' <summary>Dernière demande d'impression écrite par le moteur d'états (IdFonction, Titre, ParamCourt, ParamLong).</summary>
+    Public Function DerniereImpression() As String()
+        Dim fichier = Path.Combine(Dossier, "impressions.txt")
+        If Not File.Exists(fichier) Then Return Nothing
+        Return File.ReadAllLines(fichier).Last().Split(ControlChars.Tab)
+    End Function
+
+    ''' <summary>Prépare des données de départ, requête paramétrée (@p0, @p1 ...).</summary>
+    Public Shared Sub Executer(sql As String, ParamArray valeurs() As Object)
+        Using cn As New Npgsql.NpgsqlConnection("Host=localhost;Port=" & Port & ";Database=sypret;Username=sypret;Password=sypret")
+            cn.Open()
+            Using cmd As New Npgsql.NpgsqlCommand(sql, cn)
+                For i = 0 To valeurs.Length - 1
+                    cmd.Parameters.AddWithValue("p" & i, valeurs(i))
+                Next
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>Une valeur lue dans la base, requête paramétrée (@p0, @p1 ...).</summary>
     Public Shared Function Valeur(sql As String, ParamArray valeurs() As Object) As Object
         Using cn As New Npgsql.NpgsqlConnection("Host=localhost;Port=" & Port & ";Database=sypret;Username=sypret;Password=sypret")
