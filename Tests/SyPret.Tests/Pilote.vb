@@ -153,6 +153,12 @@ Public Class Pilote
         Throw New TimeoutException("Aucun message (" & bouton & ") ; ouvertes : " & String.Join(", ", Formes().Where(Function(f) f.Visible).Select(Function(f) f.Name)))
     End Function
 
+    ''' <summary>Les fenêtres d'erreur visibles : messages du programme et exceptions non traitées.</summary>
+    Public Function Alertes() As List(Of String)
+        Return Formes().Where(Function(f) f.Visible AndAlso (f.Name = "FrmMessageSyP" OrElse f.GetType().Name.Contains("Exception"))) _
+            .Select(Function(f) Lire(f, Function() f.Name & " : " & String.Join(" ", f.Controls.OfType(Of Control)().Select(Function(c) c.Text)))).ToList()
+    End Function
+
     ''' <summary>Attend qu'une condition (lue sur le fil de la fenêtre) devienne vraie.</summary>
     Public Function Attendre(f As Form, cond As Func(Of Boolean), Optional secondes As Integer = 30) As Boolean
         Dim fin = DateTime.Now.AddSeconds(secondes)
