@@ -2,7 +2,8 @@ Option Strict Off
 Option Explicit On
 ''' <summary>
 ''' Borrower search, kept in vgFrmRechDesti: built and filled once by PreChargement, shown again
-''' with ShowDialog and hidden, not closed, on OK or cancel. It reads SelGrEquip (0: one element;
+''' with ShowDialog and ended by DialogResult on OK or cancel (a modal window only hidden leaves the
+''' other windows disabled under Mono). It reads SelGrEquip (0: one element;
 ''' 3: also an element with its children, a group, a family or all) and vgInutilisableOK, and
 ''' returns RetourValide, TypeSelEquip, vgIdElem, vgLibElem, vgIdGroupeEquip and vgIdFamilleEquip.
 ''' </summary>
@@ -191,12 +192,12 @@ Friend Class FrmRechDesti
 			TypeSelEquip = 4
 		End If
 		RetourValide = True
-		Me.Hide()
+		Me.DialogResult = DialogResult.OK
 	End Sub
 
 	Private Sub CmdVA1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVA1.Click
 		RetourValide = False
-		Me.Hide()
+		Me.DialogResult = DialogResult.Cancel
 	End Sub
 
 	Private Sub Choix_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LstvResult.DoubleClick, TRVDesti.DoubleClick, TRVGroupes.DoubleClick
