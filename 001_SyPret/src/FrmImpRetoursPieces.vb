@@ -459,7 +459,7 @@ RetourModifLivraison:
         Else
             ' For other parts the open lines' remaining quantity (qs_pr - qretour) must cover the
             ' return. Example: lines of 5-2 and 3-0 leave 6, so a return of 7 fails.
-            OuvrirDataSet("select sum(qs_pr-qretour) from lignes_prets where num_pr= " & FcStr(C1FGPieces.Item(iLigne, 2)) & " and id_piece=" & FcStr(strc) & " and etat <=1" & vgNLPret, DSet)
+            OuvrirDataSet("select sum(qs_pr-qretour) from lignes_prets where num_pr= " & FcStr(C1FGPieces.Item(iLigne, 2)) & " and id_piece=" & FcStr(strc) & " and etat <=1", DSet)
             If DSet.Tables(0).Rows.Count = 0 Then
                 cr = C1FGPieces.GetCellRange(iLigne, 1, iLigne, 11)
                 cr.Style = PbStyle
@@ -585,7 +585,7 @@ RetourModifLivraison:
                                 "," & FcDate(2, Now) & "," & FcNum(sngQ1) & "," & _
                                  FcNum(sngQ1) & ",0," & FcStr(vgIdElem) & _
                                 ",null," & CStr(iNlPr) & "," & FcStr(C1FGPieces.Item(iLigne, 9)) & "," & FcStr(C1FGPieces.Item(iLigne, 10)) & "," & _
-                                FcStr(strIdUtil) & ",null," & _
+                                strIdUtil & ",null," & _
                                 FcStr(vgNumPret) & ",null,6,null," & FcStr(C1FGPieces.Item(iLigne, 6)) & ",null," & _
                                 ID_ET & ",null," & FcStr(C1FGPieces.Item(iLigne, 11)) & "," & FcStr(vgId_Util) & ")")
 
