@@ -207,6 +207,39 @@ Public Class MouvementsTests
             End Using
         End Using
     End Sub
+
+    <Fact>
+    Public Sub J37_Relance_SansDestinataireOuSansServeur_Refusee()
+        Pilote.BaseNeuve()
+        ' Un port où rien n'écoute : l'envoi échoue.
+        Dim libre As New TcpListener(IPAddress.Loopback, 0)
+        libre.Start()
+        Dim port = DirectCast(libre.LocalEndpoint, IPEndPoint).Port
+        libre.Stop()
+        Pilote.Executer("update conf_email set typeenvoi=0,server_smtp='127.0.0.1',numportsmtp=@p0,auth=0", port)
+        Element("MVT37N")
+        Pret("MVT37N", "MVT37-2")
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.SyPretConnecte(p)
+        Pilote.Executer("update conf_email set server_smtp='localhost',numportsmtp=25")
+        Using p
+            p.Cliquer(f, "CmdAcqui1")
+            Dim g = p.Fenetre("FrmGestionBS")
+            Assert.True(Choisir(p, g, "C1FGPrets", 4, "MVT37-2") > 0)
+            p.Cliquer(g, "TlbPrets_Button11")
+            Dim rel = p.Fenetre("FrmRelance")
+            p.Cliquer(rel, "_TlbCdes_Button1")
+            Dim crea = p.Fenetre("FrmCreaRelance")
+            p.Cliquer(crea, "CmdVa0")
+            Assert.Contains(SyPret.LireChaine(578), p.Repondre())
+            p.Saisir(crea, "TxtRel1", "personne@exemple.fr")
+            p.Cliquer(crea, "CmdVa0")
+            Assert.Contains(SyPret.LireChaine(348), p.Repondre())
+            Assert.True(crea.Visible)
+            Assert.Equal(0L, Pilote.Valeur("select count(*) from relances where num_pr='MVT37-2'"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub J38_MouvementsRapides_PretEtRetourParScan()
         Pilote.BaseNeuve()
@@ -264,83 +297,6 @@ Public Class MouvementsTests
             Assert.Equal(9D, Pilote.Valeur("select qte_stockee from stock where id_piece='MVT38Q'"))
         End Using
     End Sub
-    <Fact>
-    Public Sub J39_ImportSortiesPuisRetours_Comptabilises()
-        Pilote.BaseNeuve()
-        Pilote.Executer("delete from pieces_sorties")
-        Pilote.Executer("delete from retours")
-        Element("MVT39E")
-        Piece("MVT39P", "MVT39M", 1, Nothing, "MVT39-NS1")
-        Piece("MVT39Q", "MVT39M", 10, "MVT39CB")
-        Pilote.Executer("update pieces set idinterv='MVT39I' where id_piece='MVT39Q'")
-        Dim hier = Today.AddDays(-1).ToString("yyyy-MM-dd")
-        Dim p As Pilote = Nothing
-        Dim f = Pilote.SyPretConnecte(p)
-        Using p
-            p.Cliquer(f, "CmdAcqui1")
-            Dim g = p.Fenetre("FrmGestionBS")
-            ' Sorties : l'emprunteur, 4 pièces en vrac et l'unique ; le magasin des pièces en vrac est retrouvé.
-            p.Cliquer(g, "TlbPrets_Button17")
-            Assert.Contains(SyPret.LireChaine(403), p.Repondre())
-            Dim s = p.Fenetre("FrmImpSortiesPieces")
-            Assert.Equal(2, Importer(p, s, {"SyPret", "PR:?" & vbTab & "MVT39E" & vbTab & hier & vbTab & "10:00:00", "MVT39CB" & vbTab & "4", "MVT39-NS1" & vbTab & "1"}))
-            p.Cliquer(s, "_TlbPlan_Button3")
-            p.Repondre("BtnOui")
-            ToutCocher(p, s, "C1FGPieces")
-            p.Cliquer(s, "_TlbPlan_Button7")
-            p.Repondre("BtnOui")
-            Assert.True(p.Attendre(s, Function() DirectCast(Pilote.Ctl(s, "C1FGPieces"), C1FlexGrid).Rows.Count = 1))
-            Dim num = CStr(Pilote.Valeur("select num_pr from prets where id_elem='MVT39E'"))
-            Assert.Equal(2L, Pilote.Valeur("select count(*) from lignes_prets where num_pr=@p0 and etat=1", num))
-            Assert.Equal(6D, Pilote.Valeur("select qte_stockee from stock where id_piece='MVT39Q'"))
-            Assert.Equal(1, Pilote.Valeur("select etat_u from uniques where num_serie='MVT39-NS1'"))
-            p.Cliquer(s, "_TlbPlan_Button9")
-            ' Retours : tout ce qui est sorti sur ce prêt ("*").
-            p.Cliquer(g, "TlbPrets_Button19")
-            Assert.Contains(SyPret.LireChaine(403), p.Repondre())
-            Dim r = p.Fenetre("FrmImpRetoursPieces")
-            Assert.Equal(2, Importer(p, r, {"SyPret", "PR:" & num & vbTab & "MVT39E" & vbTab & hier & vbTab & "18:00:00", "*" & vbTab & "1"}))
-            ToutCocher(p, r, "C1FGPieces")
-            p.Cliquer(r, "_TlbPlan_Button7")
-            p.Repondre("BtnOui")
-            Assert.True(p.Attendre(r, Function() DirectCast(Pilote.Ctl(r, "C1FGPieces"), C1FlexGrid).Rows.Count = 1))
-            Assert.Equal(10D, Pilote.Valeur("select qte_stockee from stock where id_piece='MVT39Q'"))
-            Assert.Equal(0, Pilote.Valeur("select etat_u from uniques where num_serie='MVT39-NS1'"))
-            Assert.Equal(4D, Pilote.Valeur("select qretour from lignes_prets where num_pr=@p0 and id_piece='MVT39Q'", num))
-            Assert.Equal("MVT39I", Pilote.Valeur("select id_interv from mvts_pieces where id_piece='MVT39Q' and type_mvt=6"))
-        End Using
-    End Sub
-    <Fact>
-    Public Sub J37_Relance_SansDestinataireOuSansServeur_Refusee()
-        Pilote.BaseNeuve()
-        ' Un port où rien n'écoute : l'envoi échoue.
-        Dim libre As New TcpListener(IPAddress.Loopback, 0)
-        libre.Start()
-        Dim port = DirectCast(libre.LocalEndpoint, IPEndPoint).Port
-        libre.Stop()
-        Pilote.Executer("update conf_email set typeenvoi=0,server_smtp='127.0.0.1',numportsmtp=@p0,auth=0", port)
-        Element("MVT37N")
-        Pret("MVT37N", "MVT37-2")
-        Dim p As Pilote = Nothing
-        Dim f = Pilote.SyPretConnecte(p)
-        Pilote.Executer("update conf_email set server_smtp='localhost',numportsmtp=25")
-        Using p
-            p.Cliquer(f, "CmdAcqui1")
-            Dim g = p.Fenetre("FrmGestionBS")
-            Assert.True(Choisir(p, g, "C1FGPrets", 4, "MVT37-2") > 0)
-            p.Cliquer(g, "TlbPrets_Button11")
-            Dim rel = p.Fenetre("FrmRelance")
-            p.Cliquer(rel, "_TlbCdes_Button1")
-            Dim crea = p.Fenetre("FrmCreaRelance")
-            p.Cliquer(crea, "CmdVa0")
-            Assert.Contains(SyPret.LireChaine(578), p.Repondre())
-            p.Saisir(crea, "TxtRel1", "personne@exemple.fr")
-            p.Cliquer(crea, "CmdVa0")
-            Assert.Contains(SyPret.LireChaine(348), p.Repondre())
-            Assert.True(crea.Visible)
-            Assert.Equal(0L, Pilote.Valeur("select count(*) from relances where num_pr='MVT37-2'"))
-        End Using
-    End Sub
 
     <Fact>
     Public Sub J38_MouvementsRapides_Refus()
@@ -387,6 +343,53 @@ Public Class MouvementsTests
             p.Cliquer(n, "CmdVA0")
             Assert.Contains(SyPret.LireChaine(897), p.Repondre())
             Assert.Equal(1, p.Lire(m, Function() DirectCast(Pilote.Ctl(m, "C1FGSorties"), C1FlexGrid).Rows.Count))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J39_ImportSortiesPuisRetours_Comptabilises()
+        Pilote.BaseNeuve()
+        Pilote.Executer("delete from pieces_sorties")
+        Pilote.Executer("delete from retours")
+        Element("MVT39E")
+        Piece("MVT39P", "MVT39M", 1, Nothing, "MVT39-NS1")
+        Piece("MVT39Q", "MVT39M", 10, "MVT39CB")
+        Pilote.Executer("update pieces set idinterv='MVT39I' where id_piece='MVT39Q'")
+        Dim hier = Today.AddDays(-1).ToString("yyyy-MM-dd")
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.SyPretConnecte(p)
+        Using p
+            p.Cliquer(f, "CmdAcqui1")
+            Dim g = p.Fenetre("FrmGestionBS")
+            ' Sorties : l'emprunteur, 4 pièces en vrac et l'unique ; le magasin des pièces en vrac est retrouvé.
+            p.Cliquer(g, "TlbPrets_Button17")
+            Assert.Contains(SyPret.LireChaine(403), p.Repondre())
+            Dim s = p.Fenetre("FrmImpSortiesPieces")
+            Assert.Equal(2, Importer(p, s, {"SyPret", "PR:?" & vbTab & "MVT39E" & vbTab & hier & vbTab & "10:00:00", "MVT39CB" & vbTab & "4", "MVT39-NS1" & vbTab & "1"}))
+            p.Cliquer(s, "_TlbPlan_Button3")
+            p.Repondre("BtnOui")
+            ToutCocher(p, s, "C1FGPieces")
+            p.Cliquer(s, "_TlbPlan_Button7")
+            p.Repondre("BtnOui")
+            Assert.True(p.Attendre(s, Function() DirectCast(Pilote.Ctl(s, "C1FGPieces"), C1FlexGrid).Rows.Count = 1))
+            Dim num = CStr(Pilote.Valeur("select num_pr from prets where id_elem='MVT39E'"))
+            Assert.Equal(2L, Pilote.Valeur("select count(*) from lignes_prets where num_pr=@p0 and etat=1", num))
+            Assert.Equal(6D, Pilote.Valeur("select qte_stockee from stock where id_piece='MVT39Q'"))
+            Assert.Equal(1, Pilote.Valeur("select etat_u from uniques where num_serie='MVT39-NS1'"))
+            p.Cliquer(s, "_TlbPlan_Button9")
+            ' Retours : tout ce qui est sorti sur ce prêt ("*").
+            p.Cliquer(g, "TlbPrets_Button19")
+            Assert.Contains(SyPret.LireChaine(403), p.Repondre())
+            Dim r = p.Fenetre("FrmImpRetoursPieces")
+            Assert.Equal(2, Importer(p, r, {"SyPret", "PR:" & num & vbTab & "MVT39E" & vbTab & hier & vbTab & "18:00:00", "*" & vbTab & "1"}))
+            ToutCocher(p, r, "C1FGPieces")
+            p.Cliquer(r, "_TlbPlan_Button7")
+            p.Repondre("BtnOui")
+            Assert.True(p.Attendre(r, Function() DirectCast(Pilote.Ctl(r, "C1FGPieces"), C1FlexGrid).Rows.Count = 1))
+            Assert.Equal(10D, Pilote.Valeur("select qte_stockee from stock where id_piece='MVT39Q'"))
+            Assert.Equal(0, Pilote.Valeur("select etat_u from uniques where num_serie='MVT39-NS1'"))
+            Assert.Equal(4D, Pilote.Valeur("select qretour from lignes_prets where num_pr=@p0 and id_piece='MVT39Q'", num))
+            Assert.Equal("MVT39I", Pilote.Valeur("select id_interv from mvts_pieces where id_piece='MVT39Q' and type_mvt=6"))
         End Using
     End Sub
 
