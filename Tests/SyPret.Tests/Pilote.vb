@@ -144,7 +144,10 @@ Public Class Pilote
                     Thread.Sleep(150)
                     Dim texte = Lire(f, Function() String.Join(" ", f.Controls.OfType(Of Label)().Select(Function(l) l.Text)))
                     Cliquer(f, bouton)
-                    Fermee(f.Name, 10)
+                    Dim fin2 = DateTime.Now.AddSeconds(10)
+                    Do While f.Visible AndAlso Not f.IsDisposed AndAlso DateTime.Now < fin2
+                        Thread.Sleep(50)
+                    Loop
                     Return texte
                 End If
             Next
