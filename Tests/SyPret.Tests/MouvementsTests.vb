@@ -8,7 +8,7 @@ Public Class MouvementsTests
 
     ''' <summary>Un élément (emprunteur) de départ, avant la connexion : la recherche d'emprunteur se charge à la connexion.</summary>
     Private Shared Sub Element(id As String, Optional email As String = Nothing, Optional pere As String = Nothing, Optional groupe As String = Nothing, Optional famille As String = Nothing)
-        Pilote.Executer("insert into elements(id_elem,des_elem,niv,utilisable,email,pn1,id_grpfam,id_felem) values(@p0,@p1,@p2,1,@p3,@p4,@p5,@p6)",
+        Pilote.Executer("insert into elements(id_elem,des_elem,niv,utilisable,int_ext,email,pn1,id_grpfam,id_felem) values(@p0,@p1,@p2,1,0,@p3,@p4,@p5,@p6)",
                         id, "Emprunteur " & id, If(pere Is Nothing, 1, 2), If(CObj(email), DBNull.Value), If(CObj(pere), DBNull.Value), If(CObj(groupe), DBNull.Value), If(CObj(famille), DBNull.Value))
     End Sub
 

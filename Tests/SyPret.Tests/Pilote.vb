@@ -200,6 +200,7 @@ Public Class Pilote
 
     ''' <summary>Prépare des données de départ, requête paramétrée (@p0, @p1 ...).</summary>
     Public Shared Sub Executer(sql As String, ParamArray valeurs() As Object)
+        BaseNeuve()
         Using cn As New Npgsql.NpgsqlConnection("Host=localhost;Port=" & Port & ";Database=sypret;Username=sypret;Password=sypret")
             cn.Open()
             Using cmd As New Npgsql.NpgsqlCommand(sql, cn)
@@ -213,6 +214,7 @@ Public Class Pilote
 
     ''' <summary>Une valeur lue dans la base, requête paramétrée (@p0, @p1 ...).</summary>
     Public Shared Function Valeur(sql As String, ParamArray valeurs() As Object) As Object
+        BaseNeuve()
         Using cn As New Npgsql.NpgsqlConnection("Host=localhost;Port=" & Port & ";Database=sypret;Username=sypret;Password=sypret")
             cn.Open()
             Using cmd As New Npgsql.NpgsqlCommand(sql, cn)
@@ -225,17 +227,18 @@ Public Class Pilote
     End Function
 
     ''' <summary>
-    ''' Cache les fenêtres de ce programme (fermer FrmPrincipale termine le processus par End) ;
-    ''' son fil, en arrière-plan, reste inactif.
+    ''' Met fin au programme sans fermer ses fenêtres (fermer FrmPrincipale termine le processus
+    ''' par End) : elles sont détruites sur leur fil, ce qui termine sa boucle de messages.
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         Dim l = Formes()
         l.Reverse()
         For Each f In l
             Try
-                If f.Visible Then f.Invoke(New Action(Sub() f.Hide()))
+                f.Invoke(New Action(Sub() f.Dispose()))
             Catch
             End Try
         Next
+        fil.Join(10000)
     End Sub
 End Class
