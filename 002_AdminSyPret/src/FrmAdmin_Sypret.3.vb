@@ -87,7 +87,7 @@ Partial Friend Class FrmAdmin_Sypret
 						Call ExecuteSQL("delete from modeles_imp where modele=" & FcStr(TrvModImp.SelectedNode.Text))
 						'supprime le noeud (modèle)
 						nd = TrvModImp.SelectedNode.Parent
-						TrvModImp.Nodes.Remove(TrvModImp.SelectedNode)
+						TrvModImp.SelectedNode.Remove()
 						TrvModImp.SelectedNode = nd
 						MajChampsModImp()
 					End If
