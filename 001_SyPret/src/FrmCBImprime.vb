@@ -22,7 +22,14 @@ Friend Class FrmCBImprime
 		
 		' Columns 5 and 6 of mod_cb are the rows and columns of labels on a sheet, as PreparePapier
 		' reads them.
-		OuvrirDataSet("select * from mod_cb where id_modcb=" & FcStr(strModele), dsModele)
+		dsModele = New DataSet
+		Using Commande As New System.Data.OleDb.OleDbCommand("select * from mod_cb where id_modcb=?", vgConnexion)
+			Commande.Parameters.AddWithValue("id_modcb", strModele)
+			If Not IsNothing(vgTransaction) Then Commande.Transaction = vgTransaction
+			Using Adaptateur As New System.Data.OleDb.OleDbDataAdapter(Commande)
+				Adaptateur.Fill(dsModele)
+			End Using
+		End Using
 		If dsModele.Tables(0).Rows.Count > 0 Then
 			NbCases = dsModele.Tables(0).Rows(0).Item(5) * dsModele.Tables(0).Rows(0).Item(6)
 		Else

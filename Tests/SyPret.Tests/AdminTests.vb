@@ -45,42 +45,6 @@ Public Class AdminTests
                  End Sub)
     End Sub
 
-    ''' <summary>
-    ''' Sélectionne un nœud de l'arbre comme un clic. Entre BeginUpdate et EndUpdate, le TreeView de Mono
-    ''' ne fait pas défiler l'écran en dépliant le parent : ce défilement attend un événement X que la
-    ''' boucle d'un programme démarré par un test précédent peut prendre, et bloque alors.
-    ''' </summary>
-    Private Shared Sub ChoisirNoeud(p As Pilote, f As Form, arbre As TreeView, cle As String)
-        p.Sur(f, Sub()
-                     arbre.BeginUpdate()
-                     arbre.SelectedNode = arbre.Nodes.Find(cle, True)(0)
-                     arbre.EndUpdate()
-                 End Sub)
-    End Sub
-
-    ''' <summary>Nombre de traits de la couleur cherchée croisés le long d'une ligne de l'image (une colonne si vertical).</summary>
-    Private Shared Function Traits(img As Bitmap, pos As Integer, vertical As Boolean, couleur As Func(Of Color, Boolean)) As Integer
-        Dim n = 0, avant = False
-        For i = 0 To If(vertical, img.Height, img.Width) - 1
-            Dim oui = couleur(If(vertical, img.GetPixel(pos, i), img.GetPixel(i, pos)))
-            If oui AndAlso Not avant Then n += 1
-            avant = oui
-        Next
-        Return n
-    End Function
-
-    ''' <summary>Ce que l'écran montre d'un contrôle.</summary>
-    Private Shared Function Ecran(p As Pilote, f As Form, c As Control) As Bitmap
-        Return p.Lire(f, Function()
-                             Dim r = c.RectangleToScreen(c.ClientRectangle)
-                             Dim b As New Bitmap(r.Width, r.Height)
-                             Using g = Graphics.FromImage(b)
-                                 g.CopyFromScreen(r.Location, Point.Empty, r.Size)
-                             End Using
-                             Return b
-                         End Function)
-    End Function
-
     <Fact>
     Public Sub A9_PanneauConnexion_AfficheSyPretIni()
         Dim p As Pilote = Nothing
@@ -100,6 +64,7 @@ Public Class AdminTests
 
     <Fact>
     Public Sub A2_Purge_SupprimeHistoriqueEtSoldesAvantLaDate()
+        Pilote.BaseNeuve()
         Dim vieux = New Date(2000, 6, 1), recent = New Date(2001, 6, 1)
         Pilote.Executer("insert into mvts_pieces(id_piece,date_ev) values('ADM-PURGE1',@p0),('ADM-PURGE2',@p1)", vieux, recent)
         Pilote.Executer("insert into commandes(n_cde,etat_cde,dcde) values('ADM-C1',5,@p0),('ADM-C2',1,@p0)", vieux)
@@ -184,6 +149,7 @@ Public Class AdminTests
 
     <Fact>
     Public Sub A5_VocabulaireParametresRelances_Enregistres()
+        Pilote.BaseNeuve()
         Dim zone = Pilote.Valeur("select nom_zone from vocab"), cb = Pilote.Valeur("select util_cb from configuration")
         Dim p As Pilote = Nothing
         Dim f = Pilote.AdminConnecte(p)
@@ -213,6 +179,7 @@ Public Class AdminTests
 
     <Fact>
     Public Sub A6_ExportXML_QuatreFichiersDesTables()
+        Pilote.BaseNeuve()
         Pilote.Executer("insert into intervenants(idinterv,nominterv,printerv,present) values('ADM-I1','DURAND','Paul',1),('ADM-I2','MARTIN','Luc',0)")
         Pilote.Executer("insert into elements(id_elem,des_elem,utilisable,niv) values('ADM-X1','Banc ADM',1,1)")
         Pilote.Executer("insert into ad_stockage(id_mag,id_adr,des_adr) values('ADM-M','ADM-A1','Etagère ADM')")
@@ -322,3 +289,43 @@ Public Class AdminTests
         End Using
     End Sub
 End Class
+
+''' <summary>Aides des tests d'AdminSyPret et des étiquettes : arbre, écran, traits d'une image.</summary>
+Friend Module OutilsFenetres
+
+    ''' <summary>
+    ''' Sélectionne un nœud de l'arbre comme un clic. Entre BeginUpdate et EndUpdate, le TreeView de Mono
+    ''' ne fait pas défiler l'écran en dépliant le parent : ce défilement attend un événement X que la
+    ''' boucle d'un programme démarré par un test précédent peut prendre, et bloque alors.
+    ''' </summary>
+    Friend Sub ChoisirNoeud(p As Pilote, f As Form, arbre As TreeView, cle As String)
+        p.Sur(f, Sub()
+                     arbre.BeginUpdate()
+                     arbre.SelectedNode = arbre.Nodes.Find(cle, True)(0)
+                     arbre.EndUpdate()
+                 End Sub)
+    End Sub
+
+    ''' <summary>Nombre de traits de la couleur cherchée croisés le long d'une ligne de l'image (une colonne si vertical).</summary>
+    Friend Function Traits(img As Bitmap, pos As Integer, vertical As Boolean, couleur As Func(Of Color, Boolean)) As Integer
+        Dim n = 0, avant = False
+        For i = 0 To If(vertical, img.Height, img.Width) - 1
+            Dim oui = couleur(If(vertical, img.GetPixel(pos, i), img.GetPixel(i, pos)))
+            If oui AndAlso Not avant Then n += 1
+            avant = oui
+        Next
+        Return n
+    End Function
+
+    ''' <summary>Ce que l'écran montre d'un contrôle.</summary>
+    Friend Function Ecran(p As Pilote, f As Form, c As Control) As Bitmap
+        Return p.Lire(f, Function()
+                             Dim r = c.RectangleToScreen(c.ClientRectangle)
+                             Dim b As New Bitmap(r.Width, r.Height)
+                             Using g = Graphics.FromImage(b)
+                                 g.CopyFromScreen(r.Location, Point.Empty, r.Size)
+                             End Using
+                             Return b
+                         End Function)
+    End Function
+End Module

@@ -1,0 +1,99 @@
+Imports System.Drawing
+Imports System.Drawing.Printing
+Imports System.Threading
+
+''' <summary>J24 : étiquettes à codes-barres (FrmCBarres), ici celles d'un magasin.</summary>
+Public Class EtiquettesTests
+
+    ''' <summary>
+    ''' Une imprimante pour le document d'impression de SyPret : Mono n'imprime (ni ne lit le papier) que sur
+    ''' une imprimante connue de CUPS. Un cupsd à soi, sur un socket de ce dossier, avec la file « Etiquettes »
+    ''' sans pilote (A4) ; CUPS_SERVER le désigne. Rend le processus, à arrêter.
+    ''' </summary>
+    Private Shared Function ServeurCups(d As String) As Process
+        Directory.CreateDirectory(d)
+        File.WriteAllText(Path.Combine(d, "cupsd.conf"), "Listen " & d & "/s" & vbLf)
+        File.WriteAllText(Path.Combine(d, "cups-files.conf"), String.Join(vbLf, {"ServerRoot", "RequestRoot", "CacheDir", "StateDir"}.Select(Function(k) k & " " & d)) & vbLf &
+                          String.Join(vbLf, {"ErrorLog", "AccessLog", "PageLog"}.Select(Function(k) k & " " & d & "/log")) & vbLf & "FileDevice Yes" & vbLf)
+        File.WriteAllText(Path.Combine(d, "printers.conf"), "<Printer Etiquettes>" & vbLf & "DeviceURI file:///dev/null" & vbLf & "State Idle" & vbLf & "Accepting Yes" & vbLf & "</Printer>" & vbLf)
+        Dim cupsd = Process.Start(New ProcessStartInfo("cupsd", "-f -c " & d & "/cupsd.conf -s " & d & "/cups-files.conf") With {.UseShellExecute = False})
+        Dim fin = DateTime.Now.AddSeconds(10)
+        Do Until File.Exists(d & "/s") OrElse DateTime.Now > fin
+            Thread.Sleep(100)
+        Loop
+        Environment.SetEnvironmentVariable("CUPS_SERVER", d & "/s")
+        Return cupsd
+    End Function
+
+    <Fact>
+    Public Sub J24_EtiquettesDUnMagasin_ListeApercusImpression()
+        Pilote.BaseNeuve()
+        Dim utilCb = Pilote.Valeur("select util_cb from configuration")
+        Pilote.Executer("update configuration set util_cb=1")
+        ' 2 lignes de 2 étiquettes 80x40 mm sur A4 ; ligne 1 : identifiant, ligne 2 : barres (15 mm), ligne 3 : désignation
+        Pilote.Executer("insert into mod_cb values('ETQ-J24',0,0,1,0,2,2,80,40,10,10,5,5,15,2,0,1,3,0,0,0,0,0)")
+        Pilote.Executer("insert into magasins values('J24-MAG',null,'Magasin J24')")
+        Pilote.Executer("insert into ad_stockage values('J24-MAG','A1','Etagère J24')")
+        Pilote.Executer("insert into pieces(id_piece,des_piece,qte_stock,unicite,defmag,defadr) values('J24-P1','Pièce J24',3,0,'J24-MAG','A1')")
+        Pilote.Executer("insert into stock values('J24-P1','J24-MAG','A1',3)")
+        Dim cupsd As Process = Nothing
+        Dim controleur = SyPret.Imprimante.PrintController, imprimante = SyPret.Imprimante.PrinterSettings.PrinterName
+        Dim apercu As New PreviewPrintController
+        Dim sombre As Func(Of Color, Boolean) = Function(c) c.GetBrightness() < 0.5
+        Dim p As Pilote = Nothing
+        Try
+            Dim f = Pilote.SyPretConnecte(p)
+            Using p
+                cupsd = ServeurCups(Path.Combine(p.Dossier, "cups"))
+                p.Sur(f, Sub()
+                             SyPret.Imprimante.PrinterSettings.PrinterName = "Etiquettes"
+                             SyPret.Imprimante.PrintController = apercu
+                         End Sub)
+                p.Cliquer(f, "CmdPiec1")
+                Dim m = p.Fenetre("FrmMagasins")
+                ChoisirNoeud(p, m, Pilote.Ctl(m, "TRVMagasins"), "J24-MAG")
+                p.Cliquer(m, "_TlbMagasins_Button9")
+                Dim e = DirectCast(p.Fenetre("FrmCBarres"), SyPret.FrmCBarres)
+                ' sans gestionnaire de fenêtres, Xvfb n'active aucune fenêtre : l'activation que ferait le clic de l'utilisateur
+                p.Sur(e, Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(e, {EventArgs.Empty}))
+                p.Sur(e, Sub() e.CboModeles.SelectedItem = "ETQ-J24")
+                ' la liste : la pièce du magasin, autant d'étiquettes que sa quantité
+                Assert.True(p.Attendre(e, Function() e.C1FGPieces.Rows.Count = 2 AndAlso CStr(e.C1FGPieces(1, 0)) = "J24-P1" AndAlso CInt(e.C1FGPieces(1, 3)) = 3))
+
+                p.Cliquer(e, "_TlbPieces_Button1")
+                Dim feuille = p.Fenetre("FrmCBAperPap")
+                Thread.Sleep(500)
+                Dim papier = Ecran(p, feuille, Pilote.Ctl(feuille, "PictPapier"))
+                ' la feuille A4 du modèle : 2 lignes d'étiquettes, 4 bords (verts, le haut sous la marge rouge) sur la 1re colonne
+                Assert.Equal("ETQ-J24", p.Lire(feuille, Function() feuille.Text))
+                Assert.Equal(4, Traits(papier, papier.Width * 50 \ 210, True, Function(c) Math.Abs(CInt(c.R) - c.G) > 60))
+                p.Sur(feuille, Sub() feuille.Close())
+                Dim une = p.Fenetre("FrmCBAperCodeBarres")
+                Dim etiquette = p.Lire(une, Function() New Bitmap(Pilote.Ctl(une, "ctlCB").BackgroundImage))
+                ' une étiquette : les 40 barres du Code 39 de *SYPRET* sur sa ligne du milieu
+                Assert.Equal(40, Traits(etiquette, etiquette.Height \ 2, False, sombre))
+                p.Sur(une, Sub() une.Close())
+
+                ' impression, la première case de la feuille laissée vide
+                p.Cliquer(e, "_TlbPieces_Button3")
+                Dim q = p.Fenetre("FrmCBImprime")
+                p.Saisir(q, "TxtVNum", "1")
+                p.Cliquer(q, "CmdVA0")
+                Assert.True(p.Fermee("FrmCBImprime"))
+                Dim pages = p.Lire(e, Function() apercu.GetPreviewPageInfo())
+                ' une feuille (en 1/100 de pouce) : au milieu des barres de la 1re ligne, la 2e case seule (40 barres) ;
+                ' de la 2e ligne, les deux cases (80)
+                Assert.Single(pages)
+                Dim page = New Bitmap(pages(0).Image)
+                Assert.Equal(40, Traits(page, CInt((10 + 20) * 3.937), False, sombre))
+                Assert.Equal(80, Traits(page, CInt((10 + 40 + 5 + 20) * 3.937), False, sombre))
+            End Using
+        Finally
+            SyPret.Imprimante.PrintController = controleur
+            SyPret.Imprimante.PrinterSettings.PrinterName = imprimante
+            Environment.SetEnvironmentVariable("CUPS_SERVER", Nothing)
+            If cupsd IsNot Nothing Then cupsd.Kill() : cupsd.WaitForExit()
+            Pilote.Executer("update configuration set util_cb=@p0", utilCb)
+        End Try
+    End Sub
+End Class
