@@ -109,7 +109,10 @@ Public Class AdminTests
             ClicEtiquette(p, f, "LblDroitsM1_0")
             ClicEtiquette(p, f, "LblDroitsM4_0") : ClicEtiquette(p, f, "LblDroitsM4_0")
             p.Cliquer(f, "CmdVA0")
-            Assert.Equal("0111" & New String("0"c, 6) & "11" & New String("0"c, 8) & "11" & New String("0"c, 8) & "2" & New String("0"c, 29), Pilote.Valeur("select droits from utilisateurs where id_util='MDPAADMTEST' and nom='ADMTEST' and prenom='Alice' and dr_admin=1 and imprime=0 and email='alice@localhost'"))
+            Dim cree = " from utilisateurs where id_util='MDPAADMTEST' and nom='ADMTEST' and prenom='Alice' and dr_admin=1 and imprime=0 and email='alice@localhost'"
+            Assert.True(p.Attendre(f, Function() CLng(Pilote.Valeur("select count(*)" & cree)) = 1))
+            ' droits : rouge (0) pour le 1er module, bleu (2) pour l'administration, vert (1) ailleurs
+            Assert.Equal("0111" & New String("0"c, 6) & "11" & New String("0"c, 8) & "11" & New String("0"c, 8) & "2" & New String("0"c, 29), Pilote.Valeur("select droits" & cree))
 
             ChoisirDansListe(p, f, "LstvUtil", "ADMTEST")
             p.Cliquer(f, "_TlbUtil_Button3")
@@ -117,7 +120,7 @@ Public Class AdminTests
             p.Saisir(f, "TxtUtil4", "0600")
             Cocher(p, f, "ChkIdUtil1")
             p.Cliquer(f, "CmdVA0")
-            Assert.Equal(1L, Pilote.Valeur("select count(*) from utilisateurs where id_util='MDPBADMTEST' and mdp='MDPB' and numport='0600' and imprime=1"))
+            Assert.True(p.Attendre(f, Function() CLng(Pilote.Valeur("select count(*) from utilisateurs where id_util='MDPBADMTEST' and mdp='MDPB' and numport='0600' and imprime=1")) = 1))
 
             ChoisirDansListe(p, f, "LstvUtil", "ADMTEST")
             p.Cliquer(f, "_TlbUtil_Button5")
@@ -126,6 +129,7 @@ Public Class AdminTests
         End Using
         Assert.Equal(0L, Pilote.Valeur("select count(*) from utilisateurs where nom='ADMTEST'"))
     End Sub
+
     <Fact>
     Public Sub A3_Messagerie_EnregistreLeServeurSmtp()
         Dim p As Pilote = Nothing
@@ -238,6 +242,7 @@ Public Class AdminTests
         End Using
         Assert.Equal(0L, Pilote.Valeur("select count(*) from modeles_imp where modele='ADM-Modèle'"))
     End Sub
+
     <Fact>
     Public Sub A7_FormatsEtiquettes_CreerModifierTesterSupprimer()
         Dim p As Pilote = Nothing
@@ -287,6 +292,115 @@ Public Class AdminTests
             RepondreMsgBox(p, "Yes")
             Assert.True(p.Attendre(f, Function() CLng(Pilote.Valeur("select count(*) from mod_cb where id_modcb='ADMCB1'")) = 0))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub A2_PurgeNonConfirmee_RienSupprime()
+        Pilote.BaseNeuve()
+        Pilote.Executer("insert into mvts_pieces(id_piece,date_ev) values('ADM-GARDE',@p0)", New Date(2001, 6, 1))
+        Dim limite = Pilote.Valeur("select limsuprhisto from configuration")
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.AdminConnecte(p)
+        Using p
+            p.Cliquer(f, "_TlbPrincipale_Button5")
+            Cocher(p, f, "ChkPurge0") : p.Saisir(f, "TxtPurge2", New Date(2002, 1, 1).ToShortDateString())
+            p.Cliquer(f, "CmdVA0")
+            RepondreMsgBox(p, "No")
+            Thread.Sleep(500)
+        End Using
+        Assert.Equal(1L, Pilote.Valeur("select count(*) from mvts_pieces where id_piece='ADM-GARDE'"))
+        Assert.Equal(limite, Pilote.Valeur("select limsuprhisto from configuration"))
+    End Sub
+
+    <Fact>
+    Public Sub A3_EnvoiParProgramme_EnregistreLaCommande()
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.AdminConnecte(p)
+        Try
+            Using p
+                p.Cliquer(f, "_TlbPrincipale_Button7")
+                Cocher(p, f, "RdbMethMess2")
+                p.Saisir(f, "TxtEmail4", "envoi-adm")
+                p.Saisir(f, "TxtEmail5", "-a")
+                p.Saisir(f, "TxtEmail7", "-s")
+                p.Saisir(f, "TxtEmail11", ";")
+                p.Cliquer(f, "CmdVA0")
+                Assert.True(p.Attendre(f, Function() CLng(Pilote.Valeur("select count(*) from conf_email where typeenvoi=2 and phrase_cde='envoi-adm' and phrase_desti='-a' and phrase_sujet='-s' and phrase_corps is null and sep_desti=';'")) = 1))
+            End Using
+        Finally
+            Pilote.Executer("update conf_email set typeenvoi=0,phrase_cde=null,phrase_desti=null,phrase_sujet=null,sep_desti=','")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub A4_UtilisateurIncompletOuEnDouble_Refuse()
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.AdminConnecte(p)
+        Using p
+            p.Cliquer(f, "_TlbPrincipale_Button8")
+            p.Cliquer(f, "_TlbUtil_Button1")
+            p.Saisir(f, "TxtUtil0", "syp")
+            p.Saisir(f, "TxtUtil2", "AUTRE")
+            p.Cliquer(f, "CmdVA0")
+            Assert.Contains(Admin_SyPret.LireChaine(84), p.Repondre("CmdOK"))
+            ' même nom et prénom que l'administrateur SYP
+            p.Saisir(f, "TxtUtil1", "Administrateur")
+            p.Cliquer(f, "CmdVA0")
+            Assert.Contains(Admin_SyPret.LireChaine(85), p.Repondre("CmdOK"))
+        End Using
+        Assert.Equal(1L, Pilote.Valeur("select count(*) from utilisateurs where nom='SYP'"))
+    End Sub
+
+    <Fact>
+    Public Sub A7_FormatNonNumeriqueRefuse_FeuilleTropLargeSignalee()
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.AdminConnecte(p)
+        Try
+            Using p
+                p.Cliquer(f, "ToolStripButton3")
+                p.Cliquer(f, "_TlbCB_Button1")
+                p.Saisir(f, "TxtCB0", "admcb2")
+                ' 4 colonnes de 60 mm : 245 mm, plus large que l'A4
+                Dim valeurs = {"2", "x", "4", "10", "5", "30", "60", "2", "5", "10"}
+                For i = 1 To 10
+                    p.Saisir(f, "TxtCB" & i, valeurs(i - 1))
+                Next
+                p.Cliquer(f, "CmdVA0")
+                Assert.Contains(Admin_SyPret.LireChaine(163), p.Repondre("CmdOK"))
+                Assert.Equal(0L, Pilote.Valeur("select count(*) from mod_cb where id_modcb='ADMCB2'"))
+                p.Saisir(f, "TxtCB2", "8")
+                p.Cliquer(f, "CmdVA0")
+                Assert.True(p.Attendre(f, Function() CLng(Pilote.Valeur("select count(*) from mod_cb where id_modcb='ADMCB2'")) = 1))
+                ChoisirDansListe(p, f, "LstvCB", "ADMCB2")
+                p.Cliquer(f, "_TlbCB_Button7")
+                Dim apercu = p.Fenetre("FrmCBAperCodeBarres")
+                p.Sur(apercu, Sub() apercu.Close())
+                Assert.Contains(Admin_SyPret.LireChaine(167), p.Repondre("CmdOK"))
+                Dim feuille = p.Fenetre("FrmCBAperPap")
+                Assert.NotEqual("ADMCB2", p.Lire(feuille, Function() feuille.Text))
+                p.Sur(feuille, Sub() feuille.Close())
+            End Using
+        Finally
+            Pilote.Executer("delete from mod_cb where id_modcb='ADMCB2'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub A8_ModeleDeMemeNom_Refuse()
+        Pilote.BaseNeuve()
+        Pilote.Executer("insert into modeles_imp values('ADM-DOUBLE','a.tex',4)")
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.AdminConnecte(p)
+        Using p
+            p.Cliquer(f, "ToolStripButton2")
+            ChoisirNoeud(p, f, DirectCast(Pilote.Ctl(f, "TrvModImp"), TreeView), "M1F1")
+            p.Cliquer(f, "_TlbModeles_Button1")
+            p.Saisir(f, "TxtModImp0", "ADM-DOUBLE")
+            p.Saisir(f, "TxtModImp1", "b.tex")
+            p.Cliquer(f, "CmdVA0")
+            Assert.Contains(Admin_SyPret.LireChaine(101), p.Repondre("CmdOK"))
+        End Using
+        Assert.Equal("a.tex", Pilote.Valeur("select string_agg(fichier, ',') from modeles_imp where modele='ADM-DOUBLE'"))
     End Sub
 End Class
 

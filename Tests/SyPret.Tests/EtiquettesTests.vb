@@ -25,17 +25,45 @@ Public Class EtiquettesTests
         Return cupsd
     End Function
 
-    <Fact>
-    Public Sub J24_EtiquettesDUnMagasin_ListeApercusImpression()
+    ''' <summary>
+    ''' Le modèle ETQ-x (2 lignes de 2 étiquettes 80x40 mm sur A4 ; ligne 1 : identifiant, ligne 2 : barres
+    ''' de 15 mm, ligne 3 : désignation), le magasin x-MAG et 3 pièces x-P1 à son adresse A1 ; les codes-barres
+    ''' en service. Rend l'ancienne valeur de util_cb.
+    ''' </summary>
+    Private Shared Function Preparer(x As String) As Object
         Pilote.BaseNeuve()
         Dim utilCb = Pilote.Valeur("select util_cb from configuration")
         Pilote.Executer("update configuration set util_cb=1")
-        ' 2 lignes de 2 étiquettes 80x40 mm sur A4 ; ligne 1 : identifiant, ligne 2 : barres (15 mm), ligne 3 : désignation
-        Pilote.Executer("insert into mod_cb values('ETQ-J24',0,0,1,0,2,2,80,40,10,10,5,5,15,2,0,1,3,0,0,0,0,0)")
-        Pilote.Executer("insert into magasins values('J24-MAG',null,'Magasin J24')")
-        Pilote.Executer("insert into ad_stockage values('J24-MAG','A1','Etagère J24')")
-        Pilote.Executer("insert into pieces(id_piece,des_piece,qte_stock,unicite,defmag,defadr) values('J24-P1','Pièce J24',3,0,'J24-MAG','A1')")
-        Pilote.Executer("insert into stock values('J24-P1','J24-MAG','A1',3)")
+        Pilote.Executer("insert into mod_cb values(@p0,0,0,1,0,2,2,80,40,10,10,5,5,15,2,0,1,3,0,0,0,0,0)", "ETQ-" & x)
+        Pilote.Executer("insert into magasins values(@p0,null,'Magasin')", x & "-MAG")
+        Pilote.Executer("insert into ad_stockage values(@p0,'A1','Etagère')", x & "-MAG")
+        Pilote.Executer("insert into pieces(id_piece,des_piece,qte_stock,unicite,defmag,defadr) values(@p0,'Pièce',3,0,@p1,'A1')", x & "-P1", x & "-MAG")
+        Pilote.Executer("insert into stock values(@p0,@p1,'A1',3)", x & "-P1", x & "-MAG")
+        Return utilCb
+    End Function
+
+    ''' <summary>Remet util_cb et retire le modèle ETQ-x, que FrmCBarres proposerait sinon d'abord aux autres tests.</summary>
+    Private Shared Sub Remettre(utilCb As Object, x As String)
+        Pilote.Executer("update configuration set util_cb=@p0", utilCb)
+        Pilote.Executer("delete from mod_cb where id_modcb=@p0", "ETQ-" & x)
+    End Sub
+
+    ''' <summary>Ouvre les étiquettes du magasin x-MAG depuis la fenêtre des magasins, avec le modèle ETQ-x.</summary>
+    Private Shared Function Etiquettes(p As Pilote, f As Form, x As String) As SyPret.FrmCBarres
+        p.Cliquer(f, "CmdPiec1")
+        Dim m = p.Fenetre("FrmMagasins")
+        ChoisirNoeud(p, m, Pilote.Ctl(m, "TRVMagasins"), x & "-MAG")
+        p.Cliquer(m, "_TlbMagasins_Button9")
+        Dim e = DirectCast(p.Fenetre("FrmCBarres"), SyPret.FrmCBarres)
+        ' sans gestionnaire de fenêtres, Xvfb n'active aucune fenêtre : l'activation que ferait le clic de l'utilisateur
+        p.Sur(e, Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(e, {EventArgs.Empty}))
+        p.Sur(e, Sub() e.CboModeles.SelectedItem = "ETQ-" & x)
+        Return e
+    End Function
+
+    <Fact>
+    Public Sub J24_EtiquettesDUnMagasin_ListeApercusImpression()
+        Dim utilCb = Preparer("J24")
         Dim cupsd As Process = Nothing
         Dim controleur = SyPret.Imprimante.PrintController, imprimante = SyPret.Imprimante.PrinterSettings.PrinterName
         Dim apercu As New PreviewPrintController
@@ -49,14 +77,7 @@ Public Class EtiquettesTests
                              SyPret.Imprimante.PrinterSettings.PrinterName = "Etiquettes"
                              SyPret.Imprimante.PrintController = apercu
                          End Sub)
-                p.Cliquer(f, "CmdPiec1")
-                Dim m = p.Fenetre("FrmMagasins")
-                ChoisirNoeud(p, m, Pilote.Ctl(m, "TRVMagasins"), "J24-MAG")
-                p.Cliquer(m, "_TlbMagasins_Button9")
-                Dim e = DirectCast(p.Fenetre("FrmCBarres"), SyPret.FrmCBarres)
-                ' sans gestionnaire de fenêtres, Xvfb n'active aucune fenêtre : l'activation que ferait le clic de l'utilisateur
-                p.Sur(e, Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(e, {EventArgs.Empty}))
-                p.Sur(e, Sub() e.CboModeles.SelectedItem = "ETQ-J24")
+                Dim e = Etiquettes(p, f, "J24")
                 ' la liste : la pièce du magasin, autant d'étiquettes que sa quantité
                 Assert.True(p.Attendre(e, Function() e.C1FGPieces.Rows.Count = 2 AndAlso CStr(e.C1FGPieces(1, 0)) = "J24-P1" AndAlso CInt(e.C1FGPieces(1, 3)) = 3))
 
@@ -93,7 +114,31 @@ Public Class EtiquettesTests
             SyPret.Imprimante.PrinterSettings.PrinterName = imprimante
             Environment.SetEnvironmentVariable("CUPS_SERVER", Nothing)
             If cupsd IsNot Nothing Then cupsd.Kill() : cupsd.WaitForExit()
-            Pilote.Executer("update configuration set util_cb=@p0", utilCb)
+            Remettre(utilCb, "J24")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J24_CasesASauter_AuMoinsUneFeuille_Refuse()
+        Dim utilCb = Preparer("J24R")
+        Dim p As Pilote = Nothing
+        Try
+            Dim f = Pilote.SyPretConnecte(p)
+            Using p
+                Dim e = Etiquettes(p, f, "J24R")
+                Assert.True(p.Attendre(e, Function() e.C1FGPieces.Rows.Count = 2))
+                p.Cliquer(e, "_TlbPieces_Button3")
+                Dim q = p.Fenetre("FrmCBImprime")
+                ' le modèle a 4 cases par feuille : en sauter 4 est refusé, la fenêtre reste ouverte
+                p.Saisir(q, "TxtVNum", "4")
+                p.Cliquer(q, "CmdVA0")
+                Assert.Contains(SyPret.LireChaine(26), p.Repondre())
+                Assert.True(p.Lire(q, Function() q.Visible))
+                p.Cliquer(q, "CmdVA1")
+                Assert.True(p.Fermee("FrmCBImprime"))
+            End Using
+        Finally
+            Remettre(utilCb, "J24R")
         End Try
     End Sub
 End Class
