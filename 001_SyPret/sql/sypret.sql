@@ -272,7 +272,7 @@ CREATE TABLE public.pieces (
     reserv31 numeric,
     reserv32 varchar
 );
-CREATE TABLE public.necessite (id_piece varchar, id_habilitation varchar);
+CREATE TABLE public.necessite (id_habilitation varchar, id_piece varchar);
 CREATE TABLE public.catalogues (
     id_tiers varchar, id_piece varchar, prix_cat numeric, v_remise numeric, devise varchar,
     delai numeric, ref_tiers varchar, id_unite varchar, vconv_u numeric, v_tva numeric,
