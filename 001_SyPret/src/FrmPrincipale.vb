@@ -307,7 +307,7 @@ Friend Class FrmPrincipale
                     If Mid(DroitsTLBEnvi, 1, 1) = "0" Then CmdEnvi0.Enabled = False Else CmdEnvi0.Enabled = True
                     If Mid(DroitsTLBEnvi, 2, 1) = "0" Then CmdEnvi1.Enabled = False Else CmdEnvi1.Enabled = True
                     If Mid(DroitsTLBEnvi, 3, 1) = "0" Then CmdEnvi2.Enabled = False Else CmdEnvi2.Enabled = True
-                    If Mid(DroitsTLBEnvi, 4, 1) = "0" Then CmdEnvi3.Enabled = False : TestCoherence() Else CmdEnvi3.Enabled = True
+                    If Mid(DroitsTLBEnvi, 4, 1) = "0" Then CmdEnvi3.Enabled = False Else CmdEnvi3.Enabled = True : TestCoherence()
                 End If
 
                 Obj_Res_SYP.InitBouton(CmdPiec1, 32, 82, 82)
