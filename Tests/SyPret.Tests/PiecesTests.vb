@@ -87,9 +87,9 @@ Public Class PiecesTests
     <Fact>
     Public Sub J3_IncoherenceStockNumerosDeSerie_CorrigeeDansFrmPieces()
         Magasin("P03M", "A1")
-        Pilote.Executer("insert into pieces (id_piece,des_piece,qte_stock,qt_dispo,unicite,defmag,defadr,prix,coutpret) values('P03C','Pièce J3',2,2,1,'P03M','A1',0,0)")
-        Pilote.Executer("insert into stock values('P03C','P03M','A1',2)")
-        Pilote.Executer("insert into uniques (id_piece,num_serie,id_mag,id_adr,etatutil,etat_u,verifactive,enlocation) values('P03C','P03-SN1','P03M','A1',1,0,0,0)")
+        ' P03C : 2 en stock pour un seul numéro de série ; P03D est cohérente.
+        PieceEnStock("P03C", "P03M", "A1", 2, "P03-SN1")
+        PieceEnStock("P03D", "P03M", "A1", 1, "P03-SN9")
         Dim p As Pilote = Nothing
         Dim f = Pilote.SyPretConnecte(p)
         Using p
@@ -99,12 +99,17 @@ Public Class PiecesTests
             p.Cliquer(f, "CmdCoherence")
             Dim fp = p.Fenetre("FrmPieces")
             Dim liste As Object = Pilote.Ctl(fp, "C1FGPieces1")
+            Assert.Equal(-1, p.Lire(fp, Function() CInt(liste.FindRow("P03D", 1, 0, False, True, False))))
             ClicLigne(p, fp, "C1FGPieces1", "P03C")
             Assert.True(p.Attendre(fp, Function() Pilote.Ctl(fp, "TxtPieces0").Text = "P03C"))
             ' Le numéro de série manquant est saisi par scan dans la gestion des unités.
             Onglet(p, fp, "TabCPieces", 2)
             p.Cliquer(fp, "TlbFct0_Button1")
             Dim gu = p.Fenetre("FrmGestionUniques")
+            ' Tant qu'il manque un numéro de série, la fenêtre refuse de se fermer.
+            p.Cliquer(gu, "_TlbPieces_Button3")
+            Assert.Equal(SyPret.LireChaine(611), p.Repondre())
+            Assert.True(p.Lire(gu, Function() gu.Visible))
             p.Cliquer(gu, "_TlbPieces_Button2")
             Dim sc = p.Fenetre("FrmCreaNSparScan")
             Scanner(p, sc, "TxtPU0", "P03-SN2")
@@ -117,6 +122,29 @@ Public Class PiecesTests
             p.Cliquer(fp, "_TlbPieces_Button17")
             Assert.True(p.Fermee("FrmPieces"))
             Assert.True(p.Attendre(f, Function() f.Enabled))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J14_CodeBarresEnDouble_Refuse_EtSuppressionNonConfirmee()
+        Pilote.BaseNeuve()
+        Pilote.Executer("insert into pieces (id_piece,des_piece,cbarres,qte_stock,qt_dispo,unicite) values('P14X','Pièce J14 X','P14DUP',0,0,0)")
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.SyPretConnecte(p)
+        Using p
+            Dim fp = OuvrirPiece(p, f, "P14X")
+            ' Sans gestion des codes-barres, le code d'une nouvelle pièce est sa référence.
+            p.Cliquer(fp, "_TlbPieces_Button1")
+            p.Saisir(fp, "TxtPieces0", "P14DUP")
+            p.Cliquer(fp, "CmdVA0")
+            Assert.Equal(SyPret.LireChaine(851), p.Repondre())
+            p.Cliquer(fp, "CmdVA1")
+            Assert.Equal(0L, Pilote.Valeur("select count(*) from pieces where id_piece='P14DUP'"))
+            ' La suppression demande confirmation : Non garde la pièce.
+            ClicLigne(p, fp, "C1FGPieces1", "P14X")
+            p.Cliquer(fp, "_TlbPieces_Button9")
+            p.Repondre("BtnNon")
+            Assert.Equal(1L, Pilote.Valeur("select count(*) from pieces where id_piece='P14X'"))
         End Using
     End Sub
 
@@ -186,6 +214,44 @@ Public Class PiecesTests
             Assert.Equal("A1:2,A2:1", Pilote.Valeur("select string_agg(id_adr||':'||qte_stockee, ',' order by id_adr) from stock where id_piece='P15A'"))
             Assert.Equal("A2|3", Pilote.Valeur("select defadr||'|'||qte_stock from pieces where id_piece='P15A'"))
             Assert.Equal("1|A2", Pilote.Valeur("select qte||'|'||idadr from mvts_pieces where id_piece='P15A' and type_mvt=-1 and objet like '%rangement'"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J15_QuantitesRefusees_NegativeTropGrandeOuMemeAdresse()
+        Magasin("P15Q", "A1")
+        PieceEnStock("P15R", "P15Q", "A1", 4)
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.SyPretConnecte(p)
+        Using p
+            Dim fp = OuvrirPiece(p, f, "P15R")
+            Onglet(p, fp, "TabCPieces", 4)
+            ClicLigne(p, fp, "C1FGStocks", "4")
+            ' Une quantité négative est refusée et la saisie reste ouverte.
+            p.Cliquer(fp, "_TlbStocks_Button1")
+            Dim q = p.Fenetre("FrmLectNumExplic")
+            p.Saisir(q, "TxtVNum", "-1")
+            p.Cliquer(q, "CmdVA0")
+            Assert.Equal(SyPret.LireChaine(26), p.Repondre())
+            Assert.True(p.Lire(q, Function() q.Visible))
+            p.Cliquer(q, "CmdVA1")
+            Assert.True(p.Fermee("FrmLectNumExplic"))
+            ' Déplacer plus que le stock de l'adresse : rien ne se passe.
+            p.Cliquer(fp, "_TlbStocks_Button3")
+            q = p.Fenetre("FrmLectNumExplic")
+            p.Saisir(q, "TxtVNum", "5")
+            p.Cliquer(q, "CmdVA0")
+            Assert.True(p.Fermee("FrmLectNumExplic"))
+            Assert.Throws(Of TimeoutException)(Function() p.Fenetre("FrmChoixAdrMag", 2))
+            ' Déplacer vers la même adresse : refusé.
+            p.Cliquer(fp, "_TlbStocks_Button3")
+            q = p.Fenetre("FrmLectNumExplic")
+            p.Saisir(q, "TxtVNum", "1")
+            p.Cliquer(q, "CmdVA0")
+            ChoisirNoeud(p, p.Fenetre("FrmChoixAdrMag"), "TRVMag", "P15QA1")
+            Assert.Equal(SyPret.LireChaine(289), p.Repondre())
+            Assert.Equal("4|4", Pilote.Valeur("select qte_stock||'|'||(select string_agg(qte_stockee::text, ',') from stock where id_piece='P15R') from pieces where id_piece='P15R'"))
+            Assert.Equal(0L, Pilote.Valeur("select count(*) from mvts_pieces where id_piece='P15R'"))
         End Using
     End Sub
 
