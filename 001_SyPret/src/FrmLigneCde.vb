@@ -361,7 +361,7 @@ Friend Class FrmLigneCde
             End Try
         End If
 
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 
@@ -378,6 +378,6 @@ Friend Class FrmLigneCde
     End Sub
     Private Sub CmdVA1_Click(sender As Object, e As EventArgs) Handles CmdVA1.Click
         RetourValide = False
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class
