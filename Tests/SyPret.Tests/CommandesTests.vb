@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports C1.Win.C1FlexGrid
 
 ''' <summary>J25 à J28 : commandes fournisseurs (FrmCommandes et ses fenêtres).</summary>
@@ -32,10 +33,13 @@ Public Class CommandesTests
 
     ''' <summary>Ouvre FrmCommandes depuis FrmPrincipale.</summary>
     Private Shared Function Commandes(p As Pilote, f As Form) As Form
-        ' Une fenêtre des commandes laissée cachée par un test précédent serait seulement ramenée
-        ' devant : elle est fermée d'abord, comme l'aurait fait l'utilisateur.
+        ' Une fenêtre des commandes laissée cachée (et peut-être désactivée par une fenêtre modale
+        ' cachée) par un test précédent serait seulement ramenée devant : elle est fermée d'abord.
         For Each w In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Name = "FrmCommandes").ToList()
-            w.Invoke(New Action(AddressOf w.Close))
+            w.Invoke(New Action(Sub()
+                                    w.Enabled = True
+                                    w.Close()
+                                End Sub))
         Next
         p.Cliquer(f, "CmdPiec2")
         Return p.Fenetre("FrmCommandes")
@@ -61,6 +65,16 @@ Public Class CommandesTests
         Next
         Throw New Exception(nom & " reste ouverte ; " & String.Join(" ; ", l))
     End Sub
+
+    ''' <summary>Clique une case à cocher comme l'utilisateur : elle change d'état et lève Click.</summary>
+    Private Shared Sub Cocher(p As Pilote, f As Form, nom As String)
+        p.Sur(f, Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Pilote.Ctl(f, nom), {EventArgs.Empty}))
+    End Sub
+
+    ''' <summary>Un montant tel que le programme l'affiche (deux décimales).</summary>
+    Private Shared Function N2(v As Double) As String
+        Return v.ToString("N2")
+    End Function
 
     Private Shared Function Nombre(sql As String, ParamArray valeurs() As Object) As Double
         Return CDbl(Pilote.Valeur(sql, valeurs))
@@ -239,6 +253,118 @@ Public Class CommandesTests
             Assert.Equal(-3.0, Nombre("select qte from mvts_pieces where numcde='CDE26B' and type_mvt=4 and prix=10"))
             Assert.Equal(2.0, Nombre("select count(*) from mvts_pieces where numcde='CDE26B' and type_mvt=1"))
             Assert.Equal(3.0, Nombre("select etat_cde from commandes where n_cde='CDE26B' and mt_cde=96"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J27_CloturerReactiverEtImprimer()
+        Preparer("C27")
+        Pilote.Executer("insert into contacts(id_tiers, nom_ct, email) values('FC27', 'DUPONT', 'dupont27@localhost')")
+        Commande("CDE27A", "C27", 3)
+        Ligne("CDE27A", 1, "PC27", 10, 10)
+        Pilote.Executer("update lignes set qt_livr=4, qt_alivrer=6 where n_cde='CDE27A'")
+        Pilote.Executer("update pieces set qt_cde=6 where id_piece='PC27'")
+        Pilote.Executer("update commandes set nomdestitiers='DUPONT' where n_cde='CDE27A'")
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.SyPretConnecte(p)
+        Using p
+            Dim m = Commandes(p, f)
+            Choisir(p, m, "C1FGCdes", 1, "CDE27A")
+            p.Cliquer(m, "_TlbCdes_Button11")
+            p.Repondre("BtnOui")
+            Assert.True(p.Attendre(m, Function() CInt(Pilote.Valeur("select etat_cde from commandes where n_cde='CDE27A'")) = 5))
+            Assert.Equal(0.0, Nombre("select qt_cde from pieces where id_piece='PC27'"))
+            Assert.Equal(0.0, Nombre("select qt_alivrer from lignes where n_cde='CDE27A'"))
+
+            ' Les commandes clôturées affichées, la réactiver : le reste à livrer revient.
+            Cocher(p, m, "ChkEtat5")
+            Choisir(p, m, "C1FGCdes", 1, "CDE27A")
+            p.Cliquer(m, "_TlbCdes_Button11")
+            p.Repondre("BtnOui")
+            Assert.True(p.Attendre(m, Function() CInt(Pilote.Valeur("select etat_cde from commandes where n_cde='CDE27A'")) = 1))
+            Assert.Equal(6.0, Nombre("select qt_cde from pieces where id_piece='PC27'"))
+            Assert.Equal(6.0, Nombre("select qt_alivrer from lignes where n_cde='CDE27A'"))
+
+            p.Cliquer(m, "_TlbCdes_Button17")
+            Assert.True(p.Attendre(m, Function() p.DerniereImpression() IsNot Nothing))
+            Dim i = p.DerniereImpression()
+            Assert.Equal({"11", SyPret.LireChaine(464), "({commandes.n_cde}=""CDE27A"")"}, i.Take(3))
+            Assert.StartsWith("({commandes.dcde} in date (", i(3))
+            Assert.Equal("CDE27A", SyPret.ObjImpression.StructMessagerie.SujetMessage)
+            Assert.Equal("dupont27@localhost", SyPret.ObjImpression.StructMessagerie.EnvoiaMessage)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J27_EtiquettesDeLaCommande()
+        Preparer("E27")
+        Commande("CDE27B", "E27", 1)
+        Ligne("CDE27B", 1, "PE27", 3, 10)
+        Pilote.Executer("insert into mod_cb(id_modcb, rg_mod, codif, t_pap, o_pap, nblignes, nbcol, larg_etiq, ht_etiq, marge_sup, marge_gau, esp_hz, esp_vert, ht_barres, v_barres, v_cbarres, v_id, v_des, v_reffab, v_adr, v_chpl, v_ns, v_config) values('CMD27', 0, 0, 0, 0, 1, 1, 50, 20, 0, 0, 0, 0, 10, 1, 1, 1, 1, 0, 0, 0, 0, 0)")
+        ' Les codes-barres en usage, lus à la connexion.
+        Pilote.Executer("update configuration set util_cb=1")
+        Dim p As Pilote = Nothing
+        Dim f As Form
+        Try
+            f = Pilote.SyPretConnecte(p)
+        Finally
+            Pilote.Executer("update configuration set util_cb=0")
+        End Try
+        Using p
+            Dim m = Commandes(p, f)
+            Choisir(p, m, "C1FGCdes", 1, "CDE27B")
+            p.Cliquer(m, "_TlbCdes_Button15")
+            Dim c = p.Fenetre("FrmCBarres")
+            Dim g = Grille(c, "C1FGPieces")
+            ' Xvfb n'a pas de gestionnaire de fenêtres : l'activation qu'il ferait est levée ici.
+            p.Sur(c, Sub() GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty}))
+            Assert.True(p.Attendre(c, Function() g.Rows.Count = 2))
+            Assert.Equal("PE27 " & N2(3), p.Lire(c, Function() g(1, 0) & " " & g.GetDataDisplay(1, 3)))
+            p.Cliquer(c, "_TlbPieces_Button5")
+            Fermee(p, "FrmCBarres")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J28_AnalyseParFournisseurEtParMois_EtSonGraphique()
+        Preparer("C28")
+        Preparer("D28")
+        For Each c In {"CDE28A|C28|1996-03-05|2|100|10|5", "CDE28B|C28|1996-04-10|5|50|0|0", "CDE28C|D28|1996-04-20|1|200|0|0", "CDE28D|D28|1996-04-21|0|999|0|0", "CDE28E|D28|1996-06-02|1|70|0|0"}
+            Dim v = c.Split("|"c)
+            Commande(v(0), v(1), CInt(v(3)))
+            Pilote.Executer("update commandes set dcde=@p1::timestamp, mt_cde=@p2, frais_cde=@p3, mtav_ded=@p4 where n_cde=@p0", v(0), v(2), CDec(v(4)), CDec(v(5)), CDec(v(6)))
+        Next
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.SyPretConnecte(p)
+        Using p
+            Dim m = Commandes(p, f)
+            p.Cliquer(m, "_TlbCdes_Button13")
+            Dim a = p.Fenetre("FrmAnalysesCdes")
+            Dim g = Grille(a, "C1FGBilans")
+            ' Du 1er mars au 31 mai 1996 ; chaque date est prise en quittant son champ.
+            p.Saisir(a, "TxtDate0", New Date(1996, 3, 1).ToShortDateString())
+            p.Saisir(a, "TxtDate1", New Date(1996, 5, 31).ToShortDateString())
+            p.Sur(a, Sub() g.Focus())
+            Dim Lignes = Function() p.Lire(a, Function() String.Join(";", Enumerable.Range(1, g.Rows.Count - 1).Select(Function(r) g(r, 0) & "=" & g.GetDataDisplay(r, 1) & "/" & g.GetDataDisplay(r, 2)).OrderBy(Function(x) x)))
+            Assert.True(p.Attendre(a, Function() Lignes() = $"FC28={N2(150)}/{N2(155)};FD28={N2(200)}/{N2(200)}"), Lignes())
+            Assert.Equal(N2(350) & " " & N2(355), p.Lire(a, Function() Pilote.Ctl(a, "TxtTotaux0").Text & " " & Pilote.Ctl(a, "TxtTotaux1").Text))
+
+            p.Cliquer(a, "RdbFiltre1")
+            Assert.True(p.Attendre(a, Function() Lignes() = $"03/1996={N2(100)}/{N2(105)};04/1996={N2(250)}/{N2(250)}"), Lignes())
+
+            ' Le graphique des deux colonnes de montants choisies.
+            p.Sur(a, Sub()
+                         g.Col = 1
+                         g.ColSel = 2
+                     End Sub)
+            p.Cliquer(a, "_TlbPannes_Button1")
+            Dim w = p.Fenetre("FenetreGraphique")
+            Dim graphe = w.GetType().GetField("G", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(w)
+            Dim valeurs = DirectCast(graphe.GetType().GetField("Valeurs", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(graphe), Single(,))
+            Dim titres = DirectCast(graphe.GetType().GetField("Titres", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(graphe), String(,))
+            Assert.Equal("2 2", graphe.NbCol & " " & graphe.NbRow)
+            Assert.Equal({"03/1996", "04/1996"}, {titres(0, 1), titres(0, 2)})
+            Assert.Equal({100.0F, 250.0F, 105.0F, 250.0F}, {valeurs(1, 1), valeurs(1, 2), valeurs(2, 1), valeurs(2, 2)})
         End Using
     End Sub
 End Class
