@@ -209,14 +209,14 @@ Public Class CommandesTests
 
     <Fact>
     Public Sub J26_UneLigneVersUnEmplacementChoisi_PuisModifieeEnCoursDeLivraison()
-        Preparer("D26")
-        Commande("CDE26B", "D26", 1)
-        Ligne("CDE26B", 1, "PD26", 10, 10)
+        Preparer("A26")
+        Commande("CDE26V", "A26", 1)
+        Ligne("CDE26V", 1, "PA26", 10, 10)
         Dim p As Pilote = Nothing
         Dim f = Pilote.SyPretConnecte(p)
         Using p
-            Dim l = Livraisons(p, Commandes(p, f), "CDE26B")
-            ' Recevoir 3 en MD26/A2, choisi dans l'arbre des magasins.
+            Dim l = Livraisons(p, Commandes(p, f), "CDE26V")
+            ' Recevoir 3 en MA26/A2, choisi dans l'arbre des magasins.
             p.Sur(l, Sub() Grille(l, "C1FGLignes").Row = 1)
             p.Cliquer(l, "_TlbFonctions_Button3")
             Dim r = p.Fenetre("FrmLigneLivr")
@@ -224,15 +224,21 @@ Public Class CommandesTests
             p.Cliquer(r, "CmdMag")
             Dim a = p.Fenetre("FrmDArboElem")
             Dim arbre = DirectCast(Pilote.Ctl(a, "TRVDArbo"), TreeView)
-            p.Sur(a, Sub() arbre.SelectedNode = arbre.Nodes.Find("K1MD26A2", True)(0))
+            ' Sous BeginUpdate, Mono ouvre le magasin sans défilement X11 (qu'un autre fil d'interface
+            ' du même processus de test peut bloquer).
+            p.Sur(a, Sub()
+                         arbre.BeginUpdate()
+                         arbre.SelectedNode = arbre.Nodes.Find("K1MA26A2", True)(0)
+                         arbre.EndUpdate()
+                     End Sub)
             p.Cliquer(a, "CmdVA0")
             Fermee(p, "FrmDArboElem")
             p.Saisir(r, "TxtPieces6", "3")
             p.Cliquer(r, "CmdVA0")
             Fermee(p, "FrmLigneLivr")
-            Assert.Equal(3.0, Nombre("select qte_stockee from stock where id_piece='PD26' and id_mag='MD26' and id_adr='A2'"))
-            Assert.Equal(0L, Pilote.Valeur("select count(*) from stock where id_piece='PD26' and id_adr='A1'"))
-            Assert.Equal("A2", Pilote.Valeur("select idadr from mvts_pieces where numcde='CDE26B' and type_mvt=1"))
+            Assert.Equal(3.0, Nombre("select qte_stockee from stock where id_piece='PA26' and id_mag='MA26' and id_adr='A2'"))
+            Assert.Equal(0L, Pilote.Valeur("select count(*) from stock where id_piece='PA26' and id_adr='A1'"))
+            Assert.Equal("A2", Pilote.Valeur("select idadr from mvts_pieces where numcde='CDE26V' and type_mvt=1"))
 
             ' Changer la ligne : 8 à 12 au lieu de 10 à 10 ; les 3 reçues sont repassées au nouveau prix.
             p.Sur(l, Sub() Grille(l, "C1FGLignes").Row = 1)
@@ -248,11 +254,11 @@ Public Class CommandesTests
             Fermee(p, "FrmLigneLivr")
             p.Cliquer(l, "_TlbLignes_Button3")
             Fermee(p, "FrmLivraisons")
-            Assert.Equal(5.0, Nombre("select qt_alivrer from lignes where n_cde='CDE26B' and vol_cde=8 and prix=12 and qt_livr=3"))
-            Assert.Equal(5.0, Nombre("select qt_cde from pieces where id_piece='PD26' and qte_stock=3 and prix=12"))
-            Assert.Equal(-3.0, Nombre("select qte from mvts_pieces where numcde='CDE26B' and type_mvt=4 and prix=10"))
-            Assert.Equal(2.0, Nombre("select count(*) from mvts_pieces where numcde='CDE26B' and type_mvt=1"))
-            Assert.Equal(3.0, Nombre("select etat_cde from commandes where n_cde='CDE26B' and mt_cde=96"))
+            Assert.Equal(5.0, Nombre("select qt_alivrer from lignes where n_cde='CDE26V' and vol_cde=8 and prix=12 and qt_livr=3"))
+            Assert.Equal(5.0, Nombre("select qt_cde from pieces where id_piece='PA26' and qte_stock=3 and prix=12"))
+            Assert.Equal(-3.0, Nombre("select qte from mvts_pieces where numcde='CDE26V' and type_mvt=4 and prix=10"))
+            Assert.Equal(2.0, Nombre("select count(*) from mvts_pieces where numcde='CDE26V' and type_mvt=1"))
+            Assert.Equal(3.0, Nombre("select etat_cde from commandes where n_cde='CDE26V' and mt_cde=96"))
         End Using
     End Sub
 
@@ -365,6 +371,125 @@ Public Class CommandesTests
             Assert.Equal("2 2", graphe.NbCol & " " & graphe.NbRow)
             Assert.Equal({"03/1996", "04/1996"}, {titres(0, 1), titres(0, 2)})
             Assert.Equal({100.0F, 250.0F, 105.0F, 250.0F}, {valeurs(1, 1), valeurs(1, 2), valeurs(2, 1), valeurs(2, 2)})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J25_Refus_SansFournisseur_EnSaisie_DejaLivree()
+        Preparer("R25")
+        Commande("CDE25S", "R25", 0)
+        Commande("CDE25L", "R25", 3)
+        Ligne("CDE25L", 1, "PR25", 5, 10)
+        Pilote.Executer("update lignes set qt_livr=2, qt_alivrer=3 where n_cde='CDE25L'")
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.SyPretConnecte(p)
+        Using p
+            Dim m = Commandes(p, f)
+            ' Un en-tête sans fournisseur est refusé et reste ouvert.
+            p.Cliquer(m, "_TlbCdes_Button1")
+            Dim e = p.Fenetre("FrmEnteteCde")
+            p.Cliquer(e, "CmdVA0")
+            Assert.Contains(SyPret.LireChaine(26), p.Repondre())
+            Assert.True(p.Lire(e, Function() e.Visible))
+            p.Cliquer(e, "CmdVA1")
+            Fermee(p, "FrmEnteteCde")
+            ' Une demande en saisie ne se livre ni ne se clôture.
+            Choisir(p, m, "C1FGCdes", 1, "CDE25S")
+            p.Cliquer(m, "_TlbCdes_Button9")
+            Assert.Contains(SyPret.LireChaine(508), p.Repondre())
+            p.Cliquer(m, "_TlbCdes_Button11")
+            Assert.Contains(SyPret.LireChaine(493), p.Repondre())
+            ' Une commande déjà livrée ne se supprime pas.
+            Choisir(p, m, "C1FGCdes", 1, "CDE25L")
+            p.Cliquer(m, "_TlbCdes_Button7")
+            Assert.Contains(SyPret.LireChaine(460), p.Repondre())
+            Assert.Equal(1L, Pilote.Valeur("select count(*) from lignes where n_cde='CDE25L'"))
+            Assert.Equal(0.0, Nombre("select etat_cde from commandes where n_cde='CDE25S'"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J25_Lignes_LivreeNonSupprimable_PieceDejaEnCommandeDemandee()
+        Preparer("L25")
+        Commande("CDE25M", "L25", 1)
+        Ligne("CDE25M", 1, "PL25", 5, 10)
+        Ligne("CDE25M", 2, "UL25", 3, 10)
+        Pilote.Executer("update lignes set qt_livr=2, qt_alivrer=3 where n_cde='CDE25M' and id_ligne=1")
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.SyPretConnecte(p)
+        Using p
+            Dim m = Commandes(p, f)
+            Choisir(p, m, "C1FGCdes", 1, "CDE25M")
+            p.Cliquer(m, "_TlbCdes_Button3")
+            p.Cliquer(p.Fenetre("FrmEnteteCde"), "CmdVA0")
+            Dim c = p.Fenetre("FrmContenuCde")
+            Choisir(p, c, "C1FGCde", 3, "PL25")
+            p.Cliquer(c, "__TlbFonctions_0_Button5")
+            Assert.Contains(SyPret.LireChaine(482), p.Repondre())
+            ' La ligne non livrée se supprime après confirmation et rend sa quantité en commande.
+            Choisir(p, c, "C1FGCde", 3, "UL25")
+            p.Cliquer(c, "__TlbFonctions_0_Button5")
+            p.Repondre("BtnOui")
+            Assert.True(p.Attendre(c, Function() Grille(c, "C1FGCde").Rows.Count = 2))
+            Assert.Equal(0.0, Nombre("select qt_cde from pieces where id_piece='UL25'"))
+            ' Une pièce déjà en commande n'est ajoutée qu'après confirmation : refusée ici.
+            p.Cliquer(c, "RdbFiltre0")
+            Choisir(p, c, "C1FGPGene", 0, "PL25")
+            p.Cliquer(c, "__TlbFonctions_1_Button1")
+            Assert.Contains(SyPret.LireChaine(476), p.Repondre("BtnNon"))
+            p.Cliquer(c, "_TlbLignes_Button3")
+            p.Repondre("BtnNon")
+            Fermee(p, "FrmContenuCde")
+            Assert.Equal("1", String.Join(",", Pilote.Valeur("select string_agg(id_ligne::text, ',') from lignes where n_cde='CDE25M'")))
+            Assert.Equal(50.0, Nombre("select mt_cde from commandes where n_cde='CDE25M'"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J26_ReceptionDeTout_SansEmplacementParDefautLaLigneResteDue()
+        Preparer("S26")
+        Pilote.Executer("update pieces set defmag=null, defadr=null where id_piece='US26'")
+        Commande("CDE26S", "S26", 1)
+        Ligne("CDE26S", 1, "PS26", 5, 10)
+        Ligne("CDE26S", 2, "US26", 2, 10)
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.SyPretConnecte(p)
+        Using p
+            Dim l = Livraisons(p, Commandes(p, f), "CDE26S")
+            p.Cliquer(l, "_TlbFonctions_Button1")
+            p.Repondre("BtnOui")
+            Assert.Contains(SyPret.LireChaine(638), p.Repondre())
+            Assert.False(p.Lire(l, Function() DirectCast(Pilote.Ctl(l, "ChkLivr"), CheckBox).Checked))
+            p.Cliquer(l, "_TlbLignes_Button3")
+            Fermee(p, "FrmLivraisons")
+            Assert.Equal(3.0, Nombre("select etat_cde from commandes where n_cde='CDE26S'"))
+            Assert.Equal("5 0", Pilote.Valeur("select string_agg(qt_livr::text, ' ' order by id_ligne) from lignes where n_cde='CDE26S'"))
+            Assert.Equal(2.0, Nombre("select qt_cde from pieces where id_piece='US26' and qte_stock=0"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J26_QuantiteNegative_AnnuleUnePartieDeLaReception()
+        Preparer("N26")
+        Commande("CDE26N", "N26", 3)
+        Ligne("CDE26N", 1, "PN26", 10, 10)
+        Pilote.Executer("update lignes set qt_livr=4, qt_alivrer=6 where n_cde='CDE26N'")
+        Pilote.Executer("update pieces set qt_cde=6, qte_stock=4, qt_dispo=4 where id_piece='PN26'")
+        Pilote.Executer("insert into stock values('PN26', 'MN26', 'A1', 4)")
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.SyPretConnecte(p)
+        Using p
+            Dim l = Livraisons(p, Commandes(p, f), "CDE26N")
+            p.Sur(l, Sub() Grille(l, "C1FGLignes").Row = 1)
+            p.Cliquer(l, "_TlbFonctions_Button3")
+            Dim r = p.Fenetre("FrmLigneLivr")
+            p.Saisir(r, "TxtPieces6", "-1")
+            p.Cliquer(r, "CmdVA0")
+            Fermee(p, "FrmLigneLivr")
+            Assert.Equal(3.0, Nombre("select qte_stockee from stock where id_piece='PN26' and id_mag='MN26' and id_adr='A1'"))
+            Assert.Equal(7.0, Nombre("select qt_cde from pieces where id_piece='PN26' and qte_stock=3 and qt_dispo=3"))
+            Assert.Equal(7.0, Nombre("select qt_alivrer from lignes where n_cde='CDE26N' and qt_livr=3"))
+            Assert.Equal(-1.0, Nombre("select qte from mvts_pieces where numcde='CDE26N' and type_mvt=4"))
         End Using
     End Sub
 End Class
