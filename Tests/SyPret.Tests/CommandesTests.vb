@@ -110,6 +110,7 @@ Public Class CommandesTests
             p.Cliquer(m, "_TlbCdes_Button1")
             Dim e = p.Fenetre("FrmEnteteCde")
             Assert.Equal("C25-0100", p.Lire(e, Function() Pilote.Ctl(e, "TxtCde0").Text))
+            ' Quitter le fournisseur choisi charge sa devise (DC25, taux 2).
             p.Saisir(e, "C1Cbo_Tiers", "FC25")
             p.Saisir(e, "TxtCde8", "J25")
             p.Cliquer(e, "CmdVA0")
@@ -132,7 +133,7 @@ Public Class CommandesTests
             Choisir(p, m, "C1FGCdes", 1, "C25-0100")
             p.Cliquer(m, "_TlbCdes_Button3")
             e = p.Fenetre("FrmEnteteCde")
-            p.Sur(e, Sub() DirectCast(Pilote.Ctl(e, "RdbEtat0"), RadioButton).Checked = True)
+            p.Cliquer(e, "RdbEtat0")
             p.Cliquer(e, "CmdVA0")
             c = p.Fenetre("FrmContenuCde")
             Choisir(p, c, "C1FGCde", 3, "PC25")
@@ -147,11 +148,12 @@ Public Class CommandesTests
             Assert.Equal(6.0, Nombre("select qt_pcde from pieces where id_piece='PC25'"))
 
             ' Dupliquer en commande : nouveau numéro, mêmes lignes.
+            Choisir(p, m, "C1FGCdes", 1, "C25-0100")
             p.Cliquer(m, "_TlbCdes_Button5")
             e = p.Fenetre("FrmEnteteCde")
             Dim copie = p.Lire(e, Function() Pilote.Ctl(e, "TxtCde0").Text)
             Assert.NotEqual("C25-0100", copie)
-            p.Sur(e, Sub() DirectCast(Pilote.Ctl(e, "RdbEtat1"), RadioButton).Checked = True)
+            p.Cliquer(e, "RdbEtat1")
             p.Cliquer(e, "CmdVA0")
             c = p.Fenetre("FrmContenuCde")
             p.Cliquer(c, "_TlbLignes_Button3")
