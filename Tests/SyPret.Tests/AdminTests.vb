@@ -67,7 +67,7 @@ Public Class AdminTests
         Pilote.BaseNeuve()
         Dim vieux = New Date(2000, 6, 1), recent = New Date(2001, 6, 1)
         Pilote.Executer("insert into mvts_pieces(id_piece,date_ev) values('ADM-PURGE1',@p0),('ADM-PURGE2',@p1)", vieux, recent)
-        Pilote.Executer("insert into commandes(n_cde,etat_cde,dcde) values('ADM-C1',5,@p0),('ADM-C2',1,@p0)", vieux)
+        Pilote.Executer("insert into commandes(n_cde,etat_cde,dcde,mt_cde) values('ADM-C1',5,@p0,0),('ADM-C2',1,@p0,0)", vieux)
         Pilote.Executer("insert into reparations(id_repa,etat,dc_repa) values('ADM-R1',3,@p0)", vieux)
         Pilote.Executer("insert into prets(id_elem,num_pr,etat,dcrea_bs) values('ADM-E','ADM-B1',3,@p0)", vieux)
         Pilote.Executer("insert into lignes_prets(id_elem,num_pr,nl_pr,etat) values('ADM-E','ADM-B1',1,3)")

@@ -11,7 +11,7 @@ Public Class CommandesTests
     Private Shared Sub Preparer(id As String)
         Pilote.BaseNeuve()
         Pilote.Executer("insert into devises values(@p0, 2)", "D" & id)
-        Pilote.Executer("insert into tiers(id_tiers, id_devise, nom_tiers, email, delai, fourni) values(@p0, @p1, @p2, @p3, 0, 1)", "F" & id, "D" & id, "Fournisseur " & id, "f" & id.ToLower() & "@localhost")
+        Pilote.Executer("insert into tiers(id_tiers, id_devise, nom_tiers, email, delai, fourni, presta, transport) values(@p0, @p1, @p2, @p3, 0, 1, 0, 0)", "F" & id, "D" & id, "Fournisseur " & id, "f" & id.ToLower() & "@localhost")
         Pilote.Executer("insert into magasins values(@p0, null, @p0)", "M" & id)
         Pilote.Executer("insert into ad_stockage values(@p0, 'A1', 'A1'), (@p0, 'A2', 'A2')", "M" & id)
         For Each u In {0, 1}
@@ -102,7 +102,7 @@ Public Class CommandesTests
     Public Sub J25_Commande_CreerModifierDupliquerSupprimer()
         Preparer("C25")
         ' Dernier numéro en usage : le numéro proposé le suit.
-        Pilote.Executer("insert into commandes(n_cde, id_tiers, dcde, etat_cde) values('C25-0099', 'FC25', '2099-12-31', 5)")
+        Pilote.Executer("insert into commandes(n_cde, id_tiers, dcde, etat_cde, mt_cde) values('C25-0099', 'FC25', '2099-12-31', 5, 0)")
         Dim p As Pilote = Nothing
         Dim f = Pilote.SyPretConnecte(p)
         Using p
