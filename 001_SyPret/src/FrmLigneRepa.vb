@@ -112,10 +112,11 @@ Friend Class FrmLigneRepa
             ExecuteSQL("insert into catalogues values(" & FcStr(vgIdTiers) & "," & FcStr(vgIdPiece) & "," & FcNum(Me.TxtPieces8.Text) & ",0," & FcStr(vgDevise) & ",0,null,1,1,0,'',0)")
         End If
 
-        ' Hide rather than Close, so the caller can still read the fields and RetourValide after
-        ' ShowDialog.
+        ' Ended by DialogResult, not disposed, so the caller can still read the fields and
+        ' RetourValide after ShowDialog (a modal window only hidden leaves the others disabled under
+        ' Mono).
         RetourValide = True
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 
@@ -140,7 +141,7 @@ Friend Class FrmLigneRepa
     Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
 
         RetourValide = False
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub CmdNS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdNS.Click

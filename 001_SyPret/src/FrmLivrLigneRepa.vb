@@ -115,9 +115,10 @@ Friend Class FrmLivrLigneRepa
             Obj_Res_SYP.Message(26, "")
         Else
             RetourValide = True
-            ' Hide rather than close, so the caller can still read the fields and RetourValide
-            ' after ShowDialog returns.
-            Hide()
+            ' Ended by DialogResult, not disposed, so the caller can still read the fields and
+            ' RetourValide after ShowDialog returns (a modal window only hidden leaves the others
+            ' disabled under Mono).
+            DialogResult = DialogResult.OK
         End If
     End Sub
 
@@ -135,7 +136,7 @@ Friend Class FrmLivrLigneRepa
 
     Private Sub CmdVA1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
         RetourValide = False
-        ' Hidden too, so the caller's form object stays usable on cancel.
-        Hide()
+        ' Ended the same way, so the caller's form object stays usable on cancel.
+        DialogResult = DialogResult.Cancel
     End Sub
 End Class
