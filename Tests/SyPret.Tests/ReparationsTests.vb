@@ -121,9 +121,9 @@ Public Class ReparationsTests
             ' imprimer depuis la liste des réparations
             Assert.True(Choisir(p, r, "C1FGRepa", 0, "R29-1") > 0)
             p.Cliquer(r, "_TlbCdes_Button13")
-            Dim imp = p.DerniereImpression()
-            Assert.Equal("13", imp(0))
-            Assert.Contains("R29-1", imp(2))
+            Assert.True(p.Attendre(r, Function() p.DerniereImpression()(3).Contains("{reparations.dc_repa}")))
+            Assert.Equal("13", p.DerniereImpression()(0))
+            Assert.Contains("R29-1", p.DerniereImpression()(2))
         End Using
     End Sub
 
@@ -301,11 +301,14 @@ Public Class ReparationsTests
                 Assert.True(p.Fermee("FrmRelance"))
                 ' imprimer le planning filtré
                 p.Cliquer(pl, "_TlbPieces_Button3")
+                Assert.True(p.Attendre(pl, Function() p.DerniereImpression() IsNot Nothing))
                 Dim imp = p.DerniereImpression()
                 Assert.Equal("9", imp(0))
                 Assert.Contains("NSR32-3", imp(2))
                 Assert.Contains("{uniques.id_tiers} = ""TR32""", imp(3))
                 Assert.Contains("dprochverif", imp(3))
+                p.Cliquer(pl, "_TlbPieces_Button5")
+                Assert.True(p.Fermee("FrmPlanningVerif"))
             End Using
         Finally
             Pilote.Executer("update configuration set gestion_verif=0")
