@@ -44,7 +44,14 @@ Friend Class FrmAjoutPiece
 			CmdVA0.Enabled = False
 			Exit Sub
 		End If
-		OuvrirDataSet("select des_piece from pieces where id_piece=" & FcStr(UCase(Trim(TxtPieces0.Text))), RsPiece)
+		RsPiece = New DataSet
+		Using Commande As New System.Data.OleDb.OleDbCommand("select des_piece from pieces where id_piece=?", vgConnexion)
+			Commande.Parameters.AddWithValue("id_piece", UCase(Trim(TxtPieces0.Text)))
+			If Not IsNothing(vgTransaction) Then Commande.Transaction = vgTransaction
+			Using Adaptateur As New System.Data.OleDb.OleDbDataAdapter(Commande)
+				Adaptateur.Fill(RsPiece)
+			End Using
+		End Using
 		If RsPiece.Tables(0).Rows.Count > 0 Then
 			TxtPieces1.Text = AfficheStr(RsPiece.Tables(0).Rows(0).Item(0))
 			CmdVA0.Enabled = True

@@ -16,7 +16,14 @@ Friend Class FrmAjoutStock
 		LblPieces0.Text = LireChaine(326)
 		LblPieces1.Text = LireChaine(114)
 		
-		OuvrirDataSet("select des_piece,prix from pieces where id_piece=" & FcStr(vgIdPiece), RsPiece)
+		RsPiece = New DataSet
+		Using Commande As New System.Data.OleDb.OleDbCommand("select des_piece,prix from pieces where id_piece=?", vgConnexion)
+			Commande.Parameters.AddWithValue("id_piece", vgIdPiece)
+			If Not IsNothing(vgTransaction) Then Commande.Transaction = vgTransaction
+			Using Adaptateur As New System.Data.OleDb.OleDbDataAdapter(Commande)
+				Adaptateur.Fill(RsPiece)
+			End Using
+		End Using
 		If RsPiece.Tables(0).Rows.Count > 0 Then
 			Me.Text = vgIdPiece & " - " & AfficheStr(RsPiece.Tables(0).Rows(0).Item(0))
 			If TxtPieces1.Text = "" And Not IsDBNull(RsPiece.Tables(0).Rows(0).Item(1)) Then TxtPieces1.Text = CStr(RsPiece.Tables(0).Rows(0).Item(1))
