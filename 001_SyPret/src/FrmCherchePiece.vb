@@ -81,9 +81,10 @@ Friend Class FrmCherchePiece
 			RetourValide = False
 		End If
 
-		' The form is hidden, not closed, in every case. Results travel through RetourValide and
-		' the shared vg values.
-		Me.Hide()
+		' The dialog ends (hidden, not disposed) by DialogResult in every case: a modal window
+		' only hidden leaves the other windows disabled under Mono. Results travel through
+		' RetourValide and the shared vg values.
+		Me.DialogResult = DialogResult.OK
 
 	End Sub
 
@@ -577,7 +578,7 @@ Friend Class FrmCherchePiece
 		'MODIF 21 02 2013
 
 		RetourValide = False
-		Me.Hide()
+		Me.DialogResult = DialogResult.Cancel
 
 	End Sub
 

@@ -121,11 +121,11 @@ Friend Class FrmChoixDArbo
 	
 	Private Sub CmdVa0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVA0.Click
 		RetourValide = True
-		Me.Hide()
+		Me.DialogResult = DialogResult.OK
 	End Sub
 	
 	Private Sub CmdVA1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdVA1.Click
 		RetourValide = False
-		Me.Hide()
+		Me.DialogResult = DialogResult.Cancel
 	End Sub
 End Class
