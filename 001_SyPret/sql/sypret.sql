@@ -569,6 +569,24 @@ END $$;
 CREATE TRIGGER commandes_lignes AFTER DELETE ON public.commandes FOR EACH ROW EXECUTE FUNCTION public.suppr_lignes();
 CREATE TRIGGER reparations_lignes AFTER DELETE ON public.reparations FOR EACH ROW EXECUTE FUNCTION public.suppr_lignes();
 
+-- ===================================================================== a renamed store or location carries its own
+
+-- FrmMagasins renames a store (magasins.id_mag) or a location (ad_stockage.id_adr) and follows
+-- it itself in the parts' default location and in its tree; its locations, the stock held there
+-- and the serial units stored there follow here.
+CREATE FUNCTION public.renommer_lieu() RETURNS trigger LANGUAGE plpgsql AS $$
+BEGIN
+    IF TG_TABLE_NAME = 'magasins' THEN
+        UPDATE public.ad_stockage SET id_mag = NEW.id_mag WHERE id_mag = OLD.id_mag;
+    ELSE
+        UPDATE public.stock SET id_mag = NEW.id_mag, id_adr = NEW.id_adr WHERE id_mag = OLD.id_mag AND id_adr = OLD.id_adr;
+        UPDATE public.uniques SET id_mag = NEW.id_mag, id_adr = NEW.id_adr WHERE id_mag = OLD.id_mag AND id_adr = OLD.id_adr;
+    END IF;
+    RETURN NEW;
+END $$;
+CREATE TRIGGER magasins_renommer AFTER UPDATE OF id_mag ON public.magasins FOR EACH ROW WHEN (OLD.id_mag IS DISTINCT FROM NEW.id_mag) EXECUTE FUNCTION public.renommer_lieu();
+CREATE TRIGGER ad_stockage_renommer AFTER UPDATE OF id_mag, id_adr ON public.ad_stockage FOR EACH ROW WHEN (OLD.id_mag IS DISTINCT FROM NEW.id_mag OR OLD.id_adr IS DISTINCT FROM NEW.id_adr) EXECUTE FUNCTION public.renommer_lieu();
+
 -- ===================================================================== first-run data
 
 -- A new installation: gest_stoc 0 and limmvts empty, so the start-up check begins its period
