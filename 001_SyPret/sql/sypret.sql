@@ -588,8 +588,9 @@ INSERT INTO public.vocab VALUES (
     'Famille de pièces', 'Groupe de pièces', 'Identifiant', 'Identifiant secondaire',
     'Référence pièce', 'N° de série', 'Configuration');
 
--- Automatic reminders off.
-INSERT INTO public.relancesauto VALUES (0, 0, 0, 0, 0, NULL, NULL, NULL, NULL);
+-- Automatic reminders off; no reminder run yet (the sign-in compares ddernctrlrel with today,
+-- so it needs a date once AdminSyPret turns reminders on).
+INSERT INTO public.relancesauto VALUES (0, 0, 0, 0, 0, NULL, NULL, NULL, '2000-01-01');
 
 -- SYP / SYP, every right (the rights string as AdminSyPret builds it with every right on),
 -- administrator. id_util as AdminSyPret makes it: password then name.

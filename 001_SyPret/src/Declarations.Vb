@@ -771,19 +771,19 @@ L1:
             Case 1
                 OuvrirDataSet("select dd_be,dnum_be from configuration", ODataSet)
                 If ODataSet.Tables(0).Rows(0)(0) < Today Then
-                    ComposeNum = "BE " + [String].Format(Today, "dd/MM/yy") + "-" + CStr(1)
+                    ComposeNum = "BE " + Format(Today, "dd/MM/yy") + "-" + CStr(1)
                     ExecuteSQL("update configuration set dd_be=" + FcDate(1, Today) + ",dnum_be=1")
                 Else
-                    ComposeNum = "BE " & [String].Format(ODataSet.Tables(0).Rows(0)(0), "dd/MM/yy") & "-" & (ODataSet.Tables(0).Rows(0)(1) + 1)
+                    ComposeNum = "BE " & Format(ODataSet.Tables(0).Rows(0)(0), "dd/MM/yy") & "-" & (ODataSet.Tables(0).Rows(0)(1) + 1)
                     ExecuteSQL("update configuration set dnum_be=dnum_be+1")
                 End If
             Case 2
                 OuvrirDataSet("select dd_pr,dnum_pr from configuration", ODataSet)
                 If ODataSet.Tables(0).Rows(0)(0) < Today Then
-                    ComposeNum = "PR " + [String].Format(Today, "dd/MM/yy") + "-" + CStr(1)
+                    ComposeNum = "PR " + Format(Today, "dd/MM/yy") + "-" + CStr(1)
                     ExecuteSQL("update configuration set dd_pr=" + FcDate(1, Today) + ",dnum_pr=1")
                 Else
-                    ComposeNum = "PR " & [String].Format(ODataSet.Tables(0).Rows(0)(0), "dd/MM/yy") & "-" & (ODataSet.Tables(0).Rows(0)(1) + 1)
+                    ComposeNum = "PR " & Format(ODataSet.Tables(0).Rows(0)(0), "dd/MM/yy") & "-" & (ODataSet.Tables(0).Rows(0)(1) + 1)
                     ExecuteSQL("update configuration set dnum_pr=dnum_pr+1")
                 End If
         End Select
