@@ -191,12 +191,12 @@ Friend Class FrmRechDesti
 			TypeSelEquip = 4
 		End If
 		RetourValide = True
-		Me.Hide()
+		Me.DialogResult = DialogResult.OK
 	End Sub
 
 	Private Sub CmdVA1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVA1.Click
 		RetourValide = False
-		Me.Hide()
+		Me.DialogResult = DialogResult.Cancel
 	End Sub
 
 	Private Sub Choix_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LstvResult.DoubleClick, TRVDesti.DoubleClick, TRVGroupes.DoubleClick

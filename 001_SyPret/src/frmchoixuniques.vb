@@ -35,7 +35,7 @@ Friend Class FrmChoixUniques
             ' The form is hidden, not closed, so the caller can still read RetourValide and the
             ' ticked rows.
             RetourValide = True
-            Me.Hide()
+            Me.DialogResult = DialogResult.OK
         Else
             Obj_Res_SYP.Message(615, "")
             Exit Sub
@@ -221,7 +221,7 @@ Friend Class FrmChoixUniques
     Private Sub CmdVa1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVa1.Click
 
         RetourValide = False
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
 
     End Sub
 
