@@ -26,7 +26,7 @@ Friend Class FrmLigneFacture
 
 		RetourValide = True
 		' Hiding keeps the form and its entered values alive after the dialog returns.
-		Hide()
+		DialogResult = DialogResult.OK
 		Exit Sub
 
 Rep_Invalide: 
@@ -38,7 +38,7 @@ Rep_Invalide:
 	Private Sub CmdVA1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdVA1.Click
 		
 		RetourValide = False
-		Hide()
+		DialogResult = DialogResult.Cancel
 		Exit Sub
 	End Sub
 

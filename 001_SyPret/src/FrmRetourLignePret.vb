@@ -109,7 +109,7 @@ Partial Friend Class FrmRetourLignePret
            ' The form is hidden, not closed, so the caller can still read the fields after
            ' ShowDialog; RetourValide tells it whether to use them.
            RetourValide = True
-           Me.Hide()
+           Me.DialogResult = DialogResult.OK
        End Sub
 
        Private Sub TxtPieces_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtPieces6.TextChanged
@@ -126,6 +126,6 @@ Partial Friend Class FrmRetourLignePret
 
        Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
            RetourValide = False
-           Me.Hide()
+           Me.DialogResult = DialogResult.Cancel
        End Sub
    End Class

@@ -75,7 +75,8 @@ Public Class PretsTests
             Dim impr = p.DerniereImpression()
             Assert.Equal("14", impr(0))
             Assert.Contains("""" & num & """", impr(2))
-            Assert.True(File.Exists(Path.Combine(p.Dossier, "signatures", num.Replace("/", "_") & ".osa")))
+            ' la signature : une image PNG chiffrée (octets xor 5) dans le dossier des signatures
+            Assert.Equal(&H89 Xor 5, File.ReadAllBytes(Path.Combine(p.Dossier, "signatures", num.Replace("/", "_") & ".osa"))(0))
         Finally
             Pilote.Executer("update configuration set ireserv2=0")
             If p IsNot Nothing Then p.Dispose()
@@ -87,7 +88,308 @@ Public Class PretsTests
         Assert.Equal(1, CInt(Pilote.Valeur("select etat_u from uniques where id_piece='PRT33U'")))
     End Sub
 
+    <Fact>
+    Public Sub J33_SortieDUneLigneReserveeDepuisUneAdresse()
+        Element("PRT33F")
+        Piece("PRT33B", 0, 4)
+        Pret("PRT33F", "PRT-33B", 0)
+        Ligne("PRT33F", "PRT-33B", 1, "PRT33B", 3, False)
+        Dim p As Pilote = Nothing
+        Dim g = Gestion(p)
+        Using p
+            ChoisirPret(p, g, "PRT-33B")
+            p.Sur(g, Sub() Grille(g, "C1FGLignes").Row = 1)
+            p.Cliquer(g, "_TlbFonctions_Button1")
+            Dim a = p.Fenetre("FrmCreaAdrBS")
+            p.Cliquer(a, "_TlbFonctions_Button1")
+            Dim e = p.Fenetre("FrmEditionAdrBS")
+            p.Saisir(e, "TxtLigne0", "5")
+            p.Cliquer(e, "CmdVa0")
+            Assert.Contains(SyPret.LireChaine(238), p.Repondre())
+            p.Saisir(e, "TxtLigne0", "3")
+            p.Cliquer(e, "CmdVa0")
+            Assert.True(p.Attendre(a, Function() Grille(a, "C1FGLignes").Rows.Count = 2))
+            p.Cliquer(a, "CmdVa1")
+        End Using
+        Assert.Equal(3D, CDec(Pilote.Valeur("select qs_pr from lignes_prets where num_pr='PRT-33B'")))
+        Assert.Equal(3D, CDec(Pilote.Valeur("select qte_sort from adr_bs where num_pr='PRT-33B'")))
+        Assert.Equal(1D, CDec(Pilote.Valeur("select qte_stockee from stock where id_piece='PRT33B'")))
+        Assert.Equal(1, CInt(Pilote.Valeur("select etat from prets where num_pr='PRT-33B'")))
+    End Sub
+
+    <Fact>
+    Public Sub J34_ModifierUnPretPuisToutSortir_LimiteAuStock()
+        Element("PRT34E")
+        Piece("PRT34A", 0, 5)
+        Piece("PRT34B", 0, 3)
+        Pret("PRT34E", "PRT-34", 0)
+        Ligne("PRT34E", "PRT-34", 1, "PRT34A", 2, False)
+        Ligne("PRT34E", "PRT-34", 2, "PRT34B", 4, False)
+        Dim p As Pilote = Nothing
+        Dim g = Gestion(p)
+        Using p
+            ChoisirPret(p, g, "PRT-34")
+            p.Cliquer(g, "TlbPrets_Button3")
+            Dim c = p.Fenetre("FrmCreaBS")
+            p.Saisir(c, "TxtPret3", "Chantier modifié")
+            p.Cliquer(c, "CmdVa0")
+            p.Cliquer(p.Fenetre("FrmSortiePiecesBS"), "_TlbLignes_Button1")
+            Assert.True(p.Fermee("FrmSortiePiecesBS"))
+            p.Cliquer(g, "TlbPrets_Button7")
+            p.Repondre("BtnOui")
+            Assert.Contains(SyPret.LireChaine(529), p.Repondre())
+        End Using
+        Assert.Equal("Chantier modifié", Pilote.Valeur("select objet from prets where num_pr='PRT-34'"))
+        Assert.Equal(1, CInt(Pilote.Valeur("select etat from prets where num_pr='PRT-34'")))
+        Assert.Equal(2D, CDec(Pilote.Valeur("select qs_pr from lignes_prets where num_pr='PRT-34' and nl_pr=1")))
+        Assert.Equal(3D, CDec(Pilote.Valeur("select qs_pr from lignes_prets where num_pr='PRT-34' and nl_pr=2")))
+        Assert.Equal(0, CInt(Pilote.Valeur("select count(*) from stock where id_piece='PRT34B'")))
+    End Sub
+
+    <Fact>
+    Public Sub J34_Supprimer_RefuseSiDesPiecesSontSorties_DemandeSinon()
+        Element("PRT34F")
+        Piece("PRT34C", 0, 5)
+        Pret("PRT34F", "PRT-34S", 1)
+        Ligne("PRT34F", "PRT-34S", 1, "PRT34C", 1, True)
+        Pret("PRT34F", "PRT-34R", 0)
+        Ligne("PRT34F", "PRT-34R", 1, "PRT34C", 1, False)
+        Dim p As Pilote = Nothing
+        Dim g = Gestion(p)
+        Using p
+            ChoisirPret(p, g, "PRT-34S")
+            p.Cliquer(g, "TlbPrets_Button5")
+            Assert.Contains(SyPret.LireChaine(189), p.Repondre())
+            ChoisirPret(p, g, "PRT-34R")
+            p.Cliquer(g, "TlbPrets_Button5")
+            Assert.Contains("PRT-34R", p.Repondre("BtnOui"))
+            Assert.True(p.Attendre(g, Function() Grille(g, "C1FGPrets").FindRow("PRT-34R", 1, 4, False) < 0))
+        End Using
+        Assert.Equal(1, CInt(Pilote.Valeur("select count(*) from prets where num_pr='PRT-34S'")))
+        Assert.Equal(0, CInt(Pilote.Valeur("select count(*) from prets where num_pr='PRT-34R'")))
+        Assert.Equal(0, CInt(Pilote.Valeur("select count(*) from lignes_prets where num_pr='PRT-34R'")))
+    End Sub
+
+    <Fact>
+    Public Sub J35_RetourDeToutLePret()
+        Element("PRT35E")
+        Piece("PRT35A", 0, 4)
+        Piece("PRT35U", 1, 1)
+        Pret("PRT35E", "PRT-35", 1)
+        Ligne("PRT35E", "PRT-35", 1, "PRT35A", 3, True)
+        Ligne("PRT35E", "PRT-35", 2, "PRT35U", 1, True, "PRT35U-1")
+        Dim p As Pilote = Nothing
+        Dim g = Gestion(p)
+        Using p
+            ChoisirPret(p, g, "PRT-35")
+            p.Cliquer(g, "TlbPrets_Button9")
+            Dim r = p.Fenetre("FrmRetourPret")
+            p.Cliquer(r, "_TlbFonctions_Button1")
+            p.Repondre("BtnOui")
+            Assert.True(p.Attendre(r, Function() CStr(Grille(r, "C1FGLignes")(2, 2)) = SyPret.LireChaine(175)))
+            p.Cliquer(r, "_TlbLignes_Button1")
+            Assert.True(p.Fermee("FrmRetourPret"))
+        End Using
+        Assert.Equal(2, CInt(Pilote.Valeur("select etat from prets where num_pr='PRT-35'")))
+        Assert.Equal(3D, CDec(Pilote.Valeur("select qretour from lignes_prets where num_pr='PRT-35' and nl_pr=1")))
+        Assert.Equal(4D, CDec(Pilote.Valeur("select qte_stockee from stock where id_piece='PRT35A'")))
+        Assert.Equal(0, CInt(Pilote.Valeur("select etat_u from uniques where id_piece='PRT35U'")))
+        Assert.Equal(0, CInt(Pilote.Valeur("select count(*) from adr_bs where num_pr='PRT-35'")))
+    End Sub
+
+    <Fact>
+    Public Sub J35_RetourDesLignesCochees_PuisDUneLigneAvecSonEtatASonAdresse()
+        Element("PRT35F")
+        Piece("PRT35B", 0, 2)
+        Piece("PRT35V", 1, 1)
+        ' l'unité se range à l'adresse PRT35X : le retour l'y remet
+        Pilote.Executer("insert into ad_stockage values ('PRTM','PRT35X','')")
+        Pilote.Executer("update uniques set id_adr='PRT35X' where id_piece='PRT35V'")
+        Pret("PRT35F", "PRT-35C", 1)
+        Ligne("PRT35F", "PRT-35C", 1, "PRT35B", 1, True)
+        Ligne("PRT35F", "PRT-35C", 2, "PRT35V", 1, True, "PRT35V-1")
+        Ligne("PRT35F", "PRT-35C", 3, "PRT35B", 1, True)
+        Dim p As Pilote = Nothing
+        Dim g = Gestion(p)
+        Using p
+            ChoisirPret(p, g, "PRT-35C")
+            p.Cliquer(g, "TlbPrets_Button9")
+            Dim r = p.Fenetre("FrmRetourPret")
+            Dim lignes = Grille(r, "C1FGLignes")
+            p.Sur(r, Sub() lignes(1, 0) = True)
+            p.Cliquer(r, "_TlbFonctions_Button2")
+            p.Repondre("BtnOui")
+            p.Sur(r, Sub() lignes.Row = 2)
+            p.Cliquer(r, "_TlbFonctions_Button3")
+            Dim l = p.Fenetre("FrmRetourLignePret")
+            p.Sur(l, Sub() DirectCast(Pilote.Ctl(l, "CboEtatApres"), ComboBox).SelectedItem = "HS")
+            Assert.Equal("PRT35X", p.Lire(l, Function() Pilote.Ctl(l, "TxtMag1").Text))
+            p.Cliquer(l, "CmdVA0")
+            Assert.True(p.Attendre(r, Function() CStr(lignes(2, 2)) = SyPret.LireChaine(175)))
+            p.Cliquer(r, "_TlbLignes_Button1")
+            Assert.True(p.Fermee("FrmRetourPret"))
+        End Using
+        Assert.Equal(2, CInt(Pilote.Valeur("select etat from lignes_prets where num_pr='PRT-35C' and nl_pr=1")))
+        Assert.Equal(1, CInt(Pilote.Valeur("select etat from lignes_prets where num_pr='PRT-35C' and nl_pr=3")))
+        Assert.Equal("HS", Pilote.Valeur("select id_etat_apr from lignes_prets where num_pr='PRT-35C' and nl_pr=2"))
+        Assert.Equal("HS|0|PRT35X|0", Pilote.Valeur("select id_etat||'|'||etat_u||'|'||id_adr||'|'||etatutil from uniques where id_piece='PRT35V'"))
+        Assert.Equal(1D, CDec(Pilote.Valeur("select qte_stockee from stock where id_piece='PRT35V' and id_adr='PRT35X'")))
+        Assert.Equal(1, CInt(Pilote.Valeur("select etat from prets where num_pr='PRT-35C'")))
+    End Sub
+
+    <Fact>
+    Public Sub J36_SolderAvecPassageEnPerte_PuisFacturer()
+        Element("PRT36E")
+        Piece("PRT36A", 0, 4)
+        Piece("PRT36U", 1, 1)
+        Pret("PRT36E", "PRT-36", 1)
+        Ligne("PRT36E", "PRT-36", 1, "PRT36A", 2, True)
+        Ligne("PRT36E", "PRT-36", 2, "PRT36U", 1, True, "PRT36U-1")
+        Pret("PRT36E", "PRT-36N", 1)
+        Pilote.Executer("update configuration set rspplages=1")
+        Dim p As Pilote = Nothing
+        Try
+            Dim g = Gestion(p)
+            ' seuls les prêts soldés se facturent
+            p.Sur(g, Sub() Appeler(Pilote.Ctl(g, "ChkEtat3"), "OnClick", EventArgs.Empty))
+            ChoisirPret(p, g, "PRT-36N")
+            p.Cliquer(g, "TlbPrets_Button14")
+            Assert.Contains(SyPret.LireChaine(899), p.Repondre())
+            ChoisirPret(p, g, "PRT-36")
+            p.Cliquer(g, "TlbPrets_Button13")
+            p.Repondre("BtnOui")
+            Dim reste = p.Fenetre("FrmResteARentrer")
+            Assert.Equal(2, p.Lire(reste, Function() DirectCast(Pilote.Ctl(reste, "LstvLignes"), ListView).Items.Count))
+            p.Cliquer(reste, "CmdVa0")
+            Assert.True(p.Attendre(g, Function() CInt(Pilote.Valeur("select etat from prets where num_pr='PRT-36'")) = 3))
+            ChoisirPret(p, g, "PRT-36")
+            p.Cliquer(g, "TlbPrets_Button14")
+            Dim fa = p.Fenetre("FrmFacturation")
+            p.Cliquer(fa, "_TlbFonctions_Button1")
+            Dim fl = p.Fenetre("FrmFactLignes")
+            p.Sur(fl, Sub() Grille(fl, "C1FGLignes").Row = 1)
+            p.Cliquer(fl, "_TlbFonctions_Button1")
+            Dim lf = p.Fenetre("FrmLigneFacture")
+            p.Saisir(lf, "TxtPieces4", "4")
+            p.Saisir(lf, "TxtPieces5", "2.5")
+            p.Cliquer(lf, "CmdVA0")
+            p.Cliquer(fl, "_TlbLignes_Button1")
+            Assert.True(p.Fermee("FrmFactLignes"))
+            p.Saisir(fa, "TxtF0", "FA-36")
+            p.Cliquer(fa, "CmdVA0")
+            Assert.True(p.Fermee("FrmFacturation"))
+        Finally
+            Pilote.Executer("update configuration set rspplages=0")
+            If p IsNot Nothing Then p.Dispose()
+        End Try
+        Assert.Equal(3, CInt(Pilote.Valeur("select min(etat) from lignes_prets where num_pr='PRT-36'")))
+        Assert.Equal(2D, CDec(Pilote.Valeur("select qte_stock from pieces where id_piece='PRT36A'")))
+        Assert.Equal(0, CInt(Pilote.Valeur("select count(*) from uniques where id_piece='PRT36U'")))
+        Assert.Equal(0, CInt(Pilote.Valeur("select count(*) from adr_bs where num_pr='PRT-36'")))
+        ' ligne 1 : 4 jours x 2,5 x 2 ; ligne 2 : 1 jour (sortie hier) x 1,5 x 1
+        Assert.Equal("FA-36|21.5", Pilote.Valeur("select nfacture||'|'||round(mtfacture,2)::float8 from prets where num_pr='PRT-36'"))
+    End Sub
+
+    <Fact>
+    Public Sub J4_MenusDesPrets_CopierImprimerFichesEtFichierDeLaPiece()
+        Dim marque = Path.Combine(Path.GetTempPath(), "prt04-" & Guid.NewGuid().ToString("N"))
+        Element("PRT04E")
+        Piece("PRT04A", 0, 3, image:=Executable(marque))
+        Pret("PRT04E", "PRT-04", 1)
+        Ligne("PRT04E", "PRT-04", 1, "PRT04A", 2, True)
+        Dim p As Pilote = Nothing
+        Dim g = Gestion(p)
+        Using p
+            ChoisirPret(p, g, "PRT-04")
+            Dim prets = Grille(g, "C1FGPrets")
+            p.Sur(g, Sub() prets.Col = 4)
+            ClicDroit(p, g, prets)
+            Menu(p, g, "MnuBSF4")
+            Dim ligne = p.Lire(g, Function() Clipboard.GetText())
+            Assert.Matches("\tPRT04E - Emprunteur PRT04E\t[^\t]+\tPRT-04\t", ligne)
+            Menu(p, g, "MnuBSF6")
+            Assert.Equal("PRT-04", p.Lire(g, Function() Clipboard.GetText()))
+            Menu(p, g, "MnuBSF3")
+            Dim i = p.Fenetre("FrmInfoBS")
+            Assert.Equal("PRT04E - Emprunteur PRT04E", p.Lire(i, Function() Pilote.Ctl(i, "TxtBS1").Text))
+            p.Cliquer(i, "CmdVA0")
+            Menu(p, g, "MnuBSF5")
+            Dim apercu = FenetreTitree(g.Text)
+            p.Sur(apercu, Sub() apercu.Close())
+            ClicDroit(p, g, Grille(g, "C1FGLignes"))
+            Menu(p, g, "MnuPiecesF2")
+            Assert.True(p.Attendre(g, Function() File.Exists(marque)))
+            Menu(p, g, "MnuPiecesF6")
+            Assert.Contains(SyPret.LireChaine(874), p.Repondre())
+            Menu(p, g, "MnuPiecesF1")
+            Assert.Contains("PRT04A", p.Fenetre("FrmInformationPiece").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J4_MenuDesElements_FicheEtFichierDeLElement()
+        Dim marque = Path.Combine(Path.GetTempPath(), "prt04-" & Guid.NewGuid().ToString("N"))
+        Element("PRT04F", image:=Executable(marque))
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.SyPretConnecte(p)
+        Using p
+            p.Cliquer(f, "CmdEnvi1")
+            Dim e = p.Fenetre("FrmElements")
+            Dim arbre = Grille(e, "C1FGDesti")
+            p.Sur(e, Sub() arbre.Row = LigneDe(arbre, 0, "PRT04F"))
+            ClicDroit(p, e, arbre)
+            Menu(p, e, "MnuElementsF2")
+            Assert.True(p.Attendre(e, Function() File.Exists(marque)))
+            Menu(p, e, "MnuElementsF1")
+            Dim i = p.Fenetre("FrmInformationEquip")
+            Assert.Equal("Emprunteur PRT04F", p.Lire(i, Function() Pilote.Ctl(i, "TxtEquip1").Text))
+        End Using
+    End Sub
+
     ' ============================================================ aides
+
+    ''' <summary>Sélectionne le bon dans la liste de FrmGestionBS, comme d'un clic (ses lignes s'affichent).</summary>
+    Private Shared Sub ChoisirPret(p As Pilote, g As Form, num As String)
+        p.Sur(g, Sub()
+                     Dim prets = Grille(g, "C1FGPrets")
+                     prets.Row = LigneDe(prets, 4, num)
+                     Appeler(prets, "OnClick", EventArgs.Empty)
+                 End Sub)
+    End Sub
+
+    ''' <summary>Clic droit sur la ligne courante d'une grille : la fenêtre prend le menu contextuel partagé.</summary>
+    Private Shared Sub ClicDroit(p As Pilote, f As Form, g As C1FlexGrid)
+        p.Sur(f, Sub() Souris(g, "OnMouseDown", 5, 5, MouseButtons.Right))
+    End Sub
+
+    ''' <summary>Choisit un article du menu contextuel de la fenêtre (il peut ouvrir une fenêtre modale).</summary>
+    Private Shared Sub Menu(p As Pilote, f As Form, article As String)
+        f.BeginInvoke(New Action(Sub() f.ContextMenuStrip.Items(article).PerformClick()))
+        Thread.Sleep(300)
+    End Sub
+
+    Private Shared Function FenetreTitree(titre As String) As Form
+        Dim fin = Now.AddSeconds(30)
+        Do
+            For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                If f.Visible AndAlso f.Text = titre AndAlso f.Name = "" Then Return f
+            Next
+            Thread.Sleep(100)
+        Loop While Now < fin
+        Throw New TimeoutException("Fenêtre " & titre & " absente")
+    End Function
+
+    ''' <summary>Un fichier que le système sait ouvrir (ici un script) : l'ouvrir crée le fichier marque.</summary>
+    Private Shared Function Executable(marque As String) As String
+        Dim f = marque & ".sh"
+        File.WriteAllText(f, "#!/bin/sh" & vbLf & "touch '" & marque & "'" & vbLf)
+        Process.Start("chmod", "+x """ & f & """").WaitForExit()
+        Return f
+    End Function
+
+    Private Shared Sub Appeler(c As Control, methode As String, e As EventArgs)
+        GetType(Control).GetMethod(methode, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {e})
+    End Sub
 
     ''' <summary>Connexion (avec le dossier des signatures si demandé), puis la gestion des prêts.</summary>
     Private Shared Function Gestion(ByRef p As Pilote, Optional signatures As Boolean = False) As Form
@@ -144,7 +446,7 @@ Public Class PretsTests
     End Sub
 
     Private Shared Sub Souris(c As Control, methode As String, x As Integer, y As Integer, Optional bouton As MouseButtons = MouseButtons.Left)
-        GetType(Control).GetMethod(methode, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(bouton, 1, x, y, 0)})
+        Appeler(c, methode, New MouseEventArgs(bouton, 1, x, y, 0))
     End Sub
 
     Private Shared Function Nul(v As Object) As Object
@@ -153,7 +455,7 @@ Public Class PretsTests
 
     ''' <summary>Un emprunteur de niveau 1, utilisable.</summary>
     Private Shared Sub Element(id As String, Optional email As String = Nothing, Optional emailsh As String = Nothing, Optional image As String = Nothing)
-        Pilote.Executer("insert into elements (id_elem,des_elem,niv,utilisable,reserv15,reserv19,int_ext,reserv21,email,emailsh,f_image) values (@p0,'Emprunteur '||@p0,1,1,0,0,0,0,@p1,@p2,@p3)", id, Nul(email), Nul(emailsh), Nul(image))
+        Pilote.Executer("insert into elements (id_elem,pn1,des_elem,niv,utilisable,reserv15,reserv19,int_ext,reserv21,email,emailsh,f_image) values (@p0,@p0,'Emprunteur '||@p0,1,1,0,0,0,0,@p1,@p2,@p3)", id, Nul(email), Nul(emailsh), Nul(image))
     End Sub
 
     ''' <summary>Une pièce rangée en quantité q à son adresse par défaut (magasin PRTM, adresse = la pièce) ; unités id-1 .. id-q si suivie par n° de série.</summary>
@@ -168,6 +470,24 @@ Public Class PretsTests
                 Pilote.Executer("insert into uniques (id_piece,num_serie,id_etat,id_mag,id_adr,etatutil,coutpret,prixha,etat_u,verifactive,nbpractuel,reserv21,enlocation) values (@p0,@p1,'BON','PRTM',@p0,1,2,10,0,0,0,0,0)", id, id & "-" & i)
             Next
         End If
+    End Sub
+
+    ''' <summary>Un bon de l'emprunteur, créé hier, à rendre dans 7 jours (ses lignes : Ligne).</summary>
+    Private Shared Sub Pret(elem As String, num As String, etat As Integer)
+        Pilote.Executer("insert into prets values (@p0,@p1,null,null,null,'Essai',null,@p2,@p2,@p3,0,@p4,null,1,null,0,0,0,0,0,0,null,null,null,0,'SYPSYP',null,0,0,0,null)", elem, num, Today.AddDays(-1), Today.AddDays(7), etat)
+    End Sub
+
+    ''' <summary>Ligne nl du bon : q pièces demandées à l'adresse de la pièce ; sorties hier si sortie (adr_bs, stock, pièce et unité ns suivent).</summary>
+    Private Shared Sub Ligne(elem As String, num As String, nl As Integer, piece As String, q As Integer, sortie As Boolean, Optional ns As String = Nothing)
+        Dim hier = Today.AddDays(-1)
+        Pilote.Executer("insert into lignes_prets values (@p0,@p1,@p2,@p3,'PRTM',@p3,@p4,null,@p5,@p6,@p7,1.5,8,0,@p8,null,@p9,@p9,@p10,null,null,null,@p11,null,0)",
+                        elem, num, nl, piece, q, If(sortie, q, 0), If(sortie, 1, 0), If(sortie, CObj(hier), DBNull.Value), Nul(ns), hier, Today.AddDays(7), If(ns Is Nothing, CObj(DBNull.Value), "BON"))
+        If Not sortie Then Return
+        Pilote.Executer("insert into adr_bs values (@p0,@p1,@p2,'PRTM',@p3,@p4,@p5,10)", elem, num, nl, piece, q, hier)
+        Pilote.Executer("update stock set qte_stockee=qte_stockee-@p1 where id_piece=@p0", piece, q)
+        Pilote.Executer("delete from stock where qte_stockee=0 and id_piece=@p0", piece)
+        Pilote.Executer("update pieces set qt_dispo=qt_dispo-@p1,qt_pret=qt_pret+@p1 where id_piece=@p0", piece, q)
+        If ns IsNot Nothing Then Pilote.Executer("update uniques set etat_u=1,elemreserv=@p2,nbpractuel=1 where id_piece=@p0 and num_serie=@p1", piece, ns, elem)
     End Sub
 
     ''' <summary>Serveur SMTP minimal sur 127.0.0.1 : garde chaque message reçu (enveloppe et données).</summary>
