@@ -292,14 +292,15 @@ Public Class PretsTests
 
     <Fact>
     Public Sub J4_MenusDesPrets_CopierImprimerFichesEtFichierDeLaPiece()
-        Dim marque = Path.Combine(Path.GetTempPath(), "prt04-" & Guid.NewGuid().ToString("N"))
         Element("PRT04E")
-        Piece("PRT04A", 0, 3, image:=Executable(marque))
+        Piece("PRT04A", 0, 3)
         Pret("PRT04E", "PRT-04", 1)
         Ligne("PRT04E", "PRT-04", 1, "PRT04A", 2, True)
         Dim p As Pilote = Nothing
         Dim g = Gestion(p)
         Using p
+            Dim marque = Path.Combine(p.Dossier, "ouvert")
+            Pilote.Executer("update pieces set f_image=@p0 where id_piece='PRT04A'", Executable(marque))
             ChoisirPret(p, g, "PRT-04")
             Dim prets = Grille(g, "C1FGPrets")
             p.Sur(g, Sub() prets.Col = 4)
@@ -328,11 +329,12 @@ Public Class PretsTests
 
     <Fact>
     Public Sub J4_MenuDesElements_FicheEtFichierDeLElement()
-        Dim marque = Path.Combine(Path.GetTempPath(), "prt04-" & Guid.NewGuid().ToString("N"))
-        Element("PRT04F", image:=Executable(marque))
+        Element("PRT04F")
         Dim p As Pilote = Nothing
         Dim f = Pilote.SyPretConnecte(p)
         Using p
+            Dim marque = Path.Combine(p.Dossier, "ouvert")
+            Pilote.Executer("update elements set f_image=@p0 where id_elem='PRT04F'", Executable(marque))
             p.Cliquer(f, "CmdEnvi1")
             Dim e = p.Fenetre("FrmElements")
             Dim arbre = Grille(e, "C1FGDesti")
@@ -454,16 +456,16 @@ Public Class PretsTests
     End Function
 
     ''' <summary>Un emprunteur de niveau 1, utilisable.</summary>
-    Private Shared Sub Element(id As String, Optional email As String = Nothing, Optional emailsh As String = Nothing, Optional image As String = Nothing)
-        Pilote.Executer("insert into elements (id_elem,pn1,des_elem,niv,utilisable,reserv15,reserv19,int_ext,reserv21,email,emailsh,f_image) values (@p0,@p0,'Emprunteur '||@p0,1,1,0,0,0,0,@p1,@p2,@p3)", id, Nul(email), Nul(emailsh), Nul(image))
+    Private Shared Sub Element(id As String, Optional email As String = Nothing, Optional emailsh As String = Nothing)
+        Pilote.Executer("insert into elements (id_elem,pn1,des_elem,niv,utilisable,reserv15,reserv19,int_ext,reserv21,email,emailsh) values (@p0,@p0,'Emprunteur '||@p0,1,1,0,0,0,0,@p1,@p2)", id, Nul(email), Nul(emailsh))
     End Sub
 
     ''' <summary>Une pièce rangée en quantité q à son adresse par défaut (magasin PRTM, adresse = la pièce) ; unités id-1 .. id-q si suivie par n° de série.</summary>
-    Private Shared Sub Piece(id As String, unicite As Integer, q As Integer, Optional cbarres As String = Nothing, Optional image As String = Nothing)
+    Private Shared Sub Piece(id As String, unicite As Integer, q As Integer, Optional cbarres As String = Nothing)
         Pilote.Executer("insert into magasins select 'PRTM',null,'Magasin des prêts' where not exists (select 1 from magasins where id_mag='PRTM')")
         Pilote.Executer("insert into ad_stockage values ('PRTM',@p0,'')", id)
-        Pilote.Executer("insert into pieces (id_piece,des_piece,cbarres,prix,qte_stock,reserv12,reserv13,reserv14,reserv15,reserv16,reserv17,qt_cde,qt_pcde,f_image,defmag,defadr,unicite,coutpret,qt_dispo,qt_pret,qt_repa,reserv31) " &
-                        "values (@p0,'Pièce '||@p0,@p1,10,@p2,0,0,0,0,0,0,0,0,@p3,'PRTM',@p0,@p4,1.5,@p2,0,0,0)", id, Nul(cbarres), q, Nul(image), unicite)
+        Pilote.Executer("insert into pieces (id_piece,des_piece,cbarres,prix,qte_stock,reserv12,reserv13,reserv14,reserv15,reserv16,reserv17,qt_cde,qt_pcde,defmag,defadr,unicite,coutpret,qt_dispo,qt_pret,qt_repa,reserv31) " &
+                        "values (@p0,'Pièce '||@p0,@p1,10,@p2,0,0,0,0,0,0,0,0,'PRTM',@p0,@p3,1.5,@p2,0,0,0)", id, Nul(cbarres), q, unicite)
         Pilote.Executer("insert into stock values (@p0,'PRTM',@p0,@p1)", id, q)
         If unicite = 1 Then
             For i = 1 To q
