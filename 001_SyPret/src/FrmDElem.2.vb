@@ -29,7 +29,7 @@ Partial Friend Class FrmDElem
 						'Propagation dans la table uniques
 						ExecuteSQL("update uniques set etatutil=" & CStr(Util) & " where id_etat=" & FcStr(ValCle))
 						'Propagation dans la table des mouvements de pièces
-						ExecuteSQL("update mvts_pieces set idetat=" & CStr(Util) & " where idetat=" & FcStr(ValCle))
+						ExecuteSQL("update mvts_pieces set idetat=" & FcStr(TxtDElem48.Text) & " where idetat=" & FcStr(ValCle))
 					End If
 					
 					'Force à ce qu'on se place sur l'enregistrement en cours de modif
