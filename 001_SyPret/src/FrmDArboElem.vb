@@ -224,21 +224,21 @@ Friend Class FrmDArboElem
 		Try
 			Select Case NumActionEnCours
 				Case 0
-					ExecuteSQL("insert into " & TabGr & " (" & ColGr & "," & DesGr & ") values(" & FcStr(TxtDArbo0.Text) & "," & FcStr(TxtDArbo1.Text) & ")")
+					Ecrire("insert into " & TabGr & " (" & ColGr & "," & DesGr & ") values(?,?)", TxtDArbo0.Text, Texte(TxtDArbo1.Text))
 				Case 2
-					ExecuteSQL("insert into " & TabFam & " (" & ColGr & "," & ColFam & "," & DesFam & ") values(" & FcStr(IdGr) & "," & FcStr(TxtDArbo0.Text) & "," & FcStr(TxtDArbo1.Text) & ")")
+					Ecrire("insert into " & TabFam & " (" & ColGr & "," & ColFam & "," & DesFam & ") values(?,?,?)", IdGr, TxtDArbo0.Text, Texte(TxtDArbo1.Text))
 				Case 4
 					AncId = NodeEnCours.Tag
 					If SurGroupe Then
-						ExecuteSQL("update " & TabGr & " set " & ColGr & "=" & FcStr(TxtDArbo0.Text) & "," & DesGr & "=" & FcStr(TxtDArbo1.Text) & " where " & ColGr & "=" & FcStr(AncId))
+						Ecrire("update " & TabGr & " set " & ColGr & "=?," & DesGr & "=? where " & ColGr & "=?", TxtDArbo0.Text, Texte(TxtDArbo1.Text), AncId)
 						If AncId <> TxtDArbo0.Text Then
-							ExecuteSQL("update " & TabFam & " set " & ColGr & "=" & FcStr(TxtDArbo0.Text) & " where " & ColGr & "=" & FcStr(AncId))
-							ExecuteSQL("update " & TabUtil & " set " & ColGr & "=" & FcStr(TxtDArbo0.Text) & " where " & ColGr & "=" & FcStr(AncId))
+							Ecrire("update " & TabFam & " set " & ColGr & "=? where " & ColGr & "=?", TxtDArbo0.Text, AncId)
+							Ecrire("update " & TabUtil & " set " & ColGr & "=? where " & ColGr & "=?", TxtDArbo0.Text, AncId)
 						End If
 					Else
-						ExecuteSQL("update " & TabFam & " set " & ColFam & "=" & FcStr(TxtDArbo0.Text) & "," & DesFam & "=" & FcStr(TxtDArbo1.Text) & " where " & ColGr & "=" & FcStr(IdGr) & " and " & ColFam & "=" & FcStr(AncId))
+						Ecrire("update " & TabFam & " set " & ColFam & "=?," & DesFam & "=? where " & ColGr & "=? and " & ColFam & "=?", TxtDArbo0.Text, Texte(TxtDArbo1.Text), IdGr, AncId)
 						If AncId <> TxtDArbo0.Text Then
-							ExecuteSQL("update " & TabUtil & " set " & ColFam & "=" & FcStr(TxtDArbo0.Text) & " where " & ColGr & "=" & FcStr(IdGr) & " and " & ColFam & "=" & FcStr(AncId))
+							Ecrire("update " & TabUtil & " set " & ColFam & "=? where " & ColGr & "=? and " & ColFam & "=?", TxtDArbo0.Text, IdGr, AncId)
 						End If
 					End If
 			End Select
@@ -260,15 +260,19 @@ Friend Class FrmDArboElem
 	''' still used by TabUtil is refused with message 73, as a dictionary entry that cannot go.
 	''' </summary>
 	Private Sub Supprimer()
-		Dim DsTemp As DataSet
+		Dim DsTemp As New DataSet
 		Dim strWhere As String
+		Dim Valeurs() As Object
 		
 		If NodeEnCours.Parent Is Nothing Then
-			strWhere = " where " & ColGr & "=" & FcStr(NodeEnCours.Tag)
+			strWhere = " where " & ColGr & "=?"
+			Valeurs = New Object() {NodeEnCours.Tag}
 		Else
-			strWhere = " where " & ColGr & "=" & FcStr(NodeEnCours.Parent.Tag) & " and " & ColFam & "=" & FcStr(NodeEnCours.Tag)
+			strWhere = " where " & ColGr & "=? and " & ColFam & "=?"
+			Valeurs = New Object() {NodeEnCours.Parent.Tag, NodeEnCours.Tag}
 		End If
-		OuvrirDataSet("select count(*) from " & TabUtil & strWhere, DsTemp)
+		Dim Adaptateur As New System.Data.OleDb.OleDbDataAdapter(Commande("select count(*) from " & TabUtil & strWhere, Valeurs))
+		Adaptateur.Fill(DsTemp)
 		If DsTemp.Tables(0).Rows(0).Item(0) > 0 Then
 			DsTemp.Dispose()
 			Obj_Res_SYP.Message(73, "")
@@ -278,8 +282,8 @@ Friend Class FrmDArboElem
 		
 		vgTransaction = vgConnexion.BeginTransaction
 		Try
-			ExecuteSQL("delete from " & TabFam & strWhere)
-			If NodeEnCours.Parent Is Nothing Then ExecuteSQL("delete from " & TabGr & strWhere)
+			Ecrire("delete from " & TabFam & strWhere, Valeurs)
+			If NodeEnCours.Parent Is Nothing Then Ecrire("delete from " & TabGr & strWhere, Valeurs)
 			vgTransaction.Commit()
 		Catch ex As Exception
 			vgTransaction.Rollback()
@@ -288,6 +292,30 @@ Friend Class FrmDArboElem
 		End Try
 		LectureArbo("")
 	End Sub
+	
+	''' <summary>
+	''' A command on vgConnexion (in vgTransaction if one is open) whose ? marks take the values
+	''' given, in order.
+	''' </summary>
+	Private Function Commande(ByVal strRequete As String, ByVal ParamArray Valeurs() As Object) As System.Data.OleDb.OleDbCommand
+		Commande = New System.Data.OleDb.OleDbCommand(strRequete, vgConnexion)
+		If Not IsNothing(vgTransaction) Then Commande.Transaction = vgTransaction
+		For i As Integer = 0 To Valeurs.Length - 1
+			Commande.Parameters.AddWithValue("p" & i, Valeurs(i))
+		Next i
+	End Function
+	
+	Private Sub Ecrire(ByVal strRequete As String, ByVal ParamArray Valeurs() As Object)
+		Commande(strRequete, Valeurs).ExecuteNonQuery()
+	End Sub
+	
+	''' <summary>
+	''' An empty designation is stored as null.
+	''' </summary>
+	Private Function Texte(ByVal Valeur As String) As Object
+		If Valeur = "" Then Return DBNull.Value
+		Return Valeur
+	End Function
 	
 	Private Sub CmdVa0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVA0.Click
 		If NumActionEnCours <> -1 Then
