@@ -205,7 +205,7 @@ CREATE TABLE public.elements (
     emailsh varchar,
     f_image varchar             -- 23
 );
-CREATE TABLE public.est_habilite (id_elem varchar, id_habilitation varchar);
+CREATE TABLE public.est_habilite (id_habilitation varchar, id_elem varchar);
 
 CREATE TABLE public.tiers (
     id_tiers varchar,           -- 0
