@@ -386,12 +386,12 @@ Friend Class FrmElements
                 Case 12
                     Dim FrmCodeBarres As New FrmCBarres
                     FrmCodeBarres.iNatureDesCB = 1
+                    vgIdElem = TxtEquip_0.Text
+                    vgLibElem = TxtEquip_1.Text
                     FrmCodeBarres.Prechargement()
                     ' RetourValide, as left by Prechargement, decides whether the barcode dialog
                     ' opens.
                     If RetourValide Then
-                        vgIdElem = TxtEquip_0.Text
-                        vgLibElem = TxtEquip_1.Text
                         FrmCodeBarres.ShowDialog()
                     Else
                         FrmCodeBarres.Close()
