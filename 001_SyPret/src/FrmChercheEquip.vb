@@ -2,7 +2,8 @@ Option Strict Off
 Option Explicit On
 ''' <summary>
 ''' Element search of the element card: returns the chosen element in vgIdElem_Info, with
-''' RetourValide.
+''' RetourValide. It ends by DialogResult: under Mono a modal window only hidden leaves its owner
+''' disabled.
 ''' </summary>
 Friend Class FrmChercheEquip
 	Inherits System.Windows.Forms.Form
@@ -65,12 +66,12 @@ Friend Class FrmChercheEquip
 		If LstvEquip.SelectedItems.Count = 0 Then Beep() : Exit Sub
 		vgIdElem_Info = LstvEquip.SelectedItems(0).Text
 		RetourValide = True
-		Me.Hide()
+		Me.DialogResult = DialogResult.OK
 	End Sub
 
 	Private Sub CmdVA1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVA1.Click
 		RetourValide = False
-		Me.Hide()
+		Me.DialogResult = DialogResult.Cancel
 	End Sub
 
 	Private Sub LstvEquip_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LstvEquip.DoubleClick
