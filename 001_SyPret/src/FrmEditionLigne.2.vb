@@ -300,10 +300,11 @@ Partial Friend Class FrmEditionLigne
 
         End Select
         
-		' Hide rather than Close keeps the controls alive, so the caller can still read them after
-		' ShowDialog returns.
+		' Ending by DialogResult rather than Close keeps the controls alive, so the caller can still
+		' read them after ShowDialog returns; a modal window only hidden leaves its caller disabled
+		' under Mono.
 		RetourValide = True
-		Me.Hide()
+		Me.DialogResult = DialogResult.OK
     End Sub
     Private Function TestDblonNS() As Boolean
 
@@ -324,9 +325,9 @@ Partial Friend Class FrmEditionLigne
     End Function
     Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
 
-        ' Cancel hides the form the same way, with RetourValide False.
+        ' Cancel ends the dialog the same way, with RetourValide False.
         RetourValide = False
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
 
 	End Sub
 
