@@ -300,9 +300,8 @@ Partial Friend Class FrmEditionLigne
 
         End Select
         
-		' Ending by DialogResult rather than Close keeps the controls alive, so the caller can still
-		' read them after ShowDialog returns; a modal window only hidden leaves its caller disabled
-		' under Mono.
+		' Ended by DialogResult, not disposed, so the caller can still read the controls after
+		' ShowDialog returns (a modal window only hidden leaves the others disabled under Mono).
 		RetourValide = True
 		Me.DialogResult = DialogResult.OK
     End Sub
@@ -325,7 +324,7 @@ Partial Friend Class FrmEditionLigne
     End Function
     Private Sub CmdVA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdVA1.Click
 
-        ' Cancel ends the dialog the same way, with RetourValide False.
+        ' Cancel ends the form the same way, with RetourValide False.
         RetourValide = False
         Me.DialogResult = DialogResult.Cancel
 
