@@ -103,6 +103,7 @@ Friend Class FrmDArboElem
 			Next
 		End With
 		rd_r.Dispose()
+		TRVDArbo.EndUpdate()
 		
 		NodeEnCours = Nothing
 		AfficheApresSelection()
@@ -113,7 +114,6 @@ Friend Class FrmDArboElem
 		TlbDArbo.Items(4).Enabled = TRVDArbo.Enabled
 		TlbDArbo.Items(6).Enabled = TRVDArbo.Enabled
 		
-		' Selected before EndUpdate, so that opening its group redraws the tree once.
 		If CleSel <> "" Then
 			Dim Trouves() As System.Windows.Forms.TreeNode = TRVDArbo.Nodes.Find(CleSel, True)
 			If Trouves.Length > 0 Then
@@ -121,7 +121,6 @@ Friend Class FrmDArboElem
 				TRVDArbo.SelectedNode = Trouves(0)
 			End If
 		End If
-		TRVDArbo.EndUpdate()
 	End Sub
 	
 	''' <summary>

@@ -144,11 +144,8 @@ Friend Class FrmRechDesti
 	Private Sub LstvResult_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LstvResult.SelectedIndexChanged
 		If LstvResult.SelectedItems.Count > 0 Then
 			If dicNoeuds.ContainsKey(LstvResult.SelectedItems(0).Name) Then
-				' Between BeginUpdate and EndUpdate, opening the node's parents redraws the tree once.
-				TRVDesti.BeginUpdate()
 				TRVDesti.SelectedNode = dicNoeuds(LstvResult.SelectedItems(0).Name)
 				TRVDesti.SelectedNode.EnsureVisible()
-				TRVDesti.EndUpdate()
 			End If
 		End If
 	End Sub
