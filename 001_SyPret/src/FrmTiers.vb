@@ -500,7 +500,7 @@ L0:
 				' Barcodes are offered only for partners with the first nature box checked.
 				' Otherwise the form beeps.
 				If C1FGTiers1.Rows.Count > 1 And ChkNature0.CheckState = System.Windows.Forms.CheckState.Checked Then
-					Dim NewForm As New FrmCBarres
+					Dim NewForm = New FrmCBarres
 					NewForm.iNatureDesCB = 0
 					NewForm.Prechargement()
 					If RetourValide Then
