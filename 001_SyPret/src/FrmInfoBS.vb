@@ -69,24 +69,6 @@ Friend Class FrmInfoBS
 		ds.Dispose()
 	End Sub
 
-	''' <summary>
-	''' Reads a query whose ? marks take the values given, in order.
-	''' </summary>
-	Private Function LireDonnees(ByVal strRequete As String, ByVal ParamArray Valeurs() As Object) As DataSet
-		Dim ds As New DataSet
-		Dim i As Integer
-		Using Commande As New System.Data.OleDb.OleDbCommand(strRequete, vgConnexion)
-			For i = 0 To Valeurs.Length - 1
-				Commande.Parameters.AddWithValue("p" & i, Valeurs(i))
-			Next i
-			If Not IsNothing(vgTransaction) Then Commande.Transaction = vgTransaction
-			Using Adaptateur As New System.Data.OleDb.OleDbDataAdapter(Commande)
-				Adaptateur.Fill(ds)
-			End Using
-		End Using
-		Return ds
-	End Function
-
 	Private Sub CmdVA0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVA0.Click
 		Me.Close()
 	End Sub

@@ -79,32 +79,4 @@ Friend Class FrmMetiersTiers
 		RetourValide = False
 		Me.Close()
 	End Sub
-
-	''' <summary>
-	''' Reads a query whose ? marks take the values given, in order.
-	''' </summary>
-	Private Function LireDonnees(ByVal strRequete As String, ByVal ParamArray Valeurs() As Object) As DataSet
-		Dim ds As New DataSet
-		Using Commande As System.Data.OleDb.OleDbCommand = Preparer(strRequete, Valeurs)
-			Using Adaptateur As New System.Data.OleDb.OleDbDataAdapter(Commande)
-				Adaptateur.Fill(ds)
-			End Using
-		End Using
-		Return ds
-	End Function
-
-	Private Sub EcrireDonnees(ByVal strRequete As String, ByVal ParamArray Valeurs() As Object)
-		Using Commande As System.Data.OleDb.OleDbCommand = Preparer(strRequete, Valeurs)
-			Commande.ExecuteNonQuery()
-		End Using
-	End Sub
-
-	Private Function Preparer(ByVal strRequete As String, ByVal Valeurs() As Object) As System.Data.OleDb.OleDbCommand
-		Dim i As Integer
-		Preparer = New System.Data.OleDb.OleDbCommand(strRequete, vgConnexion)
-		For i = 0 To Valeurs.Length - 1
-			Preparer.Parameters.AddWithValue("p" & i, Valeurs(i))
-		Next i
-		If Not IsNothing(vgTransaction) Then Preparer.Transaction = vgTransaction
-	End Function
 End Class

@@ -185,7 +185,7 @@ Public Class AdminTests
     Public Sub A6_ExportXML_QuatreFichiersDesTables()
         Pilote.BaseNeuve()
         Pilote.Executer("insert into intervenants(idinterv,nominterv,printerv,present) values('ADM-I1','DURAND','Paul',1),('ADM-I2','MARTIN','Luc',0)")
-        Pilote.Executer("insert into elements(id_elem,des_elem,utilisable,niv) values('ADM-X1','Banc ADM',1,1)")
+        Pilote.Executer("insert into elements(id_elem,des_elem,utilisable,niv,int_ext,pn1) values('ADM-X1','Banc ADM',1,1,0,'ADM-X1')")
         Pilote.Executer("insert into ad_stockage(id_mag,id_adr,des_adr) values('ADM-M','ADM-A1','Etagère ADM')")
         Dim p As Pilote = Nothing
         Dim f = Pilote.AdminConnecte(p)
