@@ -27,7 +27,8 @@ Public Class PretsTests
                 Pilote.Executer("update relancesauto set gestrelauto=0")
                 If p IsNot Nothing Then p.Dispose()
             End Try
-            Dim mail = smtp.Recus.FirstOrDefault(Function(m) m.Contains("Subject: PRT-02"))
+            Assert.True(smtp.Attendre(1))
+            Dim mail = smtp.Sessions.FirstOrDefault(Function(m) m.Contains("Subject: PRT-02"))
             Assert.NotNull(mail)
             Assert.Contains("<empr02@exemple.fr>", mail)
             Assert.Contains("<serv02@exemple.fr>", mail)
@@ -491,58 +492,4 @@ Public Class PretsTests
         Pilote.Executer("update pieces set qt_dispo=qt_dispo-@p1,qt_pret=qt_pret+@p1 where id_piece=@p0", piece, q)
         If ns IsNot Nothing Then Pilote.Executer("update uniques set etat_u=1,elemreserv=@p2,nbpractuel=1 where id_piece=@p0 and num_serie=@p1", piece, ns, elem)
     End Sub
-
-    ''' <summary>Serveur SMTP minimal sur 127.0.0.1 : garde chaque message reçu (enveloppe et données).</summary>
-    Private NotInheritable Class ServeurSmtp
-        Implements IDisposable
-        Private ReadOnly ecoute As New TcpListener(IPAddress.Loopback, 0)
-        Public ReadOnly Recus As New List(Of String)
-        Public ReadOnly Port As Integer
-
-        Public Sub New()
-            ecoute.Start()
-            Port = DirectCast(ecoute.LocalEndpoint, IPEndPoint).Port
-            Dim t As New Thread(AddressOf Servir) With {.IsBackground = True}
-            t.Start()
-        End Sub
-
-        Private Sub Servir()
-            Try
-                Do
-                    Using client = ecoute.AcceptTcpClient(), flux = client.GetStream(), r As New StreamReader(flux), w As New StreamWriter(flux) With {.AutoFlush = True, .NewLine = vbCrLf}
-                        w.WriteLine("220 essai")
-                        Dim mail As New Text.StringBuilder()
-                        Dim donnees = False
-                        Do
-                            Dim l = r.ReadLine()
-                            If l Is Nothing Then Exit Do
-                            If donnees AndAlso l = "." Then
-                                donnees = False
-                                SyncLock Recus
-                                    Recus.Add(mail.ToString())
-                                End SyncLock
-                                w.WriteLine("250 OK")
-                            ElseIf donnees Then
-                                mail.AppendLine(l)
-                            ElseIf l.StartsWith("DATA") Then
-                                donnees = True
-                                w.WriteLine("354 suite")
-                            ElseIf l.StartsWith("QUIT") Then
-                                w.WriteLine("221 fin")
-                                Exit Do
-                            Else
-                                mail.AppendLine(l)
-                                w.WriteLine("250 OK")
-                            End If
-                        Loop
-                    End Using
-                Loop
-            Catch
-            End Try
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            ecoute.Stop()
-        End Sub
-    End Class
 End Class
