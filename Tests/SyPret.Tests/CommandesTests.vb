@@ -242,25 +242,27 @@ Public Class CommandesTests
             Assert.Equal(0L, Pilote.Valeur("select count(*) from stock where id_piece='PA26' and id_adr='A1'"))
             Assert.Equal("A2", Pilote.Valeur("select idadr from mvts_pieces where numcde='CDE26V' and type_mvt=1"))
 
-            ' Changer la ligne : 8 à 12 au lieu de 10 à 10 ; les 3 reçues sont repassées au nouveau prix.
+            ' Changer la ligne : 8 à 12.6 au lieu de 10 à 10 ; les 3 reçues sont repassées au nouveau prix.
+            ' Le prix est écrit en Single (12.6000003814697) : la somme des lignes lue à la fermeture
+            ' a plus de chiffres qu'un Decimal n'en tient.
             p.Sur(l, Sub() Grille(l, "C1FGLignes").Row = 1)
             p.Cliquer(l, "_TlbFonctions_Button3")
             r = p.Fenetre("FrmLigneLivr")
             p.Cliquer(r, "CmdModif")
             Dim m = p.Fenetre("FrmModifLigneCde")
             p.Saisir(m, "TxtPieces0", "8")
-            p.Saisir(m, "TxtPieces1", "12")
+            p.Saisir(m, "TxtPieces1", "12.6")
             p.Cliquer(m, "CmdVA0")
             Fermee(p, "FrmModifLigneCde")
             p.Cliquer(r, "CmdVA1")
             Fermee(p, "FrmLigneLivr")
             p.Cliquer(l, "_TlbLignes_Button3")
             Fermee(p, "FrmLivraisons")
-            Assert.Equal(5.0, Nombre("select qt_alivrer from lignes where n_cde='CDE26V' and vol_cde=8 and prix=12 and qt_livr=3"))
-            Assert.Equal(5.0, Nombre("select qt_cde from pieces where id_piece='PA26' and qte_stock=3 and prix=12"))
+            Assert.Equal(5.0, Nombre("select qt_alivrer from lignes where n_cde='CDE26V' and vol_cde=8 and round(prix, 2)=12.6 and qt_livr=3"))
+            Assert.Equal(5.0, Nombre("select qt_cde from pieces where id_piece='PA26' and qte_stock=3 and round(prix, 2)=12.6"))
             Assert.Equal(-3.0, Nombre("select qte from mvts_pieces where numcde='CDE26V' and type_mvt=4 and prix=10"))
             Assert.Equal(2.0, Nombre("select count(*) from mvts_pieces where numcde='CDE26V' and type_mvt=1"))
-            Assert.Equal(3.0, Nombre("select etat_cde from commandes where n_cde='CDE26V' and mt_cde=96"))
+            Assert.Equal(100.8, Nombre("select round(mt_cde, 2) from commandes where n_cde='CDE26V' and etat_cde=3"))
         End Using
     End Sub
 

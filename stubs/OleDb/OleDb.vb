@@ -6,7 +6,14 @@
 ' User ID=...;Password=..." becomes an Npgsql one, and the positional ? marks become parameters.
 ' Inside a transaction each statement runs under a savepoint, so a failed statement undoes only
 ' itself and the transaction goes on, as on the engine the type-2 SQL was written for.
+' A numeric value with more digits than a Decimal holds (PostgreSQL keeps every digit of a product
+' or quotient) is read rounded to a Decimal, as the engines the programs were written for give it.
 Imports Npgsql
+Imports Npgsql.BackendMessages
+Imports Npgsql.PostgresTypes
+Imports Npgsql.TypeHandlers.NumericHandlers
+Imports Npgsql.TypeHandling
+Imports Npgsql.TypeMapping
 
 Namespace Global.System.Data.OleDb
 
@@ -16,6 +23,13 @@ Namespace Global.System.Data.OleDb
         Private strChaine As String = ""
         Friend Npg As New NpgsqlConnection()
         Friend TransactionActive As OleDbTransaction
+
+        Shared Sub New()
+            NpgsqlConnection.GlobalTypeMapper.AddMapping(New NpgsqlTypeMappingBuilder With {
+                .PgTypeName = "numeric", .NpgsqlDbType = NpgsqlTypes.NpgsqlDbType.Numeric,
+                .DbTypes = {DbType.Decimal, DbType.VarNumeric}, .ClrTypes = {GetType(Decimal)},
+                .InferredDbType = DbType.Decimal, .TypeHandlerFactory = New FabriqueNumericArrondi()}.Build())
+        End Sub
 
         Public Sub New()
         End Sub
@@ -234,6 +248,45 @@ Namespace Global.System.Data.OleDb
 
         Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
+    End Class
+
+    Friend Class FabriqueNumericArrondi
+        Inherits NpgsqlTypeHandlerFactory(Of Decimal)
+
+        Public Overrides Function Create(ByVal pgType As PostgresType, ByVal conn As NpgsqlConnection) As NpgsqlTypeHandler(Of Decimal)
+            Return New NumericArrondi(pgType)
+        End Function
+    End Class
+
+    ' Binary numeric: digit count, weight, sign, display scale, then digits in base 10000, the first
+    ' one weighing 10000^weight. Digits past what a Decimal holds are dropped, and the display
+    ' scale is kept as far as it fits.
+    Friend Class NumericArrondi
+        Inherits NumericHandler
+
+        Public Sub New(ByVal pgType As PostgresType)
+            MyBase.New(pgType)
+        End Sub
+
+        Public Overrides Function Read(ByVal buf As NpgsqlReadBuffer, ByVal len As Integer, Optional ByVal fieldDescription As FieldDescription = Nothing) As Decimal
+            Dim nbChiffres As Integer = buf.ReadInt16()
+            Dim poids As Integer = buf.ReadInt16()
+            Dim signe As Integer = buf.ReadUInt16()
+            Dim echelle As Integer = buf.ReadUInt16()
+            If signe = &HC000 Then Throw New InvalidCastException("numeric NaN")
+            Dim valeur As New Decimal(0, 0, 0, False, CByte(Math.Min(echelle, 28)))
+            For i As Integer = 0 To nbChiffres - 1
+                Dim chiffre As Integer = buf.ReadInt16()
+                Dim e As Integer = poids - i
+                If e >= 0 Then
+                    valeur += chiffre * CDec(Math.Pow(10000, e))
+                ElseIf e >= -7 Then
+                    valeur += New Decimal(chiffre, 0, 0, False, CByte(-4 * e))
+                End If
+            Next
+            valeur = Decimal.Round(valeur, Math.Min(echelle, 28))
+            Return If(signe = &H4000, -valeur, valeur)
+        End Function
     End Class
 
     ' The one provider there is: the type-2 provider name, served by PostgreSQL.
