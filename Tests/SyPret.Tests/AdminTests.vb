@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>A2 à A9 : les travaux d'AdminSyPret, depuis son démarrage.</summary>
@@ -24,7 +23,7 @@ Public Class AdminTests
 
     ''' <summary>Clic sur un contrôle sans PerformClick (étiquette).</summary>
     Private Shared Sub ClicEtiquette(p As Pilote, f As Form, nom As String)
-        p.Sur(f, Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Pilote.Ctl(f, nom), {EventArgs.Empty}))
+        p.Sur(f, Sub() Pilote.Evenement(Pilote.Ctl(f, nom), "OnClick", EventArgs.Empty))
     End Sub
 
     Private Shared Function Texte(p As Pilote, f As Form, nom As String) As String

@@ -68,7 +68,7 @@ Public Class CommandesTests
 
     ''' <summary>Clique une case à cocher comme l'utilisateur : elle change d'état et lève Click.</summary>
     Private Shared Sub Cocher(p As Pilote, f As Form, nom As String)
-        p.Sur(f, Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Pilote.Ctl(f, nom), {EventArgs.Empty}))
+        p.Sur(f, Sub() Pilote.Evenement(Pilote.Ctl(f, nom), "OnClick", EventArgs.Empty))
     End Sub
 
     ''' <summary>Un montant tel que le programme l'affiche (deux décimales).</summary>
@@ -326,8 +326,7 @@ Public Class CommandesTests
             p.Cliquer(m, "_TlbCdes_Button15")
             Dim c = p.Fenetre("FrmCBarres")
             Dim g = Grille(c, "C1FGPieces")
-            ' Xvfb n'a pas de gestionnaire de fenêtres : l'activation qu'il ferait est levée ici.
-            p.Sur(c, Sub() GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty}))
+            p.Activer(c)
             Assert.True(p.Attendre(c, Function() g.Rows.Count = 2))
             Assert.Equal("PE27 " & N2(3), p.Lire(c, Function() g(1, 0) & " " & g.GetDataDisplay(1, 3)))
             p.Cliquer(c, "_TlbPieces_Button5")

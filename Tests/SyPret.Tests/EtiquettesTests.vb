@@ -55,8 +55,7 @@ Public Class EtiquettesTests
         ChoisirNoeud(p, m, Pilote.Ctl(m, "TRVMagasins"), x & "-MAG")
         p.Cliquer(m, "_TlbMagasins_Button9")
         Dim e = DirectCast(p.Fenetre("FrmCBarres"), SyPret.FrmCBarres)
-        ' sans gestionnaire de fenêtres, Xvfb n'active aucune fenêtre : l'activation que ferait le clic de l'utilisateur
-        p.Sur(e, Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(e, {EventArgs.Empty}))
+        p.Activer(e)
         p.Sur(e, Sub() e.CboModeles.SelectedItem = "ETQ-" & x)
         Return e
     End Function

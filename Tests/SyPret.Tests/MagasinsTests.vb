@@ -61,17 +61,6 @@ Public Class MagasinsTests
         Return avant
     End Function
 
-    ''' <summary>Xvfb n'a pas de gestionnaire de fenêtres : l'activation qu'il ferait est levée ici.</summary>
-    Private Shared Sub Activer(p As Pilote, f As Form)
-        p.Sur(f, Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
-    End Sub
-
-    ''' <summary>Clic droit sur la ligne choisie d'une grille (le menu des pièces s'y attache).</summary>
-    Private Shared Sub ClicDroit(p As Pilote, fm As Form, grille As String)
-        Dim g = Pilote.Ctl(fm, grille)
-        p.Sur(fm, Sub() g.GetType().GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)}))
-    End Sub
-
     ''' <summary>Vrai quand la fenêtre reçoit de nouveau clavier et souris (Mono la désactive le temps d'une fenêtre modale).</summary>
     Private Shared Function Utilisable(p As Pilote, f As Form) As Boolean
         Dim xp = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
@@ -105,7 +94,7 @@ Public Class MagasinsTests
 
                 p.Cliquer(fp, "_TlbPieces_Button13")
                 Dim cb = p.Fenetre("FrmCBarres")
-                Activer(p, cb)
+                p.Activer(cb)
                 Assert.True(p.Attendre(cb, Function() Lignes(p, cb, "C1FGPieces") = 1))
                 Assert.Equal("MGP19", p.Lire(cb, Function() CStr(DirectCast(Pilote.Ctl(cb, "C1FGPieces"), C1.Win.C1FlexGrid.C1FlexGrid).Item(1, 0))))
             End Using
@@ -134,7 +123,7 @@ Public Class MagasinsTests
             Dim m = Magasins(p, f)
             Choisir(p, m, "MG20A1")
             Ligne(p, m, "C1FGStocks", "MGP20A")
-            ClicDroit(p, m, "C1FGStocks")
+            p.ClicDroit(m, Pilote.Ctl(m, "C1FGStocks"))
             p.Sur(m, Sub() m.ContextMenuStrip.Items("MnuPiecesF1").PerformClick())
             Dim fi = p.Fenetre("FrmInformationPiece")
             Assert.Equal("MGP20A", p.Lire(fi, Function() Pilote.Ctl(fi, "TxtPieces0").Text))
@@ -450,7 +439,7 @@ Public Class MagasinsTests
 
                 p.Cliquer(m, "_TlbMagasins_Button9")
                 Dim cb = p.Fenetre("FrmCBarres")
-                Activer(p, cb)
+                p.Activer(cb)
                 Assert.True(p.Attendre(cb, Function() Lignes(p, cb, "C1FGPieces") = 1))
                 Dim g = DirectCast(Pilote.Ctl(cb, "C1FGPieces"), C1.Win.C1FlexGrid.C1FlexGrid)
                 Assert.Equal("MGP23", p.Lire(cb, Function() CStr(g.Item(1, 0))))

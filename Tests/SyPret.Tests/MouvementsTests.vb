@@ -69,7 +69,7 @@ Public Class MouvementsTests
 
     ''' <summary>Un geste de l'utilisateur sur un contrôle : OnClick, OnMouseDown, OnMouseMove... avec ses arguments.</summary>
     Private Shared Sub Geste(p As Pilote, f As Form, nom As String, methode As String, Optional e As EventArgs = Nothing)
-        p.Sur(f, Sub() GetType(Control).GetMethod(methode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Pilote.Ctl(f, nom), {If(e, EventArgs.Empty)}))
+        p.Sur(f, Sub() Pilote.Evenement(Pilote.Ctl(f, nom), methode, If(e, EventArgs.Empty)))
     End Sub
 
     ''' <summary>

@@ -15,7 +15,7 @@ Public Class PiecesTests
     Private Shared Sub ChoisirNoeud(p As Pilote, f As Form, arbre As String, cle As String)
         p.Sur(f, Sub()
                      Dim t = DirectCast(Pilote.Ctl(f, arbre), TreeView)
-                     Evenement(t, "OnAfterSelect", New TreeViewEventArgs(t.Nodes.Find(cle, True)(0), TreeViewAction.ByMouse))
+                     Pilote.Evenement(t, "OnAfterSelect", New TreeViewEventArgs(t.Nodes.Find(cle, True)(0), TreeViewAction.ByMouse))
                  End Sub)
         p.Cliquer(f, "CmdVA0")
     End Sub
@@ -28,12 +28,7 @@ Public Class PiecesTests
     ''' <summary>Lecture d'un code-barres dans un champ : les caractères puis Entrée.</summary>
     Private Shared Sub Scanner(p As Pilote, f As Form, nom As String, texte As String)
         p.Saisir(f, nom, texte)
-        p.Sur(f, Sub() Evenement(Pilote.Ctl(f, nom), "OnKeyPress", New KeyPressEventArgs(ChrW(13))))
-    End Sub
-
-    ''' <summary>Déclenche un événement d'un contrôle (OnClick, OnKeyPress...), comme le ferait la souris ou le clavier.</summary>
-    Private Shared Sub Evenement(c As Control, methode As String, e As EventArgs)
-        c.GetType().GetMethod(methode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
+        p.Sur(f, Sub() Pilote.Evenement(Pilote.Ctl(f, nom), "OnKeyPress", New KeyPressEventArgs(ChrW(13))))
     End Sub
 
     ''' <summary>Clique dans une grille la ligne dont la première colonne vaut cle.</summary>
@@ -41,7 +36,7 @@ Public Class PiecesTests
         p.Sur(f, Sub()
                      Dim g As Object = Pilote.Ctl(f, grille)
                      g.Row = g.FindRow(cle, 1, 0, False, True, False)
-                     Evenement(g, "OnClick", EventArgs.Empty)
+                     Pilote.Evenement(g, "OnClick", EventArgs.Empty)
                  End Sub)
     End Sub
 
@@ -51,9 +46,9 @@ Public Class PiecesTests
                      Dim g = Pilote.Ctl(f, grille)
                      Dim rect As Drawing.Rectangle = g.GetType().GetMethod("CellRect", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {r, c})
                      Dim e As New MouseEventArgs(MouseButtons.Left, 1, rect.X + rect.Width \ 2, rect.Y + rect.Height \ 2, 0)
-                     Evenement(g, "OnMouseDown", e)
-                     Evenement(g, "OnMouseUp", e)
-                     Evenement(g, "OnClick", e)
+                     Pilote.Evenement(g, "OnMouseDown", e)
+                     Pilote.Evenement(g, "OnMouseUp", e)
+                     Pilote.Evenement(g, "OnClick", e)
                  End Sub)
     End Sub
 

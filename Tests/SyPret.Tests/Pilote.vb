@@ -95,6 +95,21 @@ Public Class Pilote
         Return DirectCast(f.Invoke(fn), T)
     End Function
 
+    ''' <summary>Lève un événement protégé d'un contrôle (OnClick, OnMouseDown, OnKeyPress...), comme le ferait la souris ou le clavier.</summary>
+    Public Shared Sub Evenement(c As Control, methode As String, e As EventArgs)
+        c.GetType().GetMethod(methode, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>Xvfb n'a pas de gestionnaire de fenêtres : l'activation qu'il ferait est levée ici.</summary>
+    Public Sub Activer(f As Form)
+        Sur(f, Sub() Evenement(f, "OnActivated", EventArgs.Empty))
+    End Sub
+
+    ''' <summary>Clic droit sur la ligne courante d'une grille : le programme y accroche son menu contextuel.</summary>
+    Public Sub ClicDroit(f As Form, g As Control)
+        Sur(f, Sub() Evenement(g, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)))
+    End Sub
+
     Public Shared Function Ctl(f As Control, nom As String) As Control
         Dim t = f.Controls.Find(nom, True)
         If t.Length = 0 Then Throw New ArgumentException("Contrôle " & nom & " absent de " & f.Name)

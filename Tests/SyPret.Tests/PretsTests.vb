@@ -1,6 +1,5 @@
 Imports System.Net
 Imports System.Net.Sockets
-Imports System.Reflection
 Imports System.Text.RegularExpressions
 Imports System.Threading
 Imports C1.Win.C1FlexGrid
@@ -252,7 +251,7 @@ Public Class PretsTests
         Try
             Dim g = Gestion(p)
             ' seuls les prêts soldés se facturent
-            p.Sur(g, Sub() Appeler(Pilote.Ctl(g, "ChkEtat3"), "OnClick", EventArgs.Empty))
+            p.Sur(g, Sub() Pilote.Evenement(Pilote.Ctl(g, "ChkEtat3"), "OnClick", EventArgs.Empty))
             ChoisirPret(p, g, "PRT-36N")
             p.Cliquer(g, "TlbPrets_Button14")
             Assert.Contains(SyPret.LireChaine(899), p.Repondre())
@@ -305,7 +304,7 @@ Public Class PretsTests
             ChoisirPret(p, g, "PRT-04")
             Dim prets = Grille(g, "C1FGPrets")
             p.Sur(g, Sub() prets.Col = 4)
-            ClicDroit(p, g, prets)
+            p.ClicDroit(g, prets)
             Menu(p, g, "MnuBSF4")
             Dim ligne = p.Lire(g, Function() Clipboard.GetText())
             Assert.Matches("\tPRT04E - Emprunteur PRT04E\t[^\t]+\tPRT-04\t", ligne)
@@ -318,7 +317,7 @@ Public Class PretsTests
             Menu(p, g, "MnuBSF5")
             Dim apercu = FenetreTitree(g.Text)
             p.Sur(apercu, Sub() apercu.Close())
-            ClicDroit(p, g, Grille(g, "C1FGLignes"))
+            p.ClicDroit(g, Grille(g, "C1FGLignes"))
             Menu(p, g, "MnuPiecesF2")
             Assert.True(p.Attendre(g, Function() File.Exists(marque)))
             Menu(p, g, "MnuPiecesF6")
@@ -340,7 +339,7 @@ Public Class PretsTests
             Dim e = p.Fenetre("FrmElements")
             Dim arbre = Grille(e, "C1FGDesti")
             p.Sur(e, Sub() arbre.Row = LigneDe(arbre, 0, "PRT04F"))
-            ClicDroit(p, e, arbre)
+            p.ClicDroit(e, arbre)
             Menu(p, e, "MnuElementsF2")
             Assert.True(p.Attendre(e, Function() File.Exists(marque)))
             Menu(p, e, "MnuElementsF1")
@@ -356,13 +355,8 @@ Public Class PretsTests
         p.Sur(g, Sub()
                      Dim prets = Grille(g, "C1FGPrets")
                      prets.Row = LigneDe(prets, 4, num)
-                     Appeler(prets, "OnClick", EventArgs.Empty)
+                     Pilote.Evenement(prets, "OnClick", EventArgs.Empty)
                  End Sub)
-    End Sub
-
-    ''' <summary>Clic droit sur la ligne courante d'une grille : la fenêtre prend le menu contextuel partagé.</summary>
-    Private Shared Sub ClicDroit(p As Pilote, f As Form, g As C1FlexGrid)
-        p.Sur(f, Sub() Souris(g, "OnMouseDown", 5, 5, MouseButtons.Right))
     End Sub
 
     ''' <summary>Choisit un article du menu contextuel de la fenêtre (il peut ouvrir une fenêtre modale).</summary>
@@ -389,10 +383,6 @@ Public Class PretsTests
         Process.Start("chmod", "+x """ & f & """").WaitForExit()
         Return f
     End Function
-
-    Private Shared Sub Appeler(c As Control, methode As String, e As EventArgs)
-        GetType(Control).GetMethod(methode, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {e})
-    End Sub
 
     ''' <summary>Connexion (avec le dossier des signatures si demandé), puis la gestion des prêts.</summary>
     Private Shared Function Gestion(ByRef p As Pilote, Optional signatures As Boolean = False) As Form
@@ -449,7 +439,7 @@ Public Class PretsTests
     End Sub
 
     Private Shared Sub Souris(c As Control, methode As String, x As Integer, y As Integer, Optional bouton As MouseButtons = MouseButtons.Left)
-        Appeler(c, methode, New MouseEventArgs(bouton, 1, x, y, 0))
+        Pilote.Evenement(c, methode, New MouseEventArgs(bouton, 1, x, y, 0))
     End Sub
 
     Private Shared Function Nul(v As Object) As Object

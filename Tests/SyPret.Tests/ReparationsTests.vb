@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ''' <summary>J29 à J32 : lots de réparation et de vérification, retours, planning des vérifications.</summary>
 Public Class ReparationsTests
@@ -50,7 +49,7 @@ Public Class ReparationsTests
 
     ''' <summary>Clique une case à cocher ou une option comme à la souris (Click, après le changement d'état).</summary>
     Private Shared Sub Cocher(p As Pilote, f As Form, nom As String)
-        p.Sur(f, Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Pilote.Ctl(f, nom), New Object() {EventArgs.Empty}))
+        p.Sur(f, Sub() Pilote.Evenement(Pilote.Ctl(f, nom), "OnClick", EventArgs.Empty))
     End Sub
 
     Private Shared Function Jour(j As Integer) As String
