@@ -555,37 +555,87 @@ CREATE TABLE public.retours (
     commentaire varchar
 );
 
--- ===================================================================== deleting a header deletes its lines
+-- ===================================================================== keys and references
 
-CREATE FUNCTION public.suppr_lignes() RETURNS trigger LANGUAGE plpgsql AS $$
-BEGIN
-    IF TG_TABLE_NAME = 'commandes' THEN
-        DELETE FROM public.lignes WHERE n_cde = OLD.n_cde;
-    ELSIF TG_TABLE_NAME = 'reparations' THEN
-        DELETE FROM public.lignes_repa WHERE id_repa = OLD.id_repa;
-    END IF;
-    RETURN OLD;
-END $$;
-CREATE TRIGGER commandes_lignes AFTER DELETE ON public.commandes FOR EACH ROW EXECUTE FUNCTION public.suppr_lignes();
-CREATE TRIGGER reparations_lignes AFTER DELETE ON public.reparations FOR EACH ROW EXECUTE FUNCTION public.suppr_lignes();
+-- Keys: an insert with an empty (null) or repeated code is refused, and the program shows its
+-- error message.
+ALTER TABLE public.utilisateurs ADD PRIMARY KEY (id_util);
+ALTER TABLE public.mod_cb ADD PRIMARY KEY (id_modcb);
+ALTER TABLE public.etats ADD PRIMARY KEY (id_etat);
+ALTER TABLE public.marques ADD PRIMARY KEY (id_marque);
+ALTER TABLE public.habilitations ADD PRIMARY KEY (id_habilitation);
+ALTER TABLE public.metiers_tiers ADD PRIMARY KEY (id_mt);
+ALTER TABLE public.devises ADD PRIMARY KEY (id_devise);
+ALTER TABLE public.intervenants ADD PRIMARY KEY (idinterv);
+ALTER TABLE public.frequences ADD PRIMARY KEY (id_freq);
+ALTER TABLE public.u_stocks ADD PRIMARY KEY (id_unit);
+ALTER TABLE public.affaires ADD PRIMARY KEY (id_affaire);
+ALTER TABLE public.zmag ADD PRIMARY KEY (id_zmag);
+ALTER TABLE public.centre_charge ADD PRIMARY KEY (id_cc);
+ALTER TABLE public.adr_fact ADD PRIMARY KEY (id_adrfact);
+ALTER TABLE public.adr_livr ADD PRIMARY KEY (id_adrlivr);
+ALTER TABLE public.gr_felem ADD PRIMARY KEY (id_grpfam);
+ALTER TABLE public.felem ADD PRIMARY KEY (id_grpfam, id_felem);
+ALTER TABLE public.grf_pieces ADD PRIMARY KEY (id_grfp);
+ALTER TABLE public.fpieces ADD PRIMARY KEY (id_grfp, id_fp);
+ALTER TABLE public.elements ADD PRIMARY KEY (id_elem);
+ALTER TABLE public.tiers ADD PRIMARY KEY (id_tiers);
+ALTER TABLE public.pieces ADD PRIMARY KEY (id_piece);
+ALTER TABLE public.magasins ADD PRIMARY KEY (id_mag);
+ALTER TABLE public.ad_stockage ADD PRIMARY KEY (id_mag, id_adr);
+ALTER TABLE public.commandes ADD PRIMARY KEY (n_cde);
+ALTER TABLE public.reparations ADD PRIMARY KEY (id_repa);
+ALTER TABLE public.prets ADD PRIMARY KEY (id_elem, num_pr);
 
--- ===================================================================== a renamed store or location carries its own
-
--- FrmMagasins renames a store (magasins.id_mag) or a location (ad_stockage.id_adr) and follows
--- it itself in the parts' default location and in its tree; its locations, the stock held there
--- and the serial units stored there follow here.
-CREATE FUNCTION public.renommer_lieu() RETURNS trigger LANGUAGE plpgsql AS $$
-BEGIN
-    IF TG_TABLE_NAME = 'magasins' THEN
-        UPDATE public.ad_stockage SET id_mag = NEW.id_mag WHERE id_mag = OLD.id_mag;
-    ELSE
-        UPDATE public.stock SET id_mag = NEW.id_mag, id_adr = NEW.id_adr WHERE id_mag = OLD.id_mag AND id_adr = OLD.id_adr;
-        UPDATE public.uniques SET id_mag = NEW.id_mag, id_adr = NEW.id_adr WHERE id_mag = OLD.id_mag AND id_adr = OLD.id_adr;
-    END IF;
-    RETURN NEW;
-END $$;
-CREATE TRIGGER magasins_renommer AFTER UPDATE OF id_mag ON public.magasins FOR EACH ROW WHEN (OLD.id_mag IS DISTINCT FROM NEW.id_mag) EXECUTE FUNCTION public.renommer_lieu();
-CREATE TRIGGER ad_stockage_renommer AFTER UPDATE OF id_mag, id_adr ON public.ad_stockage FOR EACH ROW WHEN (OLD.id_mag IS DISTINCT FROM NEW.id_mag OR OLD.id_adr IS DISTINCT FROM NEW.id_adr) EXECUTE FUNCTION public.renommer_lieu();
+-- References: a record is not deleted while rows use it (the program then shows message 73),
+-- and a changed code carries over to the rows that use it. The program clears some uses itself
+-- before a delete (staff, frequencies, zones, cost centres, addresses) and follows a renamed
+-- code itself in history and pending imports (mvts_pieces, pieces_sorties, retours), which
+-- therefore have no reference. The lines of an order, a repair batch or a loan, a loan's issue
+-- locations and reminders, and a third party's or element's own lists go with their record.
+ALTER TABLE public.magasins ADD FOREIGN KEY (id_zmag) REFERENCES public.zmag (id_zmag) ON UPDATE CASCADE;
+ALTER TABLE public.ad_stockage ADD FOREIGN KEY (id_mag) REFERENCES public.magasins (id_mag) ON UPDATE CASCADE;
+ALTER TABLE public.stock ADD FOREIGN KEY (id_mag, id_adr) REFERENCES public.ad_stockage (id_mag, id_adr) ON UPDATE CASCADE;
+ALTER TABLE public.uniques ADD FOREIGN KEY (id_mag, id_adr) REFERENCES public.ad_stockage (id_mag, id_adr) ON UPDATE CASCADE;
+ALTER TABLE public.stock ADD FOREIGN KEY (id_piece) REFERENCES public.pieces (id_piece) ON UPDATE CASCADE;
+ALTER TABLE public.uniques ADD FOREIGN KEY (id_piece) REFERENCES public.pieces (id_piece) ON UPDATE CASCADE;
+ALTER TABLE public.lignes ADD FOREIGN KEY (id_piece) REFERENCES public.pieces (id_piece) ON UPDATE CASCADE;
+ALTER TABLE public.lignes_prets ADD FOREIGN KEY (id_piece) REFERENCES public.pieces (id_piece) ON UPDATE CASCADE;
+ALTER TABLE public.lignes_repa ADD FOREIGN KEY (id_piece) REFERENCES public.pieces (id_piece) ON UPDATE CASCADE;
+ALTER TABLE public.catalogues ADD FOREIGN KEY (id_piece) REFERENCES public.pieces (id_piece) ON UPDATE CASCADE ON DELETE CASCADE;
+ALTER TABLE public.necessite ADD FOREIGN KEY (id_piece) REFERENCES public.pieces (id_piece) ON UPDATE CASCADE ON DELETE CASCADE;
+ALTER TABLE public.pieces ADD FOREIGN KEY (id_marque) REFERENCES public.marques (id_marque) ON UPDATE CASCADE;
+ALTER TABLE public.pieces ADD FOREIGN KEY (id_unit) REFERENCES public.u_stocks (id_unit) ON UPDATE CASCADE;
+ALTER TABLE public.pieces ADD FOREIGN KEY (id_freq) REFERENCES public.frequences (id_freq) ON UPDATE CASCADE;
+ALTER TABLE public.uniques ADD FOREIGN KEY (id_freq) REFERENCES public.frequences (id_freq) ON UPDATE CASCADE;
+ALTER TABLE public.pieces ADD FOREIGN KEY (idinterv) REFERENCES public.intervenants (idinterv) ON UPDATE CASCADE;
+ALTER TABLE public.uniques ADD FOREIGN KEY (idinterv) REFERENCES public.intervenants (idinterv) ON UPDATE CASCADE;
+ALTER TABLE public.prets ADD FOREIGN KEY (idinterv) REFERENCES public.intervenants (idinterv) ON UPDATE CASCADE;
+ALTER TABLE public.uniques ADD FOREIGN KEY (id_etat) REFERENCES public.etats (id_etat) ON UPDATE CASCADE;
+ALTER TABLE public.necessite ADD FOREIGN KEY (id_habilitation) REFERENCES public.habilitations (id_habilitation) ON UPDATE CASCADE;
+ALTER TABLE public.est_habilite ADD FOREIGN KEY (id_habilitation) REFERENCES public.habilitations (id_habilitation) ON UPDATE CASCADE;
+ALTER TABLE public.est_habilite ADD FOREIGN KEY (id_elem) REFERENCES public.elements (id_elem) ON UPDATE CASCADE ON DELETE CASCADE;
+ALTER TABLE public.metiers_de ADD FOREIGN KEY (id_mt) REFERENCES public.metiers_tiers (id_mt) ON UPDATE CASCADE;
+ALTER TABLE public.metiers_de ADD FOREIGN KEY (id_tiers) REFERENCES public.tiers (id_tiers) ON UPDATE CASCADE ON DELETE CASCADE;
+ALTER TABLE public.contacts ADD FOREIGN KEY (id_tiers) REFERENCES public.tiers (id_tiers) ON UPDATE CASCADE ON DELETE CASCADE;
+ALTER TABLE public.catalogues ADD FOREIGN KEY (id_tiers) REFERENCES public.tiers (id_tiers) ON UPDATE CASCADE ON DELETE CASCADE;
+ALTER TABLE public.commandes ADD FOREIGN KEY (id_tiers) REFERENCES public.tiers (id_tiers) ON UPDATE CASCADE;
+ALTER TABLE public.reparations ADD FOREIGN KEY (id_tiers) REFERENCES public.tiers (id_tiers) ON UPDATE CASCADE;
+ALTER TABLE public.uniques ADD FOREIGN KEY (id_tiers) REFERENCES public.tiers (id_tiers) ON UPDATE CASCADE;
+ALTER TABLE public.tiers ADD FOREIGN KEY (id_devise) REFERENCES public.devises (id_devise) ON UPDATE CASCADE;
+ALTER TABLE public.commandes ADD FOREIGN KEY (id_devise) REFERENCES public.devises (id_devise) ON UPDATE CASCADE;
+ALTER TABLE public.reparations ADD FOREIGN KEY (id_devise) REFERENCES public.devises (id_devise) ON UPDATE CASCADE;
+ALTER TABLE public.catalogues ADD FOREIGN KEY (devise) REFERENCES public.devises (id_devise) ON UPDATE CASCADE;
+ALTER TABLE public.commandes ADD FOREIGN KEY (id_cc) REFERENCES public.centre_charge (id_cc) ON UPDATE CASCADE;
+ALTER TABLE public.commandes ADD FOREIGN KEY (id_adrfact) REFERENCES public.adr_fact (id_adrfact) ON UPDATE CASCADE;
+ALTER TABLE public.commandes ADD FOREIGN KEY (id_adrlivr) REFERENCES public.adr_livr (id_adrlivr) ON UPDATE CASCADE;
+ALTER TABLE public.lignes ADD FOREIGN KEY (n_cde) REFERENCES public.commandes (n_cde) ON UPDATE CASCADE ON DELETE CASCADE;
+ALTER TABLE public.lignes_repa ADD FOREIGN KEY (id_repa) REFERENCES public.reparations (id_repa) ON UPDATE CASCADE ON DELETE CASCADE;
+ALTER TABLE public.prets ADD FOREIGN KEY (id_elem) REFERENCES public.elements (id_elem) ON UPDATE CASCADE;
+ALTER TABLE public.prets ADD FOREIGN KEY (id_affaire) REFERENCES public.affaires (id_affaire) ON UPDATE CASCADE;
+ALTER TABLE public.lignes_prets ADD FOREIGN KEY (id_elem, num_pr) REFERENCES public.prets (id_elem, num_pr) ON UPDATE CASCADE ON DELETE CASCADE;
+ALTER TABLE public.adr_bs ADD FOREIGN KEY (id_elem, num_pr) REFERENCES public.prets (id_elem, num_pr) ON UPDATE CASCADE ON DELETE CASCADE;
+ALTER TABLE public.relances ADD FOREIGN KEY (id_elem, num_pr) REFERENCES public.prets (id_elem, num_pr) ON UPDATE CASCADE ON DELETE CASCADE;
 
 -- ===================================================================== first-run data
 

@@ -94,10 +94,10 @@ Friend Class FrmCreaBS
                     ",priorite=" & FcNum(TxtPret4.Text) & ",idinterv=" & strInterv & _
 					" where num_pr=" & FcStr(vgNumPret) & " and id_elem=" & FcStr(StrElemAvant))
 				' The requested dates are also copied to the slip's lines, so both tables keep the
-				' same dates.
+				' same dates. The lines have followed the slip to its item.
 				ExecuteSQL("update lignes_prets set dd_pr_dem=" & FcDate(1, TxtPret6.Text) & _
 					",dr_pr_dem=" & FcDate(1, TxtPret7.Text) & _
-					" where num_pr=" & FcStr(vgNumPret) & " and id_elem=" & FcStr(StrElemAvant))
+					" where num_pr=" & FcStr(vgNumPret) & " and id_elem=" & FcStr(vgIdElem))
 			End If
 			
 			' RetourValide is set to True only after the SQL has run. The cancel button sets it to

@@ -26,8 +26,8 @@ Partial Friend Class FrmDElem
 						ExecuteSQL("insert into etats values(" & FcStr(TxtDElem48.Text) & "," & FcStr(TxtDElem47.Text) & "," & CStr(Util) & ")")
 					Else 
 						ExecuteSQL("update etats set id_etat=" & FcStr(TxtDElem48.Text) & ",des_etat=" & FcStr(TxtDElem47.Text) & ",etatutil=" & CStr(Util) & " where id_etat=" & FcStr(ValCle))
-						'Propagation dans la table uniques
-						ExecuteSQL("update uniques set etatutil=" & CStr(Util) & " where id_etat=" & FcStr(ValCle))
+						'Propagation dans la table uniques (qui a suivi le code)
+						ExecuteSQL("update uniques set etatutil=" & CStr(Util) & " where id_etat=" & FcStr(TxtDElem48.Text))
 						'Propagation dans la table des mouvements de pièces
 						ExecuteSQL("update mvts_pieces set idetat=" & FcStr(TxtDElem48.Text) & " where idetat=" & FcStr(ValCle))
 					End If

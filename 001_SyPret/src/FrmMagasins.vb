@@ -845,7 +845,10 @@ MAJ_Annule:
                     Else
                         ExecuteSQL("delete from magasins where id_mag=" & FcStr(NodeEnCours.Name))
                     End If
-                    TRVMagasins.Nodes.Remove(NodeEnCours)
+                    Dim NodeParent As TreeNode = NodeEnCours.Parent
+                    NodeEnCours.Remove()
+                    ' Mono selects no node when the removed one was the last of the tree; Windows selects its parent.
+                    If TRVMagasins.SelectedNode Is Nothing And Not NodeParent Is Nothing Then NodeEnCours = NodeParent
 
                     On Error Resume Next
 

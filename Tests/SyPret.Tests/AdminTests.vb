@@ -68,6 +68,7 @@ Public Class AdminTests
         Pilote.Executer("insert into mvts_pieces(id_piece,date_ev) values('ADM-PURGE1',@p0),('ADM-PURGE2',@p1)", vieux, recent)
         Pilote.Executer("insert into commandes(n_cde,etat_cde,dcde,mt_cde) values('ADM-C1',5,@p0,0),('ADM-C2',1,@p0,0)", vieux)
         Pilote.Executer("insert into reparations(id_repa,etat,dc_repa) values('ADM-R1',3,@p0)", vieux)
+        Pilote.Executer("insert into elements(id_elem,pn1,niv,utilisable,int_ext) values('ADM-E','ADM-E',1,1,0)")
         Pilote.Executer("insert into prets(id_elem,num_pr,etat,dcrea_bs) values('ADM-E','ADM-B1',3,@p0)", vieux)
         Pilote.Executer("insert into lignes_prets(id_elem,num_pr,nl_pr,etat) values('ADM-E','ADM-B1',1,3)")
         Dim p As Pilote = Nothing
@@ -185,6 +186,7 @@ Public Class AdminTests
         Pilote.BaseNeuve()
         Pilote.Executer("insert into intervenants(idinterv,nominterv,printerv,present) values('ADM-I1','DURAND','Paul',1),('ADM-I2','MARTIN','Luc',0)")
         Pilote.Executer("insert into elements(id_elem,des_elem,utilisable,niv,int_ext,pn1) values('ADM-X1','Banc ADM',1,1,0,'ADM-X1')")
+        Pilote.Executer("insert into magasins(id_mag,lib_mag) values('ADM-M','Magasin ADM')")
         Pilote.Executer("insert into ad_stockage(id_mag,id_adr,des_adr) values('ADM-M','ADM-A1','Etagère ADM')")
         Dim p As Pilote = Nothing
         Dim f = Pilote.AdminConnecte(p)

@@ -112,7 +112,10 @@ Public Class MagasinsTests
         Pilote.Executer("insert into uniques(id_piece,num_serie,id_etat,id_mag,id_adr,etatutil,etat_u,verifactive,enlocation) values('MGP20','MGNS20','BON','MG20','A1',1,0,0,0)")
         Pilote.Executer("insert into reparations(id_repa,etat,dc_repa,type_rep) values('MGR20',1,now(),0)")
         Pilote.Executer("insert into lignes_repa(id_repa,nl_repa,id_piece,etat,numserie) values('MGR20',1,'MGP20',1,'MGNS20')")
+        Pilote.Executer("insert into elements(id_elem,pn1,niv,utilisable,int_ext) values('MGE20','MGE20',1,1,0)")
+        Pilote.Executer("insert into prets(id_elem,num_pr,etat) values('MGE20','MGPR20',1)")
         Pilote.Executer("insert into lignes_prets(id_elem,num_pr,nl_pr,id_piece,qte_pr,etat,dr_pr_dem) values('MGE20','MGPR20',1,'MGP20',1,1,now())")
+        Pilote.Executer("insert into tiers(id_tiers,nom_tiers) values('MGT20','Tiers J20')")
         Pilote.Executer("insert into catalogues(id_tiers,id_piece,prix_cat) values('MGT20','MGP20',12)")
         Pilote.Executer("insert into commandes(n_cde,id_tiers,etat_cde) values('MGC20A','MGT20',1),('MGC20B','MGT20',0)")
         Pilote.Executer("insert into lignes(n_cde,id_ligne,id_piece,vol_cde,prix,qt_livr) values('MGC20A',1,'MGP20',1,12,0),('MGC20B',1,'MGP20',2,12,0)")
@@ -173,6 +176,16 @@ Public Class MagasinsTests
             p.Cliquer(m, "_TlbMagasins_Button7")
             p.Repondre("BtnOui")
             Assert.Equal(0, CInt(Pilote.Valeur("select count(*) from ad_stockage where id_mag='MG21'")))
+            Dim trv = DirectCast(Pilote.Ctl(m, "TRVMagasins"), TreeView)
+            Assert.True(p.Lire(m, Function() trv.Nodes.Find("MG21A1", True).Length = 0))
+            ' Le magasin créé ensuite en est un, pas une adresse sous le nœud supprimé.
+            p.Cliquer(m, "_TlbMagasins_Button1")
+            p.Saisir(m, "TxtMag0", "mg22")
+            p.Saisir(m, "TxtMag1", "Magasin J21 bis")
+            p.Cliquer(m, "CmdVA0")
+            Assert.Equal("Magasin J21 bis", Pilote.Valeur("select lib_mag from magasins where id_mag='MG22'"))
+            Assert.Equal(0, CInt(Pilote.Valeur("select count(*) from ad_stockage where id_adr='MG22'")))
+            Assert.True(p.Lire(m, Function() trv.Nodes.ContainsKey("MG22")))
             Choisir(p, m, "MG21")
             p.Cliquer(m, "_TlbMagasins_Button7")
             p.Repondre("BtnOui")
@@ -220,6 +233,35 @@ Public Class MagasinsTests
             Assert.Equal(1, CInt(Pilote.Valeur("select count(*) from ad_stockage where id_mag='MG21N'")))
             Dim trv = DirectCast(Pilote.Ctl(m, "TRVMagasins"), TreeView)
             Assert.True(p.Lire(m, Function() trv.Nodes.Find("MG21NA1", True).Length = 1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J21_MagasinAvecAdressesEtMarqueUtilisee_SuppressionRefusee73()
+        Preparer("MG21U", {"A1"}, "MGP21U")
+        Pilote.Executer("insert into marques values('MG21M','Marque J21')")
+        Pilote.Executer("update pieces set id_marque='MG21M' where id_piece='MGP21U'")
+        Dim p As Pilote = Nothing
+        Dim f = Pilote.SyPretConnecte(p)
+        Using p
+            Dim m = Magasins(p, f)
+            Choisir(p, m, "MG21U")
+            p.Cliquer(m, "_TlbMagasins_Button7")
+            p.Repondre("BtnOui")
+            Assert.Contains(SyPret.LireChaine(73), p.Repondre())
+            Assert.Equal(1, CInt(Pilote.Valeur("select count(*) from magasins where id_mag='MG21U'")))
+            Assert.Equal(1, CInt(Pilote.Valeur("select count(*) from ad_stockage where id_mag='MG21U'")))
+            Dim trv = DirectCast(Pilote.Ctl(m, "TRVMagasins"), TreeView)
+            Assert.True(p.Lire(m, Function() trv.Nodes.Find("MG21UA1", True).Length = 1))
+            p.Cliquer(m, "_TlbMagasins_Button13")
+            Assert.True(p.Fermee("FrmMagasins"))
+            Dim d = ParametresEquipementsTiersTests.OuvrirParam(p, f, "P3", "FrmDElem")
+            p.Sur(d, Sub() DirectCast(Pilote.Ctl(d, "LstDElem"), ListBox).SelectedItem = "MG21M")
+            p.Cliquer(d, "_TlbDElem_Button5")
+            p.Repondre("BtnOui")
+            Assert.Contains(SyPret.LireChaine(73), p.Repondre())
+            Assert.Equal("MG21M", Pilote.Valeur("select id_marque from pieces where id_piece='MGP21U'"))
+            Assert.Equal(1, CInt(Pilote.Valeur("select count(*) from marques where id_marque='MG21M'")))
         End Using
     End Sub
 

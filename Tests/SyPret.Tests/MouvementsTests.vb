@@ -294,6 +294,7 @@ Public Class MouvementsTests
         Element("MVT39E")
         Piece("MVT39P", "MVT39M", 1, Nothing, "MVT39-NS1")
         Piece("MVT39Q", "MVT39M", 10, "MVT39CB")
+        Pilote.Executer("insert into intervenants(idinterv,nominterv,present) values('MVT39I','Référent',1)")
         Pilote.Executer("update pieces set idinterv='MVT39I' where id_piece='MVT39Q'")
         Dim hier = Today.AddDays(-1).ToString("yyyy-MM-dd")
         Dim p As Pilote = Nothing

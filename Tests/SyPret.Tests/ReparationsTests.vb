@@ -33,6 +33,7 @@ Public Class ReparationsTests
     ''' <summary>Met une unité en prêt (prêt PR&lt;s&gt; de l'élément E&lt;s&gt;, ligne sortie).</summary>
     Private Shared Sub Preter(s As String, ns As String)
         Pilote.Executer("update uniques set etat_u=1 where num_serie=@p0", ns)
+        Pilote.Executer("insert into elements(id_elem,pn1,niv,utilisable,int_ext) values(@p0,@p0,1,1,0)", "E" & s)
         Pilote.Executer("insert into prets(id_elem,num_pr,etat,dcrea_bs,ddprdem,drprdem) values(@p0,@p1,1,current_date,current_date,current_date+30)", "E" & s, "PR" & s)
         Pilote.Executer("insert into lignes_prets(id_elem,num_pr,nl_pr,id_piece,qte_pr,etat,numserie) values(@p0,@p1,1,@p2,1,1,@p3)", "E" & s, "PR" & s, "P" & s, ns)
     End Sub
