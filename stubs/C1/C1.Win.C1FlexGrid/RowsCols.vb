@@ -326,9 +326,16 @@ Namespace C1.Win.C1FlexGrid
             Return Nothing
         End Function
 
-        ' Takes the node's row out of the grid.
+        ' Takes the node's row out of the grid, with its children: the rows below it up to the next node of its level or less.
         Public Sub RemoveNode()
-            _row.Grid.RemoveItem(_row.Index)
+            Dim rows As RowCollection = _row.Grid.Rows
+            Dim last As Integer = _row.Index
+            While last + 1 < rows.Count AndAlso Not (rows(last + 1).IsNode AndAlso rows(last + 1).Node.Level <= _level)
+                last += 1
+            End While
+            For r As Integer = last To _row.Index Step -1
+                _row.Grid.RemoveItem(r)
+            Next
         End Sub
     End Class
 
