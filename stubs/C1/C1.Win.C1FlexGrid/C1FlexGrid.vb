@@ -552,7 +552,8 @@ Namespace C1.Win.C1FlexGrid
             If sb.Length > 0 Then Clipboard.SetText(sb.ToString())
         End Sub
 
-        ' Prints the grid under a title, across as many pages as it needs; with ShowPreviewDialog, in a preview window.
+        ' Prints the grid under a title, on as many pages as it needs, down and across (the columns past a page's width
+        ' go on the next pages, before the next rows); with ShowPreviewDialog, in a preview window.
         ' With no printer installed, the pages are shown in a plain window instead.
         Public Sub PrintGrid(docName As String, flags As PrintGridFlags)
             If PrinterSettings.InstalledPrinters.Count = 0 Then
@@ -561,11 +562,13 @@ Namespace C1.Win.C1FlexGrid
             End If
             Dim doc As New PrintDocument()
             doc.DocumentName = docName
-            Dim nextRow As Integer = 0
-            AddHandler doc.BeginPrint, Sub(s, e) nextRow = _rows.Fixed
+            Dim nextRow As Integer = 0, nextCol As Integer = 0
+            AddHandler doc.BeginPrint, Sub(s, e)
+                                           nextRow = _rows.Fixed : nextCol = _cols.Fixed
+                                       End Sub
             AddHandler doc.PrintPage, Sub(s, e)
-                                          nextRow = PrintPage(e.Graphics, e.MarginBounds, docName, nextRow)
-                                          e.HasMorePages = nextRow < _rows.Count
+                                          nextRow = PrintPage(e.Graphics, e.MarginBounds, docName, nextRow, nextCol)
+                                          e.HasMorePages = nextRow < _rows.Count OrElse nextCol > _cols.Fixed
                                       End Sub
             If (flags And PrintGridFlags.ShowPreviewDialog) <> 0 Then
                 Using dlg As New PrintPreviewDialog()
@@ -583,21 +586,23 @@ Namespace C1.Win.C1FlexGrid
             Using frm As New Form() With {.Text = title, .Width = 880, .Height = 700, .StartPosition = FormStartPosition.CenterParent}
                 Dim pnl As New Panel() With {.Dock = DockStyle.Fill, .AutoScroll = True, .BackColor = SystemColors.AppWorkspace}
                 frm.Controls.Add(pnl)
-                Dim nextRow As Integer = _rows.Fixed, top As Integer = 10
+                Dim nextRow As Integer = _rows.Fixed, nextCol As Integer = _cols.Fixed, top As Integer = 10
                 Do
                     Dim bmp As New Bitmap(827, 1169)
                     Using g As Graphics = Graphics.FromImage(bmp)
                         g.Clear(Color.White)
-                        nextRow = PrintPage(g, New Rectangle(60, 60, 707, 1049), title, nextRow)
+                        nextRow = PrintPage(g, New Rectangle(60, 60, 707, 1049), title, nextRow, nextCol)
                     End Using
                     pnl.Controls.Add(New PictureBox() With {.Image = bmp, .Size = bmp.Size, .Location = New Point(10, top)})
                     top += bmp.Height + 10
-                Loop While nextRow < _rows.Count
+                Loop While nextRow < _rows.Count OrElse nextCol > _cols.Fixed
                 frm.ShowDialog(FindForm())
             End Using
         End Sub
 
-        Private Function PrintPage(g As Graphics, m As Rectangle, title As String, firstRow As Integer) As Integer
+        ' Draws the fixed columns and those from firstCol that fit; firstCol becomes the next column to print (the first
+        ' scrollable one once the rows' last columns are drawn). Returns the next row (firstRow while columns remain).
+        Private Function PrintPage(g As Graphics, m As Rectangle, title As String, firstRow As Integer, ByRef firstCol As Integer) As Integer
             Dim y As Integer = m.Top
             Using tf As New Font(Font.FontFamily, Font.Size + 4, FontStyle.Bold)
                 g.DrawString(title, tf, Brushes.Black, m.Left, y)
@@ -605,9 +610,11 @@ Namespace C1.Win.C1FlexGrid
             End Using
             DoLayout()
             Dim cols As New List(Of Integer)
-            Dim x As Integer = m.Left
+            Dim x As Integer = m.Left, nextCol As Integer = _cols.Count
             For c As Integer = 0 To _cols.Count - 1
-                If _colLeft(c) < 0 OrElse x + _colW(c) > m.Right AndAlso cols.Count > 0 Then Continue For
+                If _colLeft(c) < 0 OrElse c >= _cols.Fixed AndAlso c < firstCol Then Continue For
+                ' Each page takes at least one column past the fixed ones, even one wider than the page.
+                If x + _colW(c) > m.Right AndAlso c > firstCol Then nextCol = c : Exit For
                 cols.Add(c) : x += _colW(c)
             Next
             Dim drawRow As Action(Of Integer, Brush) = Sub(r As Integer, back As Brush)
@@ -636,6 +643,8 @@ Namespace C1.Win.C1FlexGrid
                 End If
                 rr += 1
             End While
+            If nextCol < _cols.Count Then firstCol = nextCol : Return firstRow
+            firstCol = _cols.Fixed
             Return rr
         End Function
 #End Region
