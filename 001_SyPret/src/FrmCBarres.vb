@@ -37,6 +37,11 @@ Friend Class FrmCBarres
     ''' Destination filter kind: 0 one element, 1 element with inclusion, 2 group, 3 family, 4 all.
     ''' </summary>
     Dim vlTypeElem As Short
+    ''' <summary>
+    ''' Mono (libgdiplus) places and measures printed text otherwise than .NET: see PrDoc_PrintPage and
+    ''' TrouveFonte.
+    ''' </summary>
+    Private Shared ReadOnly SousMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
     Private Sub CmdFam_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdFam.Click
         NumDElem = 6
         Dim Frm As New FrmChoixDArbo
@@ -578,6 +583,15 @@ Friend Class FrmCBarres
         sf.Alignment = StringAlignment.Center
 
         e.Graphics.PixelOffsetMode = Drawing2D.PixelOffsetMode.HighQuality
+        ' Mono's printer Graphics (PostScript; the preview draws on a bitmap) takes the text
+        ' rectangles in points whatever its PageUnit, but the images and the clip to a text
+        ' rectangle in hundredths of an inch (PageUnit Display). With PageUnit Point and a scale of
+        ' 0.72 point to the unit, all of them take hundredths of an inch, as under .NET. The scale is
+        ' set, not multiplied: the handler of every FrmCBarres opened so far runs on this page too.
+        If SousMono AndAlso Not Imprimante.PrintController.IsPreview Then
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
+        End If
         Dim rectPrint As Rectangle
         ' Fills the sheet cell by cell, row after row, until the sheet is full or iCompteur
         ' reaches the total.
@@ -660,6 +674,17 @@ Friend Class FrmCBarres
             NouvFonte = RapportH * objFont.Size
         Else
             NouvFonte = RapportL * objFont.Size
+        End If
+        ' Mono rounds the widths it measures to whole units at each size, so that the size scaled
+        ' from the 10 point measure can leave the text a few percent too wide, and DrawString then
+        ' wraps it onto a line that the rectangle cuts off: the size is lowered until its own measure
+        ' fits.
+        If SousMono Then
+            sizF = ObjG.MeasureString(strChaine, New System.Drawing.Font(objFont.FontFamily, NouvFonte))
+            Do While NouvFonte > 1 And (sizF.Width > Espace.Width Or sizF.Height > Espace.Height)
+                NouvFonte = NouvFonte * 0.98F
+                sizF = ObjG.MeasureString(strChaine, New System.Drawing.Font(objFont.FontFamily, NouvFonte))
+            Loop
         End If
         Return New System.Drawing.Font(objFont.FontFamily, NouvFonte)
     End Function

@@ -1,5 +1,7 @@
 Imports System.Drawing
 Imports System.Drawing.Printing
+Imports System.Text
+Imports System.Text.RegularExpressions
 Imports System.Threading
 
 ''' <summary>J24 : étiquettes à codes-barres (FrmCBarres), ici celles d'un magasin.</summary>
@@ -60,11 +62,30 @@ Public Class EtiquettesTests
         Return e
     End Function
 
+    ''' <summary>
+    ''' Les textes d'une feuille PostScript écrite par Mono (cairo), dans leur ordre : chaîne, taille de la
+    ''' police et origine de la ligne de base, en points depuis le coin haut gauche de la feuille (cairo
+    ''' retourne l'axe vertical et donne chaque police par sa matrice « t 0 0 -t x y Tm »).
+    ''' </summary>
+    Private Shared Function TextesPostScript(ps As String) As List(Of (Texte As String, Taille As Double, X As Double, Y As Double))
+        Dim textes As New List(Of (Texte As String, Taille As Double, X As Double, Y As Double))
+        Dim nombre As Func(Of String, Double) = Function(v) Double.Parse(v, Globalization.CultureInfo.InvariantCulture)
+        For Each m As Match In Regex.Matches(ps, "(?<t>[0-9.]+) 0 0 -\k<t> (?<x>[0-9.]+) (?<y>[0-9.]+) Tm(?:\s*/\S+ [0-9.]+ Tf)?\s*\[(?<a>(?:\((?:\\.|[^\\)])*\)|[^\](])*)\]\s*TJ")
+            Dim texte As New StringBuilder
+            For Each c As Match In Regex.Matches(m.Groups("a").Value, "\(((?:\\.|[^\\)])*)\)")
+                texte.Append(Regex.Replace(c.Groups(1).Value, "\\([0-7]{1,3}|.)", Function(d) If(Char.IsDigit(d.Groups(1).Value(0)), ChrW(Convert.ToInt32(d.Groups(1).Value, 8)).ToString(), d.Groups(1).Value)))
+            Next
+            textes.Add((texte.ToString(), nombre(m.Groups("t").Value), nombre(m.Groups("x").Value), nombre(m.Groups("y").Value)))
+        Next
+        Return textes
+    End Function
+
     <Fact>
     Public Sub J24_EtiquettesDUnMagasin_ListeApercusImpression()
         Dim utilCb = Preparer("J24")
         Dim cupsd As Process = Nothing
         Dim controleur = SyPret.Imprimante.PrintController, imprimante = SyPret.Imprimante.PrinterSettings.PrinterName
+        Dim versFichier = SyPret.Imprimante.PrinterSettings.PrintToFile, fichier = SyPret.Imprimante.PrinterSettings.PrintFileName
         Dim apercu As New PreviewPrintController
         Dim sombre As Func(Of Color, Boolean) = Function(c) c.GetBrightness() < 0.5
         Dim p As Pilote = Nothing
@@ -107,10 +128,42 @@ Public Class EtiquettesTests
                 Dim page = New Bitmap(pages(0).Image)
                 Assert.Equal(40, Traits(page, CInt((10 + 20) * 3.937), False, sombre))
                 Assert.Equal(80, Traits(page, CInt((10 + 40 + 5 + 20) * 3.937), False, sombre))
+
+                ' la même impression sur l'imprimante, la feuille PostScript dans un fichier
+                Dim feuillePs = Path.Combine(p.Dossier, "etiquettes.ps")
+                p.Sur(e, Sub()
+                             SyPret.Imprimante.PrintController = New StandardPrintController
+                             SyPret.Imprimante.PrinterSettings.PrintToFile = True
+                             SyPret.Imprimante.PrinterSettings.PrintFileName = feuillePs
+                         End Sub)
+                p.Cliquer(e, "_TlbPieces_Button3")
+                q = p.Fenetre("FrmCBImprime")
+                p.Saisir(q, "TxtVNum", "1")
+                p.Cliquer(q, "CmdVA0")
+                Assert.True(p.Fermee("FrmCBImprime"))
+                Dim ps = File.ReadAllText(feuillePs, Encoding.GetEncoding(28591))
+                Assert.Contains("%%Pages: 1" & vbLf, ps)
+                ' les 3 étiquettes (cases 2 à 4), chacune son identifiant au-dessus des barres et sa désignation
+                ' au-dessous, chaque texte entier, d'un seul tenant : ni coupé en lignes ni en morceaux
+                Dim textes = TextesPostScript(ps)
+                Assert.Equal(Enumerable.Repeat({"J24-P1", "SyPret démonstration"}, 3).SelectMany(Function(paire) paire), textes.Select(Function(l) l.Texte))
+                ' chaque texte dans son rectangle de 80 x 12,5 mm (en haut de l'étiquette et à 27,5 mm du haut) :
+                ' centré, il commence dans la moitié gauche ; sa police n'est pas plus haute que le rectangle et
+                ' sa ligne de base y passe
+                Dim pt As Func(Of Double, Double) = Function(mm) mm * 72 / 25.4
+                For i = 0 To textes.Count - 1
+                    Dim t = textes(i), cse = i \ 2 + 1
+                    Dim gauche = pt(10 + (cse Mod 2) * 85), haut = pt(10 + (cse \ 2) * 45 + If(i Mod 2 = 0, 0, 27.5)), hauteur = pt(12.5)
+                    Assert.InRange(t.X, gauche - 1, gauche + pt(40))
+                    Assert.InRange(t.Taille, 1, hauteur)
+                    Assert.InRange(t.Y, haut, haut + hauteur)
+                Next
             End Using
         Finally
             SyPret.Imprimante.PrintController = controleur
             SyPret.Imprimante.PrinterSettings.PrinterName = imprimante
+            SyPret.Imprimante.PrinterSettings.PrintToFile = versFichier
+            SyPret.Imprimante.PrinterSettings.PrintFileName = fichier
             Environment.SetEnvironmentVariable("CUPS_SERVER", Nothing)
             If cupsd IsNot Nothing Then cupsd.Kill() : cupsd.WaitForExit()
             Remettre(utilCb, "J24")
