@@ -49,15 +49,14 @@ Public Class Pilote
         fil.Start()
     End Sub
 
+    ''' <summary>Les fenêtres ouvertes, toutes : relues si le programme en ouvre ou en ferme une pendant la lecture.</summary>
     Private Shared Function Formes() As List(Of Form)
-        Dim l As New List(Of Form)
-        Try
-            For Each f As Form In Application.OpenForms
-                l.Add(f)
-            Next
-        Catch ex As InvalidOperationException
-        End Try
-        Return l
+        Do
+            Try
+                Return Application.OpenForms.Cast(Of Form)().ToList()
+            Catch ex As InvalidOperationException
+            End Try
+        Loop
     End Function
 
     ''' <summary>Attend une fenêtre visible dont le nom ou le type est donné, et la rend.</summary>
@@ -243,7 +242,9 @@ Public Class Pilote
 
     ''' <summary>
     ''' Met fin au programme sans fermer ses fenêtres (fermer FrmPrincipale termine le processus
-    ''' par End) : elles sont détruites sur leur fil, ce qui termine sa boucle de messages.
+    ''' par End) : elles sont détruites sur leur fil, ce qui termine sa boucle de messages. Un fil
+    ''' resté en vie est arrêté : sa boucle prendrait aux programmes suivants les événements X
+    ''' qu'ils attendent (défilement d'un arbre) et les bloquerait.
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         Dim l = Formes()
@@ -254,6 +255,6 @@ Public Class Pilote
             Catch
             End Try
         Next
-        fil.Join(10000)
+        If Not fil.Join(10000) Then fil.Abort() : fil.Join(10000)
     End Sub
 End Class
