@@ -256,7 +256,7 @@ Public Class MagasinsTests
             p.Cliquer(m, "_TlbMagasins_Button13")
             Assert.True(p.Fermee("FrmMagasins"))
             Dim d = ParametresEquipementsTiersTests.OuvrirParam(p, f, "P3", "FrmDElem")
-            p.Sur(d, Sub() DirectCast(Pilote.Ctl(d, "LstDElem"), ListBox).SelectedItem = "MG21M")
+            ParametresEquipementsTiersTests.Choisir(p, d, "LstDElem", "MG21M")
             p.Cliquer(d, "_TlbDElem_Button5")
             p.Repondre("BtnOui")
             Assert.Contains(SyPret.LireChaine(73), p.Repondre())
