@@ -51,7 +51,9 @@ Public Class Classe_ObjSignatureSyPret
             Dim FrmAcquisition As New FrmAcquisitionSignature
 
             FrmAcquisition.txtTexteInclus.Text = vgStrTexteInclusSignature
+            vgBoolResultAcquisitionSignature = False
             FrmAcquisition.ShowDialog()
+            FrmAcquisition.Dispose()
 
             If vgBoolResultAcquisitionSignature = True Then
                 Try
@@ -120,7 +122,9 @@ Public Class Classe_ObjSignatureSyPret
                 Next lintIndice
 
                 Using lObjStreamLecture As New System.IO.MemoryStream(lbytDecrypte)
-                    vgObjBitmapSignature = New Bitmap(System.Drawing.Image.FromStream(lObjStreamLecture))
+                    Using lObjImageLecture As System.Drawing.Image = System.Drawing.Image.FromStream(lObjStreamLecture)
+                        vgObjBitmapSignature = New Bitmap(lObjImageLecture)
+                    End Using
                 End Using
 
                 RecupererTexte()

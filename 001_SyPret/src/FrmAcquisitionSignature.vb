@@ -139,4 +139,8 @@ Friend Class FrmAcquisitionSignature
         cmdAnnuler.Left = cmdValider.Left + cmdValider.Width + 5
 
     End Sub
+
+    Private Sub FrmAcquisitionSignature_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        signaturePen.Dispose()
+    End Sub
 End Class
