@@ -71,7 +71,7 @@ Friend Class FrmAcquisitionSignature
             Exit Sub
         End If
 
-        If signatureObject(currentCurve).Count = 0 Then
+        If signatureObject.Count = 0 Then
             Exit Sub
         End If
 
@@ -92,9 +92,10 @@ Friend Class FrmAcquisitionSignature
             ' Bitmap matches the picture box size, so mouse coordinates map one to one; pixels
             ' outside the strokes stay transparent, not white.
             Dim bitmap As New Bitmap(pBoxSignature.Width, pBoxSignature.Height, Imaging.PixelFormat.Format32bppArgb)
-            Dim g As Graphics = Graphics.FromImage(bitmap)
+            Using g As Graphics = Graphics.FromImage(bitmap)
 
-            DrawSignature(g)
+                DrawSignature(g)
+            End Using
 
             ' The bitmap is handed over, not disposed here; the caller owns it.
             vgObjBitmapSignature = bitmap
