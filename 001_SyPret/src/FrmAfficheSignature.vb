@@ -14,8 +14,8 @@ Friend Class FrmAfficheSignature
 		txtTexteTrouve.Text = ""
 		strPretEnCours = strPret
 
+		ObjSign.NomDuFichier = strNomFichierSignature
 		If System.IO.File.Exists(strNomFichierSignature) Then
-			ObjSign.NomDuFichier = strNomFichierSignature
 			If ObjSign.LireFichierSignature(strNomFichierSignature) Then
 				txtTexteTrouve.Text = ObjSign.TexteInclus
 				pBoxSignature.Image = ObjSign.BitMapSignature
