@@ -57,15 +57,15 @@ Friend Class FrmAnalysesCdes
 			C1FGPtr.Cols(0).Caption = LireChaine(84)
 			' The end date is pushed one day later so that orders timed during the last selected
 			' day are still included.
-			Call OuvrirDataSet("select id_tiers,sum(mt_cde),sum(frais_cde),sum(mtav_ded) from commandes where dcde>=" & FcDate(1, TxtDate0.Text) & " and dcde<=" & FcDate(1, DateAdd(Microsoft.VisualBasic.DateInterval.Day, 1, CDate(TxtDate1.Text))) & sSQL & " group by id_tiers", Rs)
+			Call OuvrirDataSet("select id_tiers,sum(mt_cde),sum(frais_cde),sum(mtav_ded) from commandes where dcde>=" & FcDate(1, TxtDate0.Text) & " and dcde<" & FcDate(1, DateAdd(Microsoft.VisualBasic.DateInterval.Day, 1, CDate(TxtDate1.Text))) & sSQL & " group by id_tiers", Rs)
 		Else
 			C1FGPtr.Cols(0).Caption = LireChaine(659)
 			' Both month queries return month, year, then the three sums, so the reading loop
 			' below is the same for either branch.
 			If TypeBaseDeDonnees <= 1 Then
-				Call OuvrirDataSet("select month(dcde),year(dcde),sum(mt_cde),sum(frais_cde),sum(mtav_ded) from commandes where dcde>=" & FcDate(1, TxtDate0.Text) & " and dcde<=" & FcDate(1, DateAdd(Microsoft.VisualBasic.DateInterval.Day, 1, CDate(TxtDate1.Text))) & sSQL & " group by month(dcde),year(dcde) order by year(dcde),month(dcde)", Rs)
+				Call OuvrirDataSet("select month(dcde),year(dcde),sum(mt_cde),sum(frais_cde),sum(mtav_ded) from commandes where dcde>=" & FcDate(1, TxtDate0.Text) & " and dcde<" & FcDate(1, DateAdd(Microsoft.VisualBasic.DateInterval.Day, 1, CDate(TxtDate1.Text))) & sSQL & " group by month(dcde),year(dcde) order by year(dcde),month(dcde)", Rs)
 			Else
-				Call OuvrirDataSet("select to_char(dcde,'MM'),to_char(dcde,'YYYY'),sum(mt_cde),sum(frais_cde),sum(mtav_ded) from commandes where dcde>=" & FcDate(1, TxtDate0.Text) & " and dcde<=" & FcDate(1, DateAdd(Microsoft.VisualBasic.DateInterval.Day, 1, CDate(TxtDate1.Text))) & sSQL & " group by to_char(dcde,'MM'),to_char(dcde,'YYYY') order by to_char(dcde,'YYYY'),to_char(dcde,'MM')", Rs)
+				Call OuvrirDataSet("select to_char(dcde,'MM'),to_char(dcde,'YYYY'),sum(mt_cde),sum(frais_cde),sum(mtav_ded) from commandes where dcde>=" & FcDate(1, TxtDate0.Text) & " and dcde<" & FcDate(1, DateAdd(Microsoft.VisualBasic.DateInterval.Day, 1, CDate(TxtDate1.Text))) & sSQL & " group by to_char(dcde,'MM'),to_char(dcde,'YYYY') order by to_char(dcde,'YYYY'),to_char(dcde,'MM')", Rs)
 			End If
 		End If
 		
