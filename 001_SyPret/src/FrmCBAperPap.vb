@@ -64,10 +64,11 @@ Friend Class FrmCBAperPap
 		
 		Dim lw As Single ' largeur des étiquettes
 		Dim lh As Single ' hauteur des étiquettes
+		Dim nbLignes As Integer ' lignes d'étiquettes restant à dessiner
 		
 		Grafic = e.Graphics
 		
-		' compteur is set to 1 here, so the sheet is drawn only on the first Paint.
+		' compteur is set to 1 while the sheet is drawn and back to 0 after, so every Paint redraws it.
 		If compteur = 0 Then
 			
 			compteur = compteur + 1
@@ -90,7 +91,8 @@ Friend Class FrmCBAperPap
 			
 			
 			'Lignes d'étiquettes
-			While NbLignEtiq <> 0
+			nbLignes = NbLignEtiq
+			While nbLignes <> 0
 				Poscolonne = MargeGaucheChoisie * ratio_y
 				
 				For i = 1 To NbColEtiq
@@ -102,8 +104,8 @@ Friend Class FrmCBAperPap
 				
 				Posligne = Posligne + ((HauteurEtiquette + EspaceInterLignes) * ratio_x)
 				
-				' NbLignEtiq is consumed to zero, one row of labels per pass.
-				NbLignEtiq = NbLignEtiq - 1
+				' nbLignes is consumed to zero, one row of labels per pass.
+				nbLignes = nbLignes - 1
 				
 			End While
 			
@@ -111,6 +113,7 @@ Friend Class FrmCBAperPap
 			' Red guides mark the chosen left and top margins.
 			Grafic.DrawLine(System.Drawing.Pens.Red, MargeGaucheChoisie * ratio_y, 0, MargeGaucheChoisie * ratio_y, HauteurPapier)
 			Grafic.DrawLine(System.Drawing.Pens.Red, 0, MargeHauteChoisie * ratio_x, LargeurPapier, MargeHauteChoisie * ratio_x)
+			compteur = 0
 		End If
 		
 	End Sub
