@@ -88,7 +88,7 @@ Friend Class FrmCBarres
             TxtMag1.Text = vgIdAdresse
             If RdbFiltre3.Checked Then RemplirC1FGPieces()
         End If
-
+        Frm.Dispose()
     End Sub
 
     Private Sub FrmCBarres_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
@@ -242,6 +242,7 @@ Friend Class FrmCBarres
             ' A cancelled search clears the part id but leaves the grid as it is.
             TxtPiece.Text = ""
         End If
+        Frm.Dispose()
     End Sub
 
     Private Sub RemplirC1FGPieces()
@@ -547,6 +548,7 @@ Friend Class FrmCBarres
             PositVerti = CInt(MargeHauteChoisie + ((iLignEtiq - 1) * (HauteurEtiquette + EspaceInterLignes)))
         End If
         'Récup du Nb de copie à imprimer
+        If C1FGPieces.Rows.Count < 2 Then dsModele.Dispose() : Exit Sub
         shNumLigneGrille = 1
         ' Skips leading rows whose label count is 0. If every row is 0, the last row is kept but
         ' nothing prints, since iNbEtiquettes is then 0.
@@ -620,6 +622,7 @@ Friend Class FrmCBarres
                     MPolice = TrouveFonte(e.Graphics, ctlCB.EtiquetteImpr.TexteHaut, policeRef, rectPrint.Size)
                     'Imprimer le texte selon les propriétés contenues dans l'objet Rectangle
                     e.Graphics.DrawString(ctlCB.EtiquetteImpr.TexteHaut, MPolice, Brushes.Black, rectPrint, sf)
+                    MPolice.Dispose()
                 End If
 
                 'Imprimer le codabarre
@@ -639,6 +642,7 @@ Friend Class FrmCBarres
                     MPolice = TrouveFonte(e.Graphics, ctlCB.EtiquetteImpr.TexteBas, policeRef, rectPrint.Size)
                     'Imprimer le texte selon les propriétés contenues dans l'objet Rectangle
                     e.Graphics.DrawString(ctlCB.EtiquetteImpr.TexteBas, MPolice, Brushes.Black, rectPrint, sf)
+                    MPolice.Dispose()
                 End If
 
                 iNBCopieImprimee += 1
@@ -658,6 +662,7 @@ Friend Class FrmCBarres
         ' only.
         iLignEtiq = 1
         PositVerti = CInt(MargeHauteChoisie)
+        sf.Dispose() : policeRef.Dispose()
     End Sub
 
     Private Function TrouveFonte(ByRef ObjG As System.Drawing.Graphics, ByVal strChaine As String, ByVal objFont As Font, ByVal Espace As Size) As Font
@@ -680,10 +685,14 @@ Friend Class FrmCBarres
         ' wraps it onto a line that the rectangle cuts off: the size is lowered until its own measure
         ' fits.
         If SousMono Then
-            sizF = ObjG.MeasureString(strChaine, New System.Drawing.Font(objFont.FontFamily, NouvFonte))
+            Using f As New System.Drawing.Font(objFont.FontFamily, NouvFonte)
+                sizF = ObjG.MeasureString(strChaine, f)
+            End Using
             Do While NouvFonte > 1 And (sizF.Width > Espace.Width Or sizF.Height > Espace.Height)
                 NouvFonte = NouvFonte * 0.98F
-                sizF = ObjG.MeasureString(strChaine, New System.Drawing.Font(objFont.FontFamily, NouvFonte))
+                Using f As New System.Drawing.Font(objFont.FontFamily, NouvFonte)
+                    sizF = ObjG.MeasureString(strChaine, f)
+                End Using
             Loop
         End If
         Return New System.Drawing.Font(objFont.FontFamily, NouvFonte)
