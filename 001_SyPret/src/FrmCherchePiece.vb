@@ -332,6 +332,10 @@ Friend Class FrmCherchePiece
 				If RdbFiltre3.Checked And (C1Cbo_Fourni.SelectedIndex = 0 Or C1Cbo_Fourni.SelectedIndex = -1) Then
 					'Sinon, on ne peut pas trier sur le ref fournisseur
 					CritCata = ""
+					If ChkUniques.Checked And C1Cbo_Referent.SelectedIndex > 0 Then
+						CritCata = " pieces.id_piece in (select id_piece from uniques where idinterv= " _
+										& FcStr(C1Cbo_Referent.Text) & ")"
+					End If
 				End If
 			End If
 		End If
@@ -399,6 +403,7 @@ Friend Class FrmCherchePiece
 		CritUni = ""
 
 		C1FGUniques.Rows.Count = 1
+		vBoolPasDeChoixUnique = True
 
 		If C1FGPieces.Rows.Count > 1 Then
 			C1FGUniques.Redraw = False
