@@ -324,6 +324,12 @@ Friend Class FrmChoixEditPU
             C1FGPieces.Item(C1FGPieces.Row, 11) = ""
           End If
           C1FGPieces.Item(C1FGPieces.Row, 12) = tx
+          C1FGPieces.Item(C1FGPieces.Row, 13) = MonForm.chkLoc.Checked
+          If enloc = 1 Then
+            C1FGPieces.Item(C1FGPieces.Row, 14) = MonForm.TxtPU10.Text
+          Else
+            C1FGPieces.Item(C1FGPieces.Row, 14) = ""
+          End If
           C1FGPieces.AutoSizeCols()
         End If
         ' Exit Sub keeps the normal path out of the error label.
