@@ -359,6 +359,7 @@ Friend Class FrmChoixGrille
             NumDElem = 4
             Dim VFrmDElem As FrmDElem = New FrmDElem
             VFrmDElem.ShowDialog()
+            VFrmDElem.Dispose()
             RemplirCboFiltre()
         Else
             RemplirGrFournisseurs()
@@ -423,11 +424,13 @@ Friend Class FrmChoixGrille
                 NumDElem = 21
                 Dim VFrmDElem As FrmDElem = New FrmDElem
                 VFrmDElem.ShowDialog()
+                VFrmDElem.Dispose()
                 RemplirGrFournisseurs()
 
             Case 14 'choix piece
                 Dim VFrmCreaPieces As FrmCreaPieces = New FrmCreaPieces
                 VFrmCreaPieces.ShowDialog()
+                VFrmCreaPieces.Dispose()
                 RemplirGrPieces()
 
 
