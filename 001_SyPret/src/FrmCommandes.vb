@@ -514,10 +514,13 @@ Friend Class FrmCommandes
                     If C1FGCdes(C1FGCdes.Row, 6) = LireChaine(454) Then 'ClÙturÈe
                         If Obj_Res_SYP.Dialogue(490, 639, "", "", "", "") Then   ' "Souhaitez-vous rÈactiver la commande ?"
                             ReactiveCommande(C1FGCdes(C1FGCdes.Row, 1))
-                            ' The row is updated in place only if its new state is among the
-                            ' checked filters. Otherwise it is removed, so the list still matches
+                            ' The row is updated in place only if its new state is still listed
+                            ' under the state filters. Otherwise it is removed, so the list still matches
                             ' the filters without a reload.
-                            If ChkEtat1.CheckState = CheckState.Checked Then
+                            If ChkEtat1.CheckState = CheckState.Checked OrElse _
+                               (ChkEtat0.CheckState <> CheckState.Checked And ChkEtat2.CheckState <> CheckState.Checked And _
+                                ChkEtat3.CheckState <> CheckState.Checked And ChkEtat4.CheckState <> CheckState.Checked And _
+                                ChkEtat5.CheckState <> CheckState.Checked) Then
                                 ' ModifÈe
                                 C1FGCdes(C1FGCdes.Row, 6) = LireChaine(455) ' 455 --> attente BL         ' mets ‡ jour l'affichage de l'Ètat de la commande
                             Else
@@ -533,7 +536,10 @@ Friend Class FrmCommandes
                         Else
                             If Obj_Res_SYP.Dialogue(491, 492, "", "", "", "") Then   ' La commande est-elle rÈellement complËte ?", "Souhaitez-vous clÙturer cette commande ?"
                                 SoldeCommande(C1FGCdes(C1FGCdes.Row, 1))
-                                If ChkEtat5.CheckState = CheckState.Checked Then
+                                If ChkEtat5.CheckState = CheckState.Checked OrElse _
+                                   (ChkEtat0.CheckState <> CheckState.Checked And ChkEtat1.CheckState <> CheckState.Checked And _
+                                    ChkEtat2.CheckState <> CheckState.Checked And ChkEtat3.CheckState <> CheckState.Checked And _
+                                    ChkEtat4.CheckState <> CheckState.Checked) Then
                                     ' ClÙturÈe
                                     C1FGCdes(C1FGCdes.Row, 6) = LireChaine(454)        ' mets ‡ jour l'affichage de l'Ètat de la commande
                                 Else
@@ -936,6 +942,8 @@ Friend Class FrmCommandes
                 ' lines frame is hidden.
                 C1FGCdes.Row = 1
                 RemplirVsFLignes()
+            Else
+                C1FGLignes.Rows.Count = 1
             End If
         End If
     End Sub
