@@ -227,7 +227,7 @@ Friend Class FrmContenuRepa
 			' the row search.
 			RdbFiltre0.PerformClick()
 			
-			Ligne = C1FGPieces.FindRow(vgIdPiece, 1, 1, False, True, False)
+			Ligne = C1FGPieces.FindRow(vgIdPiece, 1, 0, False, True, False)
 			If Ligne > 0 Then
 				C1FGPieces.Row = Ligne
 				C1FGPieces.ShowCell(Ligne, 1)
@@ -486,7 +486,7 @@ Friend Class FrmContenuRepa
 					
 					vINum_Ligne = ProchainNumLigne()
 					C1FGLignes.AddItem(vINum_Ligne & Chr(9) & LireChaine(455) & Chr(9) & vgIdPiece & Chr(9) & vIFrmChoix.TxtPieces1.Text & Chr(9) & vIFrmChoix.TxtPieces2.Text & Chr(9) & vIFrmChoix.TxtPieces3.Text & Chr(9) & vIFrmChoix.TxtPieces5.Text & Chr(9) & vIFrmChoix.TxtPieces6.Text & Chr(9) & Chr(9) & Chr(9) & vIEtat & Chr(9) & Chr(9) & vIFrmChoix.TxtPieces8.Text & Chr(9) & Chr(9) & vIFrmChoix.TxtPieces9.Text)
-					C1FGLignes.Item(C1FGLignes.Row, 13) = vIFrmChoix.TxtPieces7.Text
+					C1FGLignes.Item(C1FGLignes.Rows.Count - 1, 13) = vIFrmChoix.TxtPieces7.Text
 					C1FGLignes.AutoSizeCols()
 					C1FGLignes.Row = C1FGLignes.Rows.Count - 1
 					C1FGLignes.ShowCell(C1FGLignes.Row, 0)
@@ -798,7 +798,7 @@ Friend Class FrmContenuRepa
 					
 					Ligne = ProchainNumLigne()
 					C1FGLignes.AddItem(Ligne & Chr(9) & LireChaine(455) & Chr(9) & vgIdPiece & Chr(9) & OBJ_REPA.TxtPieces1.Text & Chr(9) & OBJ_REPA.TxtPieces2.Text & Chr(9) & OBJ_REPA.TxtPieces3.Text & Chr(9) & OBJ_REPA.TxtPieces5.Text & Chr(9) & OBJ_REPA.TxtPieces6.Text & Chr(9) & Chr(9) & Chr(9) & sNumSerie & Chr(9) & Chr(9) & OBJ_REPA.TxtPieces8.Text & Chr(9) & Chr(9) & OBJ_REPA.TxtPieces9.Text)
-					C1FGLignes.Item(C1FGLignes.Row, 13) = OBJ_REPA.TxtPieces7.Text
+					C1FGLignes.Item(C1FGLignes.Rows.Count - 1, 13) = OBJ_REPA.TxtPieces7.Text
 					C1FGLignes.AutoSizeCols()
 					C1FGLignes.Row = C1FGLignes.Rows.Count - 1
 					C1FGLignes.ShowCell(C1FGLignes.Row, 0)
