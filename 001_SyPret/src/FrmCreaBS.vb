@@ -21,7 +21,7 @@ Friend Class FrmCreaBS
 			NumDElem = 16
 			Dim NewForm As New FrmDElem
 			NewForm.ShowDialog()
-			RemplirCbo("affaires", "id_affaire", "", CboDP0, True, False, True)
+			RemplirCbo("affaires", "id_affaire", If(vgActionPret = 0, "where etataff=0", ""), CboDP0, True, False, True)
 			If vgDernValCrea = "" Then
 				CboDP0.SelectedIndex = 0
 			Else
