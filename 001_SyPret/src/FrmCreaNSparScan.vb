@@ -291,7 +291,12 @@ Friend Class FrmCreaNSparScan
                     If Obj_Res_SYP.Dialogue(18, 584, "", "", "", "") Then
                         ' The database row is deleted before the grid row, so a failed delete
                         ' leaves the row visible.
-                        ExecuteSQL("delete from uniques where id_piece=" & FcStr(vgIdPiece) & " and num_serie=" & FcStr(C1FGPieces(LigneSel, 0)))
+                        Try
+                            ExecuteSQL("delete from uniques where id_piece=" & FcStr(vgIdPiece) & " and num_serie=" & FcStr(C1FGPieces(LigneSel, 0)))
+                        Catch
+                            Obj_Res_SYP.Message(73, "")
+                            Exit Sub
+                        End Try
                         C1FGPieces.RemoveItem(LigneSel)
                     End If
                 End If
@@ -351,6 +356,7 @@ Friend Class FrmCreaNSparScan
             Frm = New FrmDElem
 
             Frm.ShowDialog()
+            Frm.Dispose()
             RemplirCbo("etats", "id_etat", "", CboFK0, True, False, True)
             ' An empty vgDernValCrea means nothing was created, so the selection falls back to the
             ' empty entry. Either choice re-raises this event, but never with index 1.
@@ -369,6 +375,7 @@ Friend Class FrmCreaNSparScan
             Frm = New FrmDElem
 
             Frm.ShowDialog()
+            Frm.Dispose()
             RemplirCbo("frequences", "id_freq", "", CboFreq, True, False, True)
             If vgDernValCrea = "" Then
                 CboFreq.SelectedIndex = 0
@@ -452,6 +459,7 @@ Friend Class FrmCreaNSparScan
             NumDElem = 21
             Frm = New FrmDElem
             Frm.ShowDialog()
+            Frm.Dispose()
             RemplirC1Combo(C1Cbo_Tiers, LireChaine(360), "tiers", 2, LireChaine(28) & ";" & LireChaine(88), "id_tiers,nom_tiers", "where presta=1", "id_tiers", True, False, True, False)
             C1Cbo_Tiers.Text = LireChaine(109)
         End If
@@ -470,6 +478,7 @@ Friend Class FrmCreaNSparScan
             NumDElem = 7
             Frm = New FrmDElem
             Frm.ShowDialog()
+            Frm.Dispose()
             RemplirC1Combo(C1Cbo_Referent, LireChaine(511), "intervenants", 3, LireChaine(28) & ";" & LireChaine(88) & ";" & LireChaine(142), "idinterv,nominterv,printerv", "where present=1", "idinterv", True, False, True, False)
             C1Cbo_Referent.Text = LireChaine(109)
         End If
