@@ -648,6 +648,7 @@ L0:
 
                         Dim FrGestU As New FrmGestionUniques
                         FrGestU.ShowDialog()
+                        FrGestU.Dispose()
                     End If
 
                 Else
@@ -691,6 +692,7 @@ L0:
                 & ",defadr=" & FcStr(TxtPieces19.Text) _
                 & ",unicite=" & bo_unique _
                 & ",coutpret=" & FcNum(TxtPieces21.Text) _
+                & ",idinterv=" & strIdinterv _
                 & ",id_freq=" & intIdFreq _
                 & ",repertoire=" & FcStr(TxtPieces20.Text) _
                 & " where id_piece=" & FcStr(ValCleId))
@@ -705,6 +707,7 @@ L0:
 
                     Dim FrGestU As New FrmGestionUniques
                     FrGestU.ShowDialog()
+                    FrGestU.Dispose()
                 End If
             End If
         Catch
