@@ -106,6 +106,9 @@ Friend Class FrmCreaRelance
         Catch ex As Exception
             Obj_Res_SYP.Message(348, ex.ToString)
             EnvoiSMTP = False
+        Finally
+            If MessageSMTP IsNot Nothing Then MessageSMTP.Dispose()
+            If OutlookSMTP IsNot Nothing Then OutlookSMTP.Dispose()
         End Try
     End Function
 
@@ -114,7 +117,7 @@ Friend Class FrmCreaRelance
 
         Commande = ObjImpression.StructMessagerie.PhraseExpa & TxtRel1.Text
 
-        Commande = Commande & ObjImpression.StructMessagerie.PhraseSujet & TxtRel2.Text & ObjImpression.StructMessagerie.PhraseCorps & TxtRel3.Text
+        Commande = Commande & ObjImpression.StructMessagerie.PhraseSujet & Uri.EscapeDataString(TxtRel2.Text) & ObjImpression.StructMessagerie.PhraseCorps & Uri.EscapeDataString(TxtRel3.Text)
 
         Try
             System.Diagnostics.Process.Start(Commande)
@@ -276,7 +279,7 @@ Friend Class FrmCreaRelance
                 On Error GoTo Fin_Precaution
                 If TxtRel1.Text = "" Then
                     TxtRel1.Text = ado_Interv.Tables(0).Rows(0).Item(0)
-                Else
+                ElseIf Array.IndexOf(Split(TxtRel1.Text, ObjImpression.StructMessagerie.Separ), CStr(ado_Interv.Tables(0).Rows(0).Item(0))) < 0 Then
                     TxtRel1.Text = TxtRel1.Text & ObjImpression.StructMessagerie.Separ & ado_Interv.Tables(0).Rows(0).Item(0)
                 End If
             End If

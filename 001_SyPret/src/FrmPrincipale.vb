@@ -529,7 +529,7 @@ Friend Class FrmPrincipale
                     Case 1  '*****************************************************************************************      démarrage par expéditeur mail par défaut
                         Dim strReq As String
                         strReq = ObjImpression.StructMessagerie.PhraseExpa & strMailEmpr
-                        strReq = strReq & ObjImpression.StructMessagerie.PhraseSujet & vNPret & ObjImpression.StructMessagerie.PhraseCorps & strCorps
+                        strReq = strReq & ObjImpression.StructMessagerie.PhraseSujet & Uri.EscapeDataString(vNPret) & ObjImpression.StructMessagerie.PhraseCorps & Uri.EscapeDataString(strCorps)
                         System.Diagnostics.Process.Start(strReq)
 
                     Case 2  '*****************************************************************************************    démarrage par programme mail
