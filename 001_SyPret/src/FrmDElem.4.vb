@@ -168,6 +168,7 @@ L2:
                     Else
                         FrmBarre.Close()
                     End If
+                    FrmBarre.Dispose()
 
                 Case 8
                     'Quitter
