@@ -83,6 +83,8 @@ Partial Friend Class FrmEditionAdrBS
                             vgTransaction.Commit()
                         Else
                             Obj_Res_SYP.Message(621, "")
+                            DsPretMvt.Dispose()
+                            Exit Sub
                         End If
                         DsPretMvt.Dispose()
                     Else
@@ -167,9 +169,12 @@ Partial Friend Class FrmEditionAdrBS
                             Else
                                 DsUnique.Dispose()
                                 Obj_Res_SYP.Message(238, "")
+                                Exit Sub
                             End If
                         Else
+                            DsUnique.Dispose()
                             Obj_Res_SYP.Message(238, "")
+                            Exit Sub
                         End If
                     Else 'Retour
                         If RetourStockAdrBS(sngDiffQte * -1, TxtMag0.Text, TxtMag1.Text) Then
