@@ -284,9 +284,12 @@ Partial Friend Class FrmEditionLigne
                 If TesterNumerique_TxtBox(Me.TxtTaches29) = False Or Me.TxtTaches26.Text = "" Then
                     Obj_Res_SYP.Message(26, "")
                     Exit Sub
+                ElseIf Math.Round(CDbl(Me.TxtTaches29.Text)) > Short.MaxValue Or Math.Round(CDbl(Me.TxtTaches29.Text)) < Short.MinValue Then
+                    Obj_Res_SYP.Message(26, "")
+                    Exit Sub
                 Else
-                    ' CShort rounds to even, so 2.5 becomes 2 and 3.5 becomes 4. It also throws on
-                    ' values beyond the Short range, −32768 to 32767.
+                    ' CShort rounds to even, so 2.5 becomes 2 and 3.5 becomes 4. Values beyond
+                    ' the Short range, −32768 to 32767, are rejected above.
                     Me.TxtTaches29.Text = CShort(Me.TxtTaches29.Text)
                 End If
 
