@@ -184,6 +184,7 @@ Friend Class FrmElements
         Dim frmChoix As New FrmChoixHabilitations
         frmChoix.shTypeHabi = 1
         frmChoix.ShowDialog()
+        frmChoix.Dispose()
         AfficheHabilitations()
 	End Sub
 	
@@ -296,7 +297,7 @@ Friend Class FrmElements
             With C1FGDesti
                 ' If the grid cursor has moved off the displayed item, the fields are refreshed
                 ' first so the action works on the selected row.
-                If .Row > 1 Then
+                If .Row > 0 Then
                     If TxtEquip_0.Text <> .Item(.Row, 0) Then AfficheSelection()
                 End If
             End With
@@ -396,6 +397,7 @@ Friend Class FrmElements
                     Else
                         FrmCodeBarres.Close()
                     End If
+                    FrmCodeBarres.Dispose()
                 Case 14
                     If vgUtilImprime = 1 Then
                         With ObjImpression
@@ -438,7 +440,7 @@ Friend Class FrmElements
 		'Récupérer les niveaux dans le précédent équipement dans lequel on insère.
         OuvrirDataSet("select niv,pn1,pn2,pn3,pn4,pn5,pn6 from elements where id_elem=" & vIdElem, oDataSet)
 		shNivElem = CShort(oDataSet.Tables(0).Rows(0).Item(0))
-		For i = 1 To shNivElem
+		For i = 1 To Math.Min(shNivElem, 6)
 			TabPn(i) = oDataSet.Tables(0).Rows(0).Item(i)
 		Next 
         oDataSet.Dispose()
