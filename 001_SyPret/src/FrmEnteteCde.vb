@@ -428,7 +428,6 @@ Erreur:
 
         TxtCde3.Text = AfficheNum(4, rs.Tables(0).Rows(0).Item(12))
         TxtCde4.Text = rs.Tables(0).Rows(0).Item(31)
-        TxtCde5.Text = AfficheNum(5, rs.Tables(0).Rows(0).Item(28))
         TxtCde6.Text = AfficheStr(rs.Tables(0).Rows(0).Item(30))
         TxtCde7.Text = AfficheStr(rs.Tables(0).Rows(0).Item(29))
         TxtCde8.Text = AfficheStr(rs.Tables(0).Rows(0).Item(7))
@@ -444,6 +443,7 @@ Erreur:
             TxtCde17.Text = AfficheDate(0, rs.Tables(0).Rows(0).Item(25))
             TxtCde18.Text = AfficheNum(5, rs.Tables(0).Rows(0).Item(27))
             TxtCde19.Text = AfficheNum(5, rs.Tables(0).Rows(0).Item(16))
+            TxtCde5.Text = AfficheNum(5, rs.Tables(0).Rows(0).Item(28))
         End If
         strTiers = rs.Tables(0).Rows(0).Item(3)
         C1Cbo_Tiers.Text = strTiers
@@ -469,6 +469,10 @@ Erreur:
             C1Cbo_Emetteur.Text = strEmetteur
         End If
         CboFK0.Text = rs.Tables(0).Rows(0).Item(2)
+        ' Setting the currency reloads its current rate; an edited order keeps its stored rate.
+        If vgActionCde = 1 Then
+            TxtCde4.Text = rs.Tables(0).Rows(0).Item(31)
+        End If
         rs.Dispose()
     End Sub
 
