@@ -153,6 +153,7 @@ Error_CalcNumRepa:
         TxtCde6.Text = AfficheStr(arrsTamp.Tables(0).Rows(0).Item(12))
 
         CboFK0.Text = arrsTamp.Tables(0).Rows(0).Item(9)
+        If Not IsDBNull(arrsTamp.Tables(0).Rows(0).Item(10)) Then sngVChange = arrsTamp.Tables(0).Rows(0).Item(10)
 
         strTiers = arrsTamp.Tables(0).Rows(0).Item(1)
         C1Cbo_Tiers.Text = strTiers
