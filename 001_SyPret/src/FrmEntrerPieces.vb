@@ -117,6 +117,7 @@ Partial Friend Class FrmEntrerPieces
                 vgQteUniques = Int(RsPieces.Tables(0).Rows(0)(0))
                 Dim FrmAct As New FrmGestionUniques
                 FrmAct.ShowDialog()
+                FrmAct.Dispose()
             End If
             RsPieces.Dispose()
             Lig = Lig + 1
@@ -281,6 +282,7 @@ Partial Friend Class FrmEntrerPieces
     Private Sub __TlbFonctions_2_Button1_Click(sender As Object, e As EventArgs) Handles __TlbFonctions_2_Button1.Click
         Dim FrmAct As New FrmCreaPieces
         FrmAct.ShowDialog()
+        FrmAct.Dispose()
         AffichePiecesChoix()
     End Sub
 
