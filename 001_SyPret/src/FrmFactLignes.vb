@@ -74,8 +74,8 @@ Friend Class FrmFactLignes
         Try
             CoutTotFact = 0
             For NumLig = 0 To rstLocPrets.Tables(0).Rows.Count - 1
-                ' Lines with no cost or no quantity add nothing to the total.
-                If Not IsDBNull(rstLocPrets.Tables(0).Rows(NumLig).Item(1)) And Not IsDBNull(rstLocPrets.Tables(0).Rows(NumLig).Item(2)) Then
+                ' Lines with no percentage, no cost or no quantity add nothing to the total.
+                If Not IsDBNull(rstLocPrets.Tables(0).Rows(NumLig).Item(0)) And Not IsDBNull(rstLocPrets.Tables(0).Rows(NumLig).Item(1)) And Not IsDBNull(rstLocPrets.Tables(0).Rows(NumLig).Item(2)) Then
                     ' The stored percentage is used as a direct factor, so pctrempret 0.5, cout 20
                     ' and qs_pr 3 add 30.
                     CoutTotFact = CoutTotFact + rstLocPrets.Tables(0).Rows(NumLig).Item(0) * rstLocPrets.Tables(0).Rows(NumLig).Item(1) * rstLocPrets.Tables(0).Rows(NumLig).Item(2)
