@@ -80,6 +80,7 @@ Partial Friend Class FrmGestionBS
                     ' Any value above 0 in column 5 hides the creation form's toolbar.
                     If CSng(C1FGLignes(C1FGLignes.Row, 5)) > 0 Then frmCrea.TlbFonctions.Visible = False
                     frmCrea.ShowDialog()
+                    frmCrea.Dispose()
                     ' The lines are reloaded after the dialog closes.
                     RemplirLignesPret()
 
