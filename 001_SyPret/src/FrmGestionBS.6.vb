@@ -163,7 +163,7 @@ Partial Friend Class FrmGestionBS
                 '----------------------------------------------
                 'RELANCE EMPRUNTEUR
                 '--------------------------------------------
-                If C1FGPrets.Rows.Count > 1 Then
+                If C1FGPrets.Rows.Count > 1 And C1FGPrets.Row > 0 Then
                     vgIdElem = C1FGPrets(C1FGPrets.Row, 12)
                     vgNumPret = C1FGPrets(C1FGPrets.Row, 4)
                     Dim FrmRelance As New FrmRelance
@@ -284,7 +284,7 @@ Partial Friend Class FrmGestionBS
                 FrmPlan.Show()
             Case 24
                 '---------AFFICHAGE DE LA SIGNATURE DU PRET---------------
-                If C1FGPrets.Rows.Count > 1 Then
+                If C1FGPrets.Rows.Count > 1 And C1FGPrets.Row > 0 Then
                     ' This button acts as a toggle: checked shows the signature, unchecked closes
                     ' the window.
                     If CBool(TlbPrets_Button22.Checked) Then
