@@ -253,7 +253,8 @@ Partial Friend Class FrmGestionBS
             Catch
                 ' The open transaction is rolled back and the line counts as failed. The loop then
                 ' carries on with the next line.
-                If Not IsNothing(vgTransaction) Then vgTransaction.Rollback()
+                If Not IsNothing(vgTransaction) AndAlso Not IsNothing(vgTransaction.Connection) Then vgTransaction.Rollback()
+                If Not IsNothing(lFrmChoix) Then lFrmChoix.Dispose()
                 vl_Ok = False
             End Try
         Next i
