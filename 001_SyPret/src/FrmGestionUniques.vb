@@ -127,9 +127,10 @@ Friend Class FrmGestionUniques
         Dim tablo As DataSet, shLigne As Integer
         Dim StyleNonDispo As CellStyle
         Dim strEtat As String
-        ' The same style object is given to rows that pass F_ControleUniques, so these colours
-        ' apply there as well.
-        StyleNonDispo = C1FGPieces.Styles(CType(20, CellStyleEnum)) 'cela peut servir à l'affichage des pièces exclues d'un inventaire
+        ' A separate style based on style 20, so rows that pass F_ControleUniques keep their own
+        ' colours.
+        StyleNonDispo = C1FGPieces.Styles("inutileStyle")
+        If StyleNonDispo Is Nothing Then StyleNonDispo = C1FGPieces.Styles.Add("inutileStyle", C1FGPieces.Styles(CType(20, CellStyleEnum))) 'cela peut servir à l'affichage des pièces exclues d'un inventaire
         StyleNonDispo.Name = "inutileStyle"
         StyleNonDispo.ForeColor = Color.Red
         StyleNonDispo.BackColor = Color.LightYellow
@@ -712,6 +713,7 @@ Gestionerreurinsert:
                 ' The list is rebuilt from the database after scanning, so unsaved blank rows
                 ' disappear, and add and delete are shown again.
                 frmscanNS.ShowDialog()
+                frmscanNS.Dispose()
                 C1FGPieces.Redraw = False
                 AfficheListeNS()
                 C1FGPieces.Redraw = True

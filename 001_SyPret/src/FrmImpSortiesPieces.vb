@@ -41,7 +41,7 @@ Friend Class FrmImpSortiesPieces
 
         Call Init_C1FG(C1FGPieces, 2)
 
-        PbStyle = C1FGPieces.Styles.Add("PbStyle", CStr(20))
+        PbStyle = C1FGPieces.Styles.Add("PbStyle", C1FGPieces.Styles(CType(20, CellStyleEnum)))
         PbStyle.ForeColor = Color.Red
         PbStyle.BackColor = Color.LightYellow
 

@@ -93,20 +93,24 @@ Namespace C1.Win.C1FlexGrid
         End Property
 
         Public Function Add(name As String) As CellStyle
-            Return Add(name, Nothing)
+            Return Add(name, CType(Nothing, CellStyle))
         End Function
 
         ' basedOn: the name (or number) of the style whose colours and font the new one starts from.
         Public Function Add(name As String, basedOn As String) As CellStyle
-            Dim s As New CellStyle(_grid, name)
             Dim b As CellStyle = Nothing
             If basedOn <> "" Then
                 If IsNumeric(basedOn) AndAlso CInt(basedOn) >= 0 AndAlso CInt(basedOn) < _list.Count Then b = _list(CInt(basedOn)) Else b = Item(basedOn)
             End If
-            If b IsNot Nothing Then
-                s.BackColor = b.BackColor
-                s.ForeColor = b.ForeColor
-                s.Font = b.Font
+            Return Add(name, b)
+        End Function
+
+        Public Function Add(name As String, basedOn As CellStyle) As CellStyle
+            Dim s As New CellStyle(_grid, name)
+            If basedOn IsNot Nothing Then
+                s.BackColor = basedOn.BackColor
+                s.ForeColor = basedOn.ForeColor
+                s.Font = basedOn.Font
             End If
             _list.Add(s)
             Return s
