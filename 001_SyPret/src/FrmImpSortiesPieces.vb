@@ -204,7 +204,7 @@ Friend Class FrmImpSortiesPieces
                                     Call OuvrirDataSet("select id_mag,id_adr from uniques where id_piece=" & FcStr(C1FGPieces(i, 1)) & " and num_serie=" & FcStr(C1FGPieces(i, 3)), DsRecup)
                                     ' Grid and table are updated only when the looked-up warehouse
                                     ' is not null.
-                                    If Not IsDBNull(DsRecup.Tables(0).Rows(0).Item(0)) Then
+                                    If DsRecup.Tables(0).Rows.Count > 0 AndAlso Not IsDBNull(DsRecup.Tables(0).Rows(0).Item(0)) Then
                                         C1FGPieces(i, 9) = DsRecup.Tables(0).Rows(0).Item(0)
                                         C1FGPieces(i, 10) = DsRecup.Tables(0).Rows(0).Item(1)
                                         Call ExecuteSQL("update pieces_sorties set idmag=" & FcStr(DsRecup.Tables(0).Rows(0).Item(0)) & _
@@ -237,6 +237,7 @@ Friend Class FrmImpSortiesPieces
                 If RetourValide Then
                     Call AffichePieces()
                 End If
+                .Dispose()
             End With
         Else
             ' j counts ticked lines. Delete and post act only on ticked lines, and with none
@@ -375,7 +376,7 @@ errModif:
                         Call OuvrirDataSet("select etat_u,id_mag,id_adr from uniques where id_piece=" & FcStr(sId) & " and num_serie=" & FcStr(C1FGPieces(iLigne, 3)), DsRecup)
                         ' The serial number is accepted only when etat_u is 0. Its recorded
                         ' warehouse and location must both be set and must match columns 9 and 10.
-                        If DsRecup.Tables(0).Rows(0).Item(0) <> 0 Then
+                        If DsRecup.Tables(0).Rows.Count = 0 OrElse DsRecup.Tables(0).Rows(0).Item(0) <> 0 Then
                             r = C1FGPieces.GetCellRange(iLigne, 1, iLigne, 12)
                             r.Style = PbStyle
                             TestLigne = False 'Marque KO
@@ -441,7 +442,7 @@ errModif:
         ' empty string.
         If C1FGPieces(iLigne, 3) <> "" Then
             Call OuvrirDataSet("select configuration from uniques where id_piece=" & FcStr(sId) & " and num_serie=" & FcStr(C1FGPieces(iLigne, 3)), DsRecup)
-            If Not IsDBNull(DsRecup.Tables(0).Rows(0).Item(0)) Then
+            If DsRecup.Tables(0).Rows.Count > 0 AndAlso Not IsDBNull(DsRecup.Tables(0).Rows(0).Item(0)) Then
                 sConfig = DsRecup.Tables(0).Rows(0).Item(0)
             Else
                 sConfig = ""
