@@ -82,11 +82,13 @@ Friend Class FrmInformationEquip
 			TxtEquip9.Text = AfficheStr(Rst_Elem.Tables(0).Rows(0)(18))
 			TxtEquip10.Text = AfficheStr(Rst_Elem.Tables(0).Rows(0)(22))
 			TxtEquip11.Text = AfficheStr(Rst_Elem.Tables(0).Rows(0)(23))
-			' Only column 8 is tested for null; column 7 is read in the same branch without a
-			' check.
+			' Column 8 decides the branch; a null column 7 shows as empty.
 			If Not IsDBNull(Rst_Elem.Tables(0).Rows(0)(8)) Then
 				TxtEquip5.Text = Rst_Elem.Tables(0).Rows(0)(8)
-				TxtEquip4.Text = Rst_Elem.Tables(0).Rows(0)(7)
+				TxtEquip4.Text = If(IsDBNull(Rst_Elem.Tables(0).Rows(0)(7)), "", Rst_Elem.Tables(0).Rows(0)(7))
+			Else
+				TxtEquip5.Text = ""
+				TxtEquip4.Text = ""
 			End If
 			' Only the value 1 counts as usable; every other value unchecks the box.
 			If Rst_Elem.Tables(0).Rows(0)(13) = 1 Then
