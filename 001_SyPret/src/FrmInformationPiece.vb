@@ -368,8 +368,8 @@ Friend Class FrmInformationPiece
                         Next i
                         Me.C1FGUniq.AutoSizeCols()
                         Me.C1FGUniq.Visible = True
-                        Me.C1FGUniq.Redraw = True
                     End If
+                    Me.C1FGUniq.Redraw = True
                     adoTemp.Dispose()
 
                     'Affichage des reparations
@@ -431,10 +431,11 @@ Friend Class FrmInformationPiece
                 ' column.
                 Call OuvrirDataSet("select qte_stockee,id_mag,id_adr from stock where id_piece=" & FcStr(vgIdPiece_Info) & " order by id_mag,id_adr", adoTemp)
                 'Affichage dans la grille
+                Me.C1FGPieces1.Rows.Count = 1
                 If adoTemp.Tables(0).Rows.Count > 0 Then
                     ' The count 3, the index array and the letter array all describe the same
                     ' three query columns, in select order. Change them together. When the query
-                    ' returns nothing, the grid is not touched.
+                    ' returns nothing, the grid keeps only its header.
                     Call RemplirC1FG_DS(Me.C1FGPieces1, adoTemp, 1, 0, 3, New Short() {0, 1, 2}, New Char() {"N"c, "T"c, "T"c}, True)
                 End If
                 adoTemp.Dispose()
@@ -479,6 +480,7 @@ Friend Class FrmInformationPiece
                 adoTemp.Dispose()
 
                 Call OuvrirDataSet("select id_tiers,ref_tiers,prix_cat,devise,delai,commentaire from catalogues where id_piece=" & FcStr(vgIdPiece_Info) & " order by id_tiers", adoTemp)
+                Me.C1FGPieces3.Rows.Count = 1
                 If adoTemp.Tables(0).Rows.Count > 0 Then
                     Call RemplirC1FG_DS(Me.C1FGPieces3, adoTemp, 1, 0, 6, New Short() {0, 1, 2, 3, 4, 5}, New Char() {"T"c, "T"c, "N"c, "T"c, "N"c, "T"c}, True)
                 End If
@@ -523,6 +525,7 @@ Friend Class FrmInformationPiece
                         & "where commandes.n_cde=lignes.n_cde and etat_cde=0 and id_piece=" & FcStr(vgIdPiece_Info) _
                         & " order by lignes.n_cde,id_ligne", adoTemp)
                 'Affichage dans le grid de l'objet
+                Me.C1FGPIeces5.Rows.Count = 1
                 If adoTemp.Tables(0).Rows.Count > 0 Then
                     Call RemplirC1FG_DS(Me.C1FGPIeces5, adoTemp, 1, 0, 6, New Short() {0, 1, 2, 3, 4, 5}, New Char() {"T"c, "T"c, "T"c, "N"c, "N"c, "N"c}, True)
                 End If
@@ -533,6 +536,7 @@ Friend Class FrmInformationPiece
 
                 ' The lower bound is today minus 12 calendar months, and it is inclusive (>=). The
                 ' list is newest first.
+                Me.C1FGMvts.Rows.Count = 1
                 If adoTemp.Tables(0).Rows.Count > 0 Then
                     'Pas d'erreur lors de la lecture
                     Call RemplirC1FG_DS(Me.C1FGMvts, adoTemp, 1, 0, 11, New Short() {0, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10}, New Char() {"D"c, "T"c, "N"c, "T"c, "T"c, "T"c, "T"c, "T"c, "T"c, "T"c, "T"c}, True)
