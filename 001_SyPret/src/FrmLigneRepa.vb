@@ -153,7 +153,11 @@ Friend Class FrmLigneRepa
         vgEtatUniquesChoisis = 1
         ' These shared values are set before Prechargement so the chooser can use them.
         vgControleDateMvtUnique = 2
-        vgDateRetMvt = CDate(Me.TxtPieces6.Text)
+        If IsDate(Me.TxtPieces6.Text) Then
+            vgDateRetMvt = CDate(Me.TxtPieces6.Text)
+        Else
+            vgDateRetMvt = Today
+        End If
 
         frmNS.Prechargement()
         frmNS.ShowDialog()
