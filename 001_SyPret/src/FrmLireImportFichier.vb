@@ -553,12 +553,16 @@ Suivant:
 
             Catch
 
-                vgTransaction.Rollback()
+                If vgTransaction.Connection IsNot Nothing Then
+                    vgTransaction.Rollback()
 
-                l_txtFile_obj.close()
-                Obj_Res_SYP.Message(857, "")
-                Obj_Res_SYP.Message(858, Tabs(0))
-                Exit Sub
+                    If TypeName(l_txtFile_obj) = "TextStream" Then l_txtFile_obj.close()
+                    Obj_Res_SYP.Message(857, "")
+                    Obj_Res_SYP.Message(858, Tabs(0))
+                    Exit Sub
+                End If
+
+                If TypeName(l_txtFile_obj) = "TextStream" Then l_txtFile_obj.close()
 
             End Try
 
