@@ -11,6 +11,7 @@ Friend Class FrmLivrLigneRepa
             NumDElem = 0
             Dim NewFrmElement As New FrmDElem
             NewFrmElement.ShowDialog()
+            NewFrmElement.Dispose()
             ' Reload after the dialog so a newly created state is in the list; with nothing
             ' created, index 0 avoids leaving the "create new" entry selected.
             RemplirCbo("etats", "id_etat", "", CboEtatAvant, True, False, True)
@@ -29,6 +30,7 @@ Friend Class FrmLivrLigneRepa
             NumDElem = 0
             Dim NewFrmElement As New FrmDElem
             NewFrmElement.ShowDialog()
+            NewFrmElement.Dispose()
             RemplirCbo("etats", "id_etat", "", CboEtatApres, True, False, True)
             If vgDernValCrea = "" Then
                 CboEtatApres.SelectedIndex = 0
