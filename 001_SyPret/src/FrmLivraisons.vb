@@ -339,6 +339,7 @@ Friend Class FrmLivraisons
                 vgQteUniques = Int(dbQteInit)
                 Dim Frm As FrmGestionUniques = New FrmGestionUniques
                 Frm.ShowDialog()
+                Frm.Dispose()
             End If
 
             ' This flag is set only when a line was actually received.
