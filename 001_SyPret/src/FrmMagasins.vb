@@ -385,12 +385,13 @@ Friend Class FrmMagasins
                                             ' the per-serial updates that follow, so those are not
                                             ' part of the move's transaction.
                                             vgTransaction.Commit()
+                                            On Error Resume Next
 
                                             If VerifUnicite() = 0 Then
                                                 Dim DsTemp As DataSet
                                                 OuvrirDataSet("select qte_stock,prix,idinterv from pieces where id_piece=" & FcStr(vgIdPiece), DsTemp)
 
-                                                ExecuteSQL("insert into mvts_pieces values(" & FcStr(vgIdPiece) & "," & Microsoft.VisualBasic.Left(FcStr(LireChaine(625) & " : " & FrmECum.TxtExplic.Text), 255) & "," & FcDate(2, Now) & "," & FcNum(vQte_Diminue) & "," _
+                                                ExecuteSQL("insert into mvts_pieces values(" & FcStr(vgIdPiece) & "," & FcStr(Microsoft.VisualBasic.Left(LireChaine(625) & " : " & FrmECum.TxtExplic.Text, 255)) & "," & FcDate(2, Now) & "," & FcNum(vQte_Diminue) & "," _
                                                         & FcNum(DsTemp.Tables(0).Rows(0).Item(0)) & "," & FcNum(DsTemp.Tables(0).Rows(0).Item(1)) & ",null,null,null," & FcStr(vgIdMagasin) & "," & FcStr(vgIdAdresse) & "," & FcStr(DsTemp.Tables(0).Rows(0).Item(2)) _
                                                         & ",null,null,null,-1,null,null,null,null,null,null," & FcStr(vgId_Util) & ")")
 
@@ -419,7 +420,7 @@ Friend Class FrmMagasins
                                                         ExecuteSQL("update uniques set id_mag=" & FcStr(vgIdMagasin) & ",id_adr=" & FcStr(vgIdAdresse) _
                                                                 & " where id_piece=" & FcStr(vgIdPiece) & " and num_serie=" & FcStr(FrmChoixEdit.C1FGPieces.Item(Indice, 1)))
 
-                                                        ExecuteSQL("insert into mvts_pieces values(" & FcStr(vgIdPiece) & "," & Microsoft.VisualBasic.Left(FcStr(LireChaine(625) & " : " & FrmECum.TxtExplic.Text), 255) & "," & FcDate(2, Now) & ",1," _
+                                                        ExecuteSQL("insert into mvts_pieces values(" & FcStr(vgIdPiece) & "," & FcStr(Microsoft.VisualBasic.Left(LireChaine(625) & " : " & FrmECum.TxtExplic.Text, 255)) & "," & FcDate(2, Now) & ",1," _
                                                                 & FcNum(DsTemp.Tables(0).Rows(0).Item(0)) & "," & FcNum(DsTemp.Tables(0).Rows(0).Item(1)) & ",null,null,null," & FcStr(vgIdMagasin) & "," & FcStr(vgIdAdresse) & "," _
                                                                 & LireReferent(1, vgIdPiece, FrmChoixEdit.C1FGPieces.Item(Indice, 1)) & ",null,null,null,-1,null," _
                                                                 & FcStr(FrmChoixEdit.C1FGPieces.Item(Indice, 1)) & "," _
@@ -853,6 +854,7 @@ MAJ_Annule:
                     On Error Resume Next
 
                     If TRVMagasins.GetNodeCount(True) > 0 Then
+                        If NodeEnCours.TreeView Is Nothing Then NodeEnCours = TRVMagasins.Nodes.Item(0)
                         TRVMagasins.SelectedNode = NodeEnCours
                         NodeEnCours.EnsureVisible()
                         AfficheApresSelection(NodeEnCours)
