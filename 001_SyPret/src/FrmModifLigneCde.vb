@@ -8,6 +8,7 @@ Friend Class FrmModifLigneCde
     Private sngRemiseAvant As Single
     Private sngPrixApres As Single
     Private sngRemiseApres As Single
+    Private blnMajOk As Boolean
 
     <System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
         MyBase.New()
@@ -42,6 +43,7 @@ Friend Class FrmModifLigneCde
             Else
                 MajLigne()
             End If
+            If Not blnMajOk Then Exit Sub
             vgFrmLigneLivr.TxtPieces2.Text = TxtPieces0.Text
             vgFrmLigneLivr.TxtPieces18.Text = TxtPieces1.Text
             vgFrmLigneLivr.TxtPieces19.Text = TxtPieces2.Text
@@ -95,8 +97,8 @@ Friend Class FrmModifLigneCde
             End If
         End If
         rstLocPiece.Dispose()
-        ' The reversal commits in its own transaction. If the later repost fails, the reversal
-        ' stays and False is returned.
+        ' The reversal and the repost share one transaction. If the repost fails, both are
+        ' rolled back and False is returned.
         vgTransaction = vgConnexion.BeginTransaction
         Try
             'insertion mvt piece
@@ -105,7 +107,6 @@ Friend Class FrmModifLigneCde
                         FcStr(vgIdCde) & "," & IdLigne() & "," & FcStr(vgFrmLigneLivr.TxtMag0.Text) & "," &
                         FcStr(vgFrmLigneLivr.TxtMag1.Text) & "," & strCode & ",null,null,null,4,null,null,null,null,null,null," &
                         FcStr(vgId_Util) & ")")
-            vgTransaction.Commit()
         Catch
             vgTransaction.Rollback()
             Return False
@@ -120,7 +121,6 @@ Friend Class FrmModifLigneCde
             sngPrix2 = (sngQte2 * sngPrix2 + sngQte1 * sngPrix1) / (sngQte2 + sngQte1)
         End If
         sngQte2 = sngQte2 + sngQte1
-        vgTransaction = vgConnexion.BeginTransaction
         Try
             'insertion mvt_pieces
             ExecuteSQL("insert into mvts_pieces values(" & FcStr(vgIdPiece) & "," & FcStr(LireChaine(509) & " " & vgIdCde) &
@@ -165,8 +165,10 @@ Friend Class FrmModifLigneCde
                        ",v_remise=" & FcNum(sngRemiseApres) & " where id_piece = " & FcStr(vgIdPiece) & " and id_tiers = " & FcStr(vgIdTiers))
             vgTransaction.Commit()
             vgBoolCalcEcrPiece = True
+            blnMajOk = True
         Catch
             vgTransaction.Rollback()
+            blnMajOk = False
             Obj_Res_SYP.Message(26, "")
             Exit Sub
         End Try
