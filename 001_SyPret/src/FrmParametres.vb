@@ -49,6 +49,7 @@ Friend Class FrmParametres
 				NumDElem = 0
 				Dim FrmDico As New FrmDElem
 				FrmDico.ShowDialog()
+				FrmDico.Dispose()
 			' NumDElem, and SelectGroupe where used, are assigned before each dialog is created.
 			' ShowDialog is modal, so this handler waits until the dialog closes.
 			Case "P1"
@@ -63,21 +64,25 @@ Friend Class FrmParametres
 				NumDElem = 16
 				Dim FrmPiece As New FrmDElem
 				FrmPiece.ShowDialog()
+				FrmPiece.Dispose()
 			Case "P3"
 				'rouleau de fils
 				NumDElem = 2
 				Dim FrmRouleau As New FrmDElem
 				FrmRouleau.ShowDialog()
+				FrmRouleau.Dispose()
 			Case "P4"
 				'produit stk
 				NumDElem = 4
 				Dim FrmProduit As New FrmDElem
 				FrmProduit.ShowDialog()
+				FrmProduit.Dispose()
 			Case "P5"
 				'equippement
 				NumDElem = 5
 				Dim FrmEquip As New FrmDElem
 				FrmEquip.ShowDialog()
+				FrmEquip.Dispose()
 			Case "P6"
 				NumDElem = 6
 				SelectGroupe = False
@@ -90,24 +95,29 @@ Friend Class FrmParametres
 				NumDElem = 7
 				Dim FrmPreteur As New FrmDElem
 				FrmPreteur.ShowDialog()
+				FrmPreteur.Dispose()
 			Case "P8"
 				'conditionnement
 				NumDElem = 8
 				Dim FrmCond As New FrmDElem
 				FrmCond.ShowDialog()
+				FrmCond.Dispose()
 			Case "P9"
 				NumDElem = 9
 				Dim FrmMaga As New FrmDElem
 				FrmMaga.ShowDialog()
+				FrmMaga.Dispose()
 			Case "P10"
 				'type intervention
 				NumDElem = 3
 				Dim FrmType As New FrmDElem
 				FrmType.ShowDialog()
+				FrmType.Dispose()
 			Case "P20"
 				NumDElem = 20
 				Dim FrmTiers As New FrmDElem
 				FrmTiers.ShowDialog()
+				FrmTiers.Dispose()
 		End Select
 	End Sub
 	
