@@ -459,6 +459,8 @@ Friend Class FrmInformationPiece
                                 stringEtatReparation1 = LireChaine(175) '_LlReparationArr
                             Case 3
                                 stringEtatReparation1 = LireChaine(173) '_LlReparationLiv
+                            Case Else
+                                stringEtatReparation1 = ""
                         End Select
                         ' The grid order differs from the select list. For example, numserie
                         ' (field 10) goes to column 4, and dr_pr_dem (field 9) goes to column 9,

@@ -27,6 +27,7 @@ Partial Friend Class FrmPieces
                         Case 1 : vStat = LireChaine(159)
                         Case 2 : vStat = LireChaine(175)
                         Case 3 : vStat = LireChaine(173)
+                        Case Else : vStat = ""
                     End Select
                     ' Columns are loan number, line, element shown as "id - designation", quantity
                     ' and status.
@@ -154,6 +155,7 @@ Partial Friend Class FrmPieces
                 vgTypeImport = 2
                 Dim Frm1 As New FrmLireImportFichier
                 Frm1.ShowDialog()
+                Frm1.Dispose()
                 ' The list is reloaded only when the import dialog reports success.
                 If RetourValide Then
                     LecturePieces("")
@@ -188,6 +190,7 @@ Partial Friend Class FrmPieces
                 Frm1.TxtFam0.Text = TxtFam0.Text
                 Frm1.TxtFam1.Text = TxtFam1.Text
                 Frm1.ShowDialog()
+                Frm1.Dispose()
                 If RetourValide Then
                     LecturePieces("")
                 End If
@@ -203,6 +206,7 @@ Partial Friend Class FrmPieces
                     Frm1.TxtFam1.Text = TxtFam1.Text
                     Frm1.RdbFiltre0.Checked = True
                     Frm1.ShowDialog()
+                    Frm1.Dispose()
                 Else
                     Frm1.Dispose()
                 End If
@@ -336,6 +340,7 @@ Partial Friend Class FrmPieces
                         vgIdAdresse = TxtPieces19.Text
                         Dim FrmEtatU0 As New FrmGestionUniques
                         FrmEtatU0.ShowDialog()
+                        FrmEtatU0.Dispose()
                     End If
                 Else
                     vgTransaction.Commit()
@@ -380,6 +385,7 @@ Partial Friend Class FrmPieces
                     vgIdAdresse = TxtPieces19.Text
                     Dim FrmEtatU1 As New FrmGestionUniques
                     FrmEtatU1.ShowDialog()
+                    FrmEtatU1.Dispose()
                 End If
             End If
         Catch
@@ -430,6 +436,7 @@ Partial Friend Class FrmPieces
         Frm1.TxtFam0.Text = TxtFam0.Text
         Frm1.TxtFam1.Text = TxtFam1.Text
         Frm1.ShowDialog()
+        Frm1.Dispose()
         AfficheHabilitations()
 
     End Sub
