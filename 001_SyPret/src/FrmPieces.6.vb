@@ -80,7 +80,7 @@ Partial Friend Class FrmPieces
                                 Obj_Res_SYP.Message(285, "")
                             End If
                         Catch ex As Exception
-                            vgTransaction.Rollback()
+                            If vgTransaction.Connection IsNot Nothing Then vgTransaction.Rollback()
                             FrmLectNumE.Dispose()
                             Obj_Res_SYP.Message(285, "")
                         End Try
@@ -148,16 +148,6 @@ Partial Friend Class FrmPieces
                                             TxtPieces19.Text = vgIdAdresse
                                         End If
 
-                                        ' The move is committed before its movement is logged, so
-                                        ' a failure while logging below leaves the stock change in
-                                        ' place.
-                                        vgTransaction.Commit()
-                                    Catch ex As Exception
-                                        vgTransaction.Rollback()
-                                        FrmLectNumE.Dispose()
-                                        Obj_Res_SYP.Message(285, "")
-                                        Exit Sub
-                                    End Try
                                     ' Parts without per-unit tracking get a single movement for
                                     ' the whole moved quantity. The logged quantity is positive,
                                     ' unlike the signed change logged in the correction path.
@@ -187,6 +177,17 @@ Partial Friend Class FrmPieces
                                         rsAInfos.Dispose()
                                         FrmChxEUPU.Dispose()
                                     End If
+
+                                        ' The move is committed only once its movement is logged,
+                                        ' so a failure while logging rolls back the stock change
+                                        ' as well.
+                                        vgTransaction.Commit()
+                                    Catch ex As Exception
+                                        vgTransaction.Rollback()
+                                        FrmLectNumE.Dispose()
+                                        Obj_Res_SYP.Message(285, "")
+                                        Exit Sub
+                                    End Try
 
                                     LecturePieces(vgIdPiece)
 
