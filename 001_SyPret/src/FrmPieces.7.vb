@@ -36,6 +36,7 @@ Partial Friend Class FrmPieces
       NumDElem = 2
       Dim f As New FrmDElem
       f.ShowDialog()
+      f.Dispose()
       RemplirCbo("marques", "id_marque", "", CboDP0, True, False, True)
       If vgDernValCrea = "" Then
         CboDP0.SelectedIndex = 0
@@ -156,8 +157,10 @@ Partial Friend Class FrmPieces
   End Sub
 
   Private Sub cmdRep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRep.Click
+    Dim bRepLu As Boolean = False
     On Error Resume Next
-    If Obj_Res_SYP.RetourneRepertoire(LireChaine(57), Trim(TxtPieces20.Text)) Then
+    bRepLu = Obj_Res_SYP.RetourneRepertoire(LireChaine(57), Trim(TxtPieces20.Text))
+    If bRepLu Then
       TxtPieces20.Text = Obj_Res_SYP.RepertoireLu
     End If
 
