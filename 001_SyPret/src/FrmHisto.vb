@@ -362,7 +362,7 @@ Friend Class FrmHisto
                         If TxtFam0.Text = "*" Then
                         ElseIf TxtFam0.Text = "" Then
 
-                            ObjImpression.ParamLong = ObjImpression.ParamLong & " and isnull({pieces.id_fp})"
+                            ObjImpression.ParamLong = ObjImpression.ParamLong & " and isnull({pieces.id_grfp})"
 
 					    Else
 						    If TxtFam1.Text = "*" Then

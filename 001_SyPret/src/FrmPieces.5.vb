@@ -221,7 +221,7 @@ Partial Friend Class FrmPieces
 
                     If TxtFam0.Text <> "*" Then
                         If TxtFam0.Text = "" Then
-                            ObjImpression.ParamLong = "isnull({pieces.id_fp})"
+                            ObjImpression.ParamLong = "isnull({pieces.id_grfp})"
                         Else
                             If TxtFam1.Text = "*" Then
                                 ObjImpression.ParamLong = "({pieces.id_grfp}=" & Chr(34) & TxtFam0.Text & Chr(34) & ")"

@@ -456,6 +456,7 @@ Err_Modif_Piece:
             If OnPeutRelancer() Then
                 Dim FrmRelance As New FrmRelance
                 FrmRelance.ShowDialog()
+                FrmRelance.Dispose()
             Else
                 Beep()
             End If
@@ -490,7 +491,7 @@ Err_Modif_Piece:
                 If TxtFam0.Text <> "*" Then
                     If TxtFam0.Text = "" Then
                         'Les pieces sans famille ni sous famille
-                        ObjImpression.ParamLong = ObjImpression.ParamLong & " and isnull({pieces.id_fp})"
+                        ObjImpression.ParamLong = ObjImpression.ParamLong & " and isnull({pieces.id_grfp})"
                     Else
                         If TxtFam1.Text = "*" Then
                             ObjImpression.ParamLong = ObjImpression.ParamLong & " and ({pieces.id_grfp} = """ & TxtFam0.Text & """)"
