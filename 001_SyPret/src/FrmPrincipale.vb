@@ -504,8 +504,8 @@ Friend Class FrmPrincipale
                 End If
                 Select Case vgMethEnvoiMail
                     Case 0  '*****************************************************************************************      démarrage moteur smtp
-                        Dim smtp As New SmtpClient
-                        Dim mail As New MailMessage
+                        Using smtp As New SmtpClient
+                        Using mail As New MailMessage
                         smtp.Host = ObjImpression.StructMessagerie.Serveur
                         smtp.Port = ObjImpression.StructMessagerie.NumPortSMTP
                         If ObjImpression.StructMessagerie.AuthentifSMTP = 1 Then
@@ -525,6 +525,8 @@ Friend Class FrmPrincipale
                             mail.From = mailFrom
                         End If
                         smtp.Send(mail)
+                        End Using
+                        End Using
 
                     Case 1  '*****************************************************************************************      démarrage par expéditeur mail par défaut
                         Dim strReq As String
@@ -669,7 +671,8 @@ Friend Class FrmPrincipale
                 Obj_Res_SYP.Message(310, "")
             End If
 
-        Catch
+        Catch ex As Exception
+            Obj_Res_SYP.Message(3, " : " & ex.Message)
         End Try
         rsShell.Dispose()
 
@@ -701,7 +704,8 @@ Friend Class FrmPrincipale
                 Obj_Res_SYP.Message(310, "")
             End If
 
-        Catch
+        Catch ex As Exception
+            Obj_Res_SYP.Message(3, " : " & ex.Message)
         End Try
         rsShell.Dispose()
 
@@ -725,7 +729,9 @@ Friend Class FrmPrincipale
 
             End If
             rsrep.Dispose()
-        Catch
+        Catch ex As Exception
+            If rsrep IsNot Nothing Then rsrep.Dispose()
+            Obj_Res_SYP.Message(3, " : " & ex.Message)
         End Try
     End Sub
 
