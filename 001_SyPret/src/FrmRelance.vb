@@ -151,8 +151,7 @@ Public Class FrmRelance
     Private Sub AfficheRelanceTab()
         Dim rs As DataSet
 
-        ' Any failure here, such as no selected tab or no matching row, leaves the reminder fields
-        ' showing their previous text.
+        ' Any failure here, such as no selected tab or no matching row, clears the reminder fields.
         On Error GoTo FinA
         Call OuvrirDataSet("select * from relances where num_pr=" & FcStr(vgNumPret) & " and id_elem=" _
               & FcStr(vgIdElem) & " and dateh=" & FcDate(2, TabRelances.SelectedTab.Text), rs)
@@ -164,6 +163,10 @@ Public Class FrmRelance
         rs.Dispose()
         Exit Sub
 FinA:
+        TxtRel1.Text = ""
+        TxtRel2.Text = ""
+        TxtRel3.Text = ""
+        TxtRel5.Text = ""
     End Sub
 
     Private Sub TabRelances_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabRelances.SelectedIndexChanged
