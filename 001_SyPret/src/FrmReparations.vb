@@ -229,11 +229,11 @@ Partial Friend Class FrmReparations
 
 
         If TxtPiece.Text <> "" Then
-            ' The serial filter comes from vgNS, set by the piece search dialog, not from TxtNS.
-            If vgNS = "" Then
+            ' The serial filter comes from TxtNS, filled from the piece search dialog.
+            If TxtNS.Text = "" Then
                 strReqSupp = strReqSupp & " and id_repa in (select id_repa from lignes_repa where id_piece=" & FcStr(TxtPiece.Text) & ")"
             Else
-                strReqSupp = strReqSupp & " and id_repa in (select id_repa from lignes_repa where id_piece=" & FcStr(TxtPiece.Text) & " and numserie=" & FcStr(vgNS) & ")"
+                strReqSupp = strReqSupp & " and id_repa in (select id_repa from lignes_repa where id_piece=" & FcStr(TxtPiece.Text) & " and numserie=" & FcStr(TxtNS.Text) & ")"
             End If
         End If
 
@@ -687,12 +687,16 @@ Partial Friend Class FrmReparations
         ExecuteSQL("update reparations set etat=2 where id_repa=" & FcStr(strRepa))
 
         ' Same rule as SoldeRepa: relabel when state 2 is shown, otherwise remove the current row.
-        If ChkEtat2.CheckState = CheckState.Checked Then
+        If ChkEtat2.CheckState = CheckState.Checked Or AucunEtatCoche() Then
             C1FGRepa.Item(C1FGRepa.Row, 5) = LireChaine(133)
         Else
             C1FGRepa.RemoveItem(C1FGRepa.Row)
         End If
     End Sub
+
+    Private Function AucunEtatCoche() As Boolean
+        Return ChkEtat0.CheckState <> CheckState.Checked And ChkEtat1.CheckState <> CheckState.Checked And ChkEtat2.CheckState <> CheckState.Checked And ChkEtat3.CheckState <> CheckState.Checked
+    End Function
     ''' <summary>
     ''' Closing is allowed only when every line is in state 2; with no lines at all the query is
     ''' empty and the repair is closed. Lines are updated before the header.
@@ -710,7 +714,7 @@ Partial Friend Class FrmReparations
 
             ' When closed repairs are filtered out the row is removed instead of relabelled; this
             ' relies on C1FGRepa.Row still being the row of strRepa.
-            If ChkEtat3.CheckState = CheckState.Checked Then
+            If ChkEtat3.CheckState = CheckState.Checked Or AucunEtatCoche() Then
                 C1FGRepa.Item(C1FGRepa.Row, 5) = LireChaine(454)
             Else
                 C1FGRepa.RemoveItem(C1FGRepa.Row)
