@@ -249,7 +249,7 @@ Friend Class FrmRetourPret
 				' Compares the formatted loaned and returned quantities. When they are equal, the
 				' line is already fully back, so only condition, date and comment are edited and
 				' no stock moves.
-				If C1FGLignes.Item(C1FGLignes.Row, 5) = C1FGLignes.Item(C1FGLignes.Row, 7) Then
+				If C1FGLignes.Item(C1FGLignes.Row, 6) = C1FGLignes.Item(C1FGLignes.Row, 7) Then
 					
 					'Cas retour complet
 					lNumDepart = 1
@@ -385,8 +385,8 @@ Friend Class FrmRetourPret
 							
 							' Every write up to Commit shares this transaction. Any exception,
 							' including a non-numeric quantity, rolls all of them back and leaves
-							' through Exit Sub, so the grid is not refilled and r_form is not
-							' disposed.
+							' through Exit Sub after disposing r_form, so the grid is not
+							' refilled.
 							vgTransaction = vgConnexion.BeginTransaction
 
 							Try
@@ -515,6 +515,7 @@ Friend Class FrmRetourPret
 								vgTransaction.Rollback()
 								Beep()
 								Obj_Res_SYP.Message(387, "")
+								r_form.Dispose()
 								Exit Sub
 							End Try
 							
