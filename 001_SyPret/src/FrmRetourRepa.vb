@@ -206,6 +206,7 @@ Friend Class FrmRetourRepa
 								Sdb.Dispose()
 								If ssql <> "" Then
 									OuvrirDataSet("select valf,type_vf from frequences where id_freq=" & FcStr(ssql), Sdb)
+									ssql = ""
 									If Sdb.Tables(0).Rows.Count <> 0 Then
 										' valf is counted from the check date entered in the
 										' dialog. With valf = 3, type 1 adds 21 days, type 0 adds
