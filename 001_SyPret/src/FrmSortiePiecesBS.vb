@@ -33,6 +33,7 @@ Partial Friend Class FrmSortiePiecesBS
         Else
             If TxtMag0.Text = "" Then RdbFiltre1.PerformClick()
         End If
+        F.Dispose()
     End Sub
 	
 	''' <summary>
@@ -273,6 +274,7 @@ Partial Friend Class FrmSortiePiecesBS
                         F.TlbFonctions.Visible = False
                     End If
                     F.ShowDialog()
+                    F.Dispose()
 
                     AffichePiecesChoix()
                     ' The previous selection is restored only while that row still exists after
@@ -551,6 +553,7 @@ Partial Friend Class FrmSortiePiecesBS
                                     F.LblStock.Text = LireChaine(614) & vgQteUniques
                                 End If
 
+                                X = vgQteUniques
                                 F.ShowDialog()
                                 If RetourValide Then
                                     J = 0
@@ -805,7 +808,9 @@ Partial Friend Class FrmSortiePiecesBS
                             QR = QR + 1
                             I = I + 1
                         Loop
-                        C1FGGene.Item(C1FGGene.Row, 1) = C1FGGene.Item(C1FGGene.Row, 1) - vgQteUniques
+                        If ChkSortir.CheckState = CheckState.Checked Then
+                            C1FGGene.Item(C1FGGene.Row, 1) = C1FGGene.Item(C1FGGene.Row, 1) - vgQteUniques
+                        End If
                         AffichePiecesSorties()
                         C1FGSorties.Row = C1FGSorties.Rows.Count - 1
                         C1FGSorties.ShowCell(C1FGSorties.Row, 0)
