@@ -12,6 +12,7 @@ Friend Class FrmSortieUnePiece
 			C1Cbo_Pret.Text = LireChaine(56)
 			' A newly chosen destination drops any selected loan, so the two cannot disagree.
 			strPret = ""
+			strInterv = ""
 		End If
 	End Sub
 	Private Sub FrmSortieUnePiece_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -114,7 +115,7 @@ Friend Class FrmSortieUnePiece
 							vpj = vpj + 1
 						End While
 						
-						bMvtOK = SortiePieceSurPret(vgIdPiece, 1, 0, vgIdMagasin, vgIdAdresse, TxtPieces2.Text, vgDateDepMvt, TxtPieces4.Text, vppret, strInterv, vgDateRetMvt, prCh.C1FGUniques.Item(vpj, 1), prCh.C1FGUniques.Item(vpj, 2))
+						If SortiePieceSurPret(vgIdPiece, 1, 0, vgIdMagasin, vgIdAdresse, TxtPieces2.Text, vgDateDepMvt, TxtPieces4.Text, vppret, strInterv, vgDateRetMvt, prCh.C1FGUniques.Item(vpj, 1), prCh.C1FGUniques.Item(vpj, 2)) Then bMvtOK = True
 						
 						vpj = vpj + 1
 						
@@ -123,6 +124,7 @@ Friend Class FrmSortieUnePiece
 						vppret = 1
 						vpi = vpi + 1
 					End While
+					RetourValide = bMvtOK
 					
 					prCh.Dispose()
 				Else
@@ -138,6 +140,8 @@ Friend Class FrmSortieUnePiece
 				End If
 			End If
 			
+		Else
+			RetourValide = False
 		End If
 		Me.Close()
 		
@@ -179,6 +183,7 @@ Friend Class FrmSortieUnePiece
 		If C1Cbo_Pret.SelectedIndex = 1 Then
 			PChRech = New FrmRechPret
 			PChRech.ShowDialog()
+			PChRech.Dispose()
 			
 			If RetourValide Then
 				C1Cbo_Pret.Text = vgNumPretChoisi
@@ -186,10 +191,12 @@ Friend Class FrmSortieUnePiece
 			Else
 				C1Cbo_Pret.Text = LireChaine(56)
 				strPret = ""
+				strInterv = ""
 			End If
 		Else
 			If C1Cbo_Pret.SelectedIndex = 0 Then
 				strPret = ""
+				strInterv = ""
 			Else
 				strPret = C1Cbo_Pret.Text
 			End If
