@@ -65,6 +65,7 @@ Friend Class FrmTiers
 			NumDElem = 5
 			Dim NewForm = New FrmDElem
 			NewForm.ShowDialog()
+			NewForm.Dispose()
 			RemplirCbo("devises", "id_devise", "", CboDevise, True, False, True)
 			
 			If vgDernValCrea = "" Then
@@ -286,6 +287,7 @@ L0:
 				
 				Dim NewForm = New FrmDElem
 				NewForm.ShowDialog()
+				NewForm.Dispose()
 				RemplirCboFiltre()
 			Else
 				LectureTiers("")
@@ -507,6 +509,7 @@ L0:
 						NewForm.C1Cbo_Fourni.Text = TxtTiers0.Text
 						NewForm.RdbFiltre2.Checked = True
 						NewForm.ShowDialog()
+						NewForm.Dispose()
 					Else
 						' When preloading leaves RetourValide false, the form is released without
 						' being shown.
