@@ -164,8 +164,8 @@ Friend Class FrmChoixRetourLoca
 							StockPiece = rsPG.Tables(0).Rows(0).Item(0)
 							vgTransaction = vgConnexion.BeginTransaction()
 							' Stock, piece totals, the movement and the serial delete commit or
-							' roll back together; a rollback only skips this item and does not set
-							' BdOk.
+							' roll back together; a rollback skips this item and sets BdOk to
+							' False.
 							Try
 								' Taking out the last unit deletes the stock row instead of
 								' leaving it at zero.
@@ -181,6 +181,7 @@ Friend Class FrmChoixRetourLoca
 								vgTransaction.Commit()
 							Catch
 								vgTransaction.Rollback()
+								BdOk = False
 							End Try
 						End If
 						rsPG.Dispose()
