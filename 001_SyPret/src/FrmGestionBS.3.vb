@@ -173,12 +173,12 @@ Partial Friend Class FrmGestionBS
         If TxtPiece.Text <> "" Then
             ' With no serial number chosen, any line with the part matches. Otherwise part and
             ' serial must both match on the same line.
-            If vgNS = "" Then  ' Si pas de jeu cherche sur piece sans NS dans les ligne de prets
+            If TxtNS.Text = "" Then  ' Si pas de jeu cherche sur piece sans NS dans les ligne de prets
                 strReqEt = strReqEt & " and num_pr in (select num_pr from lignes_prets where" &
                                       " id_piece=" & FcStr(TxtPiece.Text) & ")"
             Else 'Recherche aussi sur le n°de Série
                 strReqEt = strReqEt & " and num_pr in (select num_pr from lignes_prets where" &
-                                      " id_piece=" & FcStr(TxtPiece.Text) & " and numserie=" & FcStr(vgNS) & ")"
+                                      " id_piece=" & FcStr(TxtPiece.Text) & " and numserie=" & FcStr(TxtNS.Text) & ")"
             End If
         End If
         ' ///////////////////////////////////////////////////////////////////////////////////////////

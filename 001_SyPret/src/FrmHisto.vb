@@ -249,11 +249,10 @@ Friend Class FrmHisto
             End If
             'si choix d'une piece et qu'elle n'est pas connue
         Else
-            ' This filters on the global vgNS rather than on TxtNS.
-            If vgNS = "" Then
+            If TxtNS.Text = "" Then
                 vCondFiltrePiece = vCondFiltrePiece & " and pieces.id_piece=" & FcStr(TxtPiece.Text)
             Else
-                vCondFiltrePiece = vCondFiltrePiece & " and pieces.id_piece=" & FcStr(TxtPiece.Text) & " and mvts_pieces.numserie=" & FcStr(vgNS)
+                vCondFiltrePiece = vCondFiltrePiece & " and pieces.id_piece=" & FcStr(TxtPiece.Text) & " and mvts_pieces.numserie=" & FcStr(TxtNS.Text)
             End If
         End If
 

@@ -106,10 +106,10 @@ Friend Class frmPlanning
         If TxtPiece.Text <> "" Then
             ' A serial number chosen in the part search narrows the filter to loan lines with that
             ' serial.
-            If vgNS = "" Then
+            If TxtNS.Text = "" Then
                 TypeReq = TypeReq & " and prets.num_pr in (select num_pr from lignes_prets where id_piece=" & FcStr(TxtPiece.Text) & ")"
             Else
-                TypeReq = TypeReq & " and prets.num_pr in (select num_pr from lignes_prets where id_piece=" & FcStr(TxtPiece.Text) & " and numserie=" & FcStr(vgNS) & ")"
+                TypeReq = TypeReq & " and prets.num_pr in (select num_pr from lignes_prets where id_piece=" & FcStr(TxtPiece.Text) & " and numserie=" & FcStr(TxtNS.Text) & ")"
             End If
         End If
 
@@ -388,7 +388,7 @@ Friend Class frmPlanning
         C1FGPrets.AutoSizeCols()
 
         If C1FGPrets.Rows.Count > 2 Then
-            C1FGPrets.Row = 1
+            C1FGPrets.Row = 2
             RemplirLignesPret()
         Else
             C1FGLignes.Rows.Count = 1
@@ -544,7 +544,7 @@ Friend Class frmPlanning
 
     Private Sub C1FGPrets_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C1FGPrets.MouseDown
 
-        If e.Button = System.Windows.Forms.MouseButtons.Right And C1FGPrets.Row > 0 Then
+        If e.Button = System.Windows.Forms.MouseButtons.Right And C1FGPrets.Row > 1 Then
             Dim oDataSetElem As DataSet
             ' Column 1 holds the loan number. The element is read back from the database for the
             ' loan context menu.
