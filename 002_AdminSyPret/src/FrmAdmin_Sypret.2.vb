@@ -33,8 +33,9 @@ Partial Friend Class FrmAdmin_Sypret
             ComDialogOpen.Title = LireChaine(11)
             ComDialogOpen.Filter = LireChaine(15)
             ComDialogOpen.FilterIndex = 1
-            ComDialogOpen.ShowDialog()
-            TxtBdd0.Text = ComDialogOpen.FileName
+            If ComDialogOpen.ShowDialog() = DialogResult.OK Then
+                TxtBdd0.Text = ComDialogOpen.FileName
+            End If
 
         Catch
         End Try
@@ -51,8 +52,9 @@ Partial Friend Class FrmAdmin_Sypret
             ComDialogOpen.Title = LireChaine(87)
             ComDialogOpen.Filter = LireChaine(88)
             ComDialogOpen.FilterIndex = 1
-            ComDialogOpen.ShowDialog()
-            TxtModImp1.Text = ComDialogOpen.FileName
+            If ComDialogOpen.ShowDialog() = DialogResult.OK Then
+                TxtModImp1.Text = ComDialogOpen.FileName
+            End If
         Catch
         End Try
     End Sub
