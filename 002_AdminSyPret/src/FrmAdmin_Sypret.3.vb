@@ -30,7 +30,7 @@ Partial Friend Class FrmAdmin_Sypret
 				
 			Case 4 ' Supprimer un mode de calcul des codes barres
 				Call Dialogue(160, 161)
-				If ReponseOui = True Then
+				If ReponseOui = True AndAlso LstvCB.FocusedItem IsNot Nothing Then
 					ExecuteSQL("delete from mod_cb where id_modcb=" & FcStr(LstvCB.FocusedItem.Text))
 					Call RemplirLstvCB()
 					' After deletion, focus the first remaining mode or clear the fields when none
@@ -204,11 +204,11 @@ Partial Friend Class FrmAdmin_Sypret
 				TxtParam0.Text = AfficheStr(rs.Tables(0).Rows(0).Item(1))
 				TxtParam1.Text = AfficheStr(rs.Tables(0).Rows(0).Item(0))
 				' util_cb is tested against 2, while the other flags are tested against 1.
-				If rs.Tables(0).Rows(0).Item(2) = 2 Then ChkCodesBarres.CheckState = System.Windows.Forms.CheckState.Checked
-				If rs.Tables(0).Rows(0).Item(3) = 1 Then ChkVerifPer.CheckState = System.Windows.Forms.CheckState.Checked
-				If rs.Tables(0).Rows(0).Item(4) = 1 Then chkDoublonNS.CheckState = System.Windows.Forms.CheckState.Checked
-				If rs.Tables(0).Rows(0).Item(5) = 1 Then ChkTarifs.CheckState = System.Windows.Forms.CheckState.Checked
-				If rs.Tables(0).Rows(0).Item(6) = 1 Then chkSignatures.CheckState = System.Windows.Forms.CheckState.Checked
+				ChkCodesBarres.Checked = (rs.Tables(0).Rows(0).Item(2) = 2)
+				ChkVerifPer.Checked = (rs.Tables(0).Rows(0).Item(3) = 1)
+				chkDoublonNS.Checked = (rs.Tables(0).Rows(0).Item(4) = 1)
+				ChkTarifs.Checked = (rs.Tables(0).Rows(0).Item(5) = 1)
+				chkSignatures.Checked = (rs.Tables(0).Rows(0).Item(6) = 1)
 				rs.Dispose()
 				' Relances automatiques
 				Call OuvrirDataSet("select * from relancesauto", rs)
