@@ -83,18 +83,19 @@ Partial Friend Class FrmAdmin_Sypret
         ExecuteSQL("update mvts_pieces set id_util=null where id_util=" & FcStr(IdUtilEnCours))
         ExecuteSQL("update prets set id_util=null where id_util=" & FcStr(IdUtilEnCours))
         If PasDePrenom Then
-            ' When PasDePrenom is set, only nom is matched, so every user with that surname is
+            ' When PasDePrenom is set, the prenom cannot be matched, so only the selected id is
             ' deleted.
-            ExecuteSQL("delete from utilisateurs where nom=" & FcStr(LstvUtil.FocusedItem.Text))
+            ExecuteSQL("delete from utilisateurs where id_util=" & FcStr(IdUtilEnCours))
         Else
             ExecuteSQL("delete from utilisateurs where nom=" & FcStr(LstvUtil.FocusedItem.Text) & " and prenom=" & FcStr(LstvUtil.FocusedItem.SubItems.Item(1).Text))
         End If
 
         RemplirLstvUtil()
-        ' Assumes at least one user remains after the refill; Items.Item(0) throws on an empty
-        ' list.
-        LstvUtil.FocusedItem = LstvUtil.Items.Item(0)
-        MajChampsUtil()
+        ' The first user is selected only if at least one user remains after the refill.
+        If LstvUtil.Items.Count > 0 Then
+            LstvUtil.FocusedItem = LstvUtil.Items.Item(0)
+            MajChampsUtil()
+        End If
 
     End Sub
     Private Sub MajChampsModImp()
@@ -158,7 +159,7 @@ Partial Friend Class FrmAdmin_Sypret
         PasDePrenom = False
 
         ' No row for nom+prenom: fall back to nom only and take the first matching row.
-        ' PasDePrenom records this so deletion uses the same match.
+        ' PasDePrenom records this; deletion then goes by the id of the row shown.
         If rs.Tables(0).Rows.Count = 0 Then
             PasDePrenom = True
             rs.Dispose()
