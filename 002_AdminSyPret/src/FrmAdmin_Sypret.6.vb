@@ -35,6 +35,8 @@ Partial Friend Class FrmAdmin_Sypret
                                 BaseTrans.Close()
                                 MessageErreur(exp.Source, exp.Message)
                                 Exit Sub
+                            Finally
+                                BaseTrans.Close()
                             End Try
                         End If
                     End If
@@ -67,6 +69,8 @@ Partial Friend Class FrmAdmin_Sypret
                                 BaseTrans.Close()
                                 MessageErreur(CStr(Err.Number), Err.Description)
                                 Exit Sub
+                            Finally
+                                BaseTrans.Close()
                             End Try
                         End If
                     End If
