@@ -135,9 +135,10 @@ Partial Friend Class FrmAdmin_Sypret
 #Region "Procedures evenementielles des boutons"
 
   Private Sub CmdXML_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdXML.Click
-    Dim temp As New FrmTransfertXML
-    ' Opens modally, so the admin form waits until the transfer window closes.
-    temp.ShowDialog()
+    Using temp As New FrmTransfertXML
+      ' Opens modally, so the admin form waits until the transfer window closes.
+      temp.ShowDialog()
+    End Using
   End Sub
 
 
