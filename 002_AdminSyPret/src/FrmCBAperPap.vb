@@ -140,12 +140,12 @@ Partial Friend Class FrmCBAperPap
     objPapier = e.Graphics
 
 
-    ' Only the first Paint draws. Drawing counts NbLignEtiq down to zero, so later repaints and
-    ' later reads of it see no rows.
-    If compteur = 0 Then
+    ' Every Paint draws. Drawing counts a local copy of NbLignEtiq down to zero, so the field
+    ' keeps its row count for later repaints.
+    If compteur >= 0 Then
 
-
-      compteur = compteur + 1
+      Dim nLign As Short = NbLignEtiq
+      compteur = 1
       ' Paper-to-picture scale per axis; on A4 portrait about 351 / 826.77 = 0.4245.
       LargeurEtiquetteAff = PictPapier.Width / LargeurPapier
       HauteurEtiquetteAff = PictPapier.Height / HauteurPapier
@@ -154,7 +154,7 @@ Partial Friend Class FrmCBAperPap
       HauteurAff = HauteurEtiquette * HauteurEtiquetteAff
       PosYAbs = MargeHauteChoisie * HauteurEtiquetteAff
 
-      While NbLignEtiq <> 0
+      While nLign <> 0
 
         'Dessin des étiquettes
         PosXAbs = MargeGaucheChoisie * LargeurEtiquetteAff
@@ -165,7 +165,7 @@ Partial Friend Class FrmCBAperPap
         Next nCol
         PosYAbs = PosYAbs + ((HauteurEtiquette + EspaceInterLignes) * HauteurEtiquetteAff)
 
-        NbLignEtiq = NbLignEtiq - 1
+        nLign = nLign - 1
 
       End While
 
