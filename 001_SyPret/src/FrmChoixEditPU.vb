@@ -96,7 +96,7 @@ Friend Class FrmChoixEditPU
 		C1FGPieces.Rows.Count = 1
 		If rs.Tables(0).Rows.Count > 0 Then
 			'ON définit le style des cellules inutilisables
-			MyStyle = C1FGPieces.Styles(CType(20, CellStyleEnum))
+			MyStyle = C1FGPieces.Styles(CellStyleEnum.FirstCustomStyle)
 			MyStyle.Name = "inutileStyle"
 			MyStyle.ForeColor = System.Drawing.Color.Red
 			MyStyle.BackColor = System.Drawing.Color.LightYellow
@@ -135,7 +135,7 @@ Friend Class FrmChoixEditPU
 				If IsDate(rs.Tables(0).Rows(i)(18)) Then
 					If rs.Tables(0).Rows(i)(18) < Today Then
 						crgPart = C1FGPieces.GetCellRange(C1FGPieces.Rows.Count - 1, 9, C1FGPieces.Rows.Count - 1, 11)
-						crgPart.Style = C1FGPieces.Styles(CType(14, CellStyleEnum))
+						crgPart.Style = C1FGPieces.Styles(CellStyleEnum.Subtotal1)
 					End If
 				End If
 

@@ -120,7 +120,7 @@ Partial Friend Class FrmGestionBS
         RemplirC1Combo(C1Cbo_Dem, LireChaine(489), "intervenants", 3, LireChaine(28) & ";" & LireChaine(88) & ";" & LireChaine(142), "idinterv,nominterv,printerv", "", "idinterv", True, True, False, False)
 
         'Couleur spéciales pour les zones
-        PersoStyle = C1FGPrets.Styles(CType(20, CellStyleEnum))
+        PersoStyle = C1FGPrets.Styles(CellStyleEnum.FirstCustomStyle)
         ' PersoStyle is the highlight that AfficheListePrets applies to late slips.
         PersoStyle.Name = "PersoStyle"
         PersoStyle.ForeColor = Color.Red

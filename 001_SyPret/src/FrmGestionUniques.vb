@@ -130,7 +130,7 @@ Friend Class FrmGestionUniques
         ' A separate style based on style 20, so rows that pass F_ControleUniques keep their own
         ' colours.
         StyleNonDispo = C1FGPieces.Styles("inutileStyle")
-        If StyleNonDispo Is Nothing Then StyleNonDispo = C1FGPieces.Styles.Add("inutileStyle", C1FGPieces.Styles(CType(20, CellStyleEnum))) 'cela peut servir à l'affichage des pièces exclues d'un inventaire
+        If StyleNonDispo Is Nothing Then StyleNonDispo = C1FGPieces.Styles.Add("inutileStyle", C1FGPieces.Styles(CellStyleEnum.FirstCustomStyle)) 'cela peut servir à l'affichage des pièces exclues d'un inventaire
         StyleNonDispo.Name = "inutileStyle"
         StyleNonDispo.ForeColor = Color.Red
         StyleNonDispo.BackColor = Color.LightYellow
@@ -183,7 +183,7 @@ Friend Class FrmGestionUniques
                             Dim cr2 As CellRange = C1FGPieces.GetCellRange(C1FGPieces.Rows.Count - 1, 9, C1FGPieces.Rows.Count - 1, 11)
                             ' Columns 9 to 11 take style 14 when the next check date is earlier
                             ' than today.
-                            cr2.Style = C1FGPieces.Styles(CType(14, CellStyleEnum))
+                            cr2.Style = C1FGPieces.Styles(CellStyleEnum.Subtotal1)
                         End If
                     End If
                 Catch x As Exception
@@ -639,9 +639,9 @@ Gestionerreurinsert:
             If C1FGPieces.Item(sight, 0) = "" Or C1FGPieces.Item(sight, 2) = "" Or C1FGPieces.Item(sight, 3) = "" Then
                 F_ControleUniques = False
                 Obj_Res_SYP.Message(610, "")
-                cr.Style = C1FGPieces.Styles(CType(14, CellStyleEnum))
+                cr.Style = C1FGPieces.Styles(CellStyleEnum.Subtotal1)
             Else
-                cr.Style = C1FGPieces.Styles(CType(20, CellStyleEnum))
+                cr.Style = C1FGPieces.Styles(CellStyleEnum.FirstCustomStyle)
             End If
         Next
         ' The number of data rows must equal vgQteUniques. For example, 5 expected with 4 rows

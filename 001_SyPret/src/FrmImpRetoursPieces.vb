@@ -409,7 +409,7 @@ RetourModifLivraison:
         Dim sng As Single
 
         cr = C1FGPieces.GetCellRange(iLigne, 1, iLigne, 11)
-        cr.Style = C1FGPieces.Styles(CType(20, CellStyleEnum))
+        cr.Style = C1FGPieces.Styles(CellStyleEnum.FirstCustomStyle)
 
         strc = C1FGPieces.Item(iLigne, 4)
         sng = C1FGPieces.Item(iLigne, 7)

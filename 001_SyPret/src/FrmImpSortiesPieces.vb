@@ -41,7 +41,7 @@ Friend Class FrmImpSortiesPieces
 
         Call Init_C1FG(C1FGPieces, 2)
 
-        PbStyle = C1FGPieces.Styles.Add("PbStyle", C1FGPieces.Styles(CType(20, CellStyleEnum)))
+        PbStyle = C1FGPieces.Styles.Add("PbStyle", C1FGPieces.Styles(CellStyleEnum.FirstCustomStyle))
         PbStyle.ForeColor = Color.Red
         PbStyle.BackColor = Color.LightYellow
 
@@ -322,7 +322,7 @@ errModif:
         ' Columns 1 to 12 are first reset to the base style so highlights from an earlier check do
         ' not linger.
         r = C1FGPieces.GetCellRange(iLigne, 1, iLigne, 12)
-        r.Style = C1FGPieces.Styles.Item(CType(20, CellStyleEnum))
+        r.Style = C1FGPieces.Styles.Item(CellStyleEnum.FirstCustomStyle)
         sId = C1FGPieces(iLigne, 1) 'id_piece
         CQte = C1FGPieces(iLigne, 5) 'quantité
         TestLigne = True

@@ -299,7 +299,7 @@ Friend Class FrmInformationPiece
                         Dim inutileStyle As C1.Win.C1FlexGrid.CellStyle
                         ' The style comes from the grid's own Styles collection and is changed in
                         ' place, not created. This is done again on every fill of the grid.
-                        inutileStyle = Me.C1FGUniq.Styles.Item(CType(20, C1.Win.C1FlexGrid.CellStyleEnum))
+                        inutileStyle = Me.C1FGUniq.Styles.Item(C1.Win.C1FlexGrid.CellStyleEnum.FirstCustomStyle)
                         inutileStyle.Name = "inutileStyle"
                         inutileStyle.ForeColor = System.Drawing.Color.Red
                         inutileStyle.BackColor = System.Drawing.Color.LightYellow
@@ -344,7 +344,7 @@ Friend Class FrmInformationPiece
                             If IsDate(adoTemp.Tables(0).Rows(i).Item(18)) Then
                                 If adoTemp.Tables(0).Rows(i).Item(18) < Today() Then
                                     cellRange = Me.C1FGUniq.GetCellRange(Me.C1FGUniq.Rows.Count - 1, 9, Me.C1FGUniq.Rows.Count - 1, 11)
-                                    cellRange.Style = Me.C1FGUniq.Styles.Item(CType(14, C1.Win.C1FlexGrid.CellStyleEnum))
+                                    cellRange.Style = Me.C1FGUniq.Styles.Item(C1.Win.C1FlexGrid.CellStyleEnum.Subtotal1)
                                 End If
                             End If
                             ' After AddItem, Rows.Count - 1 is the row just added. Every per-row

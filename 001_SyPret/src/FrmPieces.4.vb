@@ -173,7 +173,7 @@ Partial Friend Class FrmPieces
                             'Date de péremption passée
                             rg = C1FGUniques.GetCellRange(C1FGUniques.Rows.Count - 1, 9, C1FGUniques.Rows.Count - 1, 11)
                             ' Only columns 9–11 of an expired unit take the built-in style 14.
-                            rg.Style = C1FGUniques.Styles(CType(14, CellStyleEnum))
+                            rg.Style = C1FGUniques.Styles(CellStyleEnum.Subtotal1)
                         End If
 
                     End If

@@ -167,7 +167,7 @@ Partial Friend Class FrmReparations
 
         ' Taken from the grid's style collection and renamed once here; every late row shares this
         ' style.
-        RetardStyle = C1FGRepa.Styles(CType(20, CellStyleEnum))
+        RetardStyle = C1FGRepa.Styles(CellStyleEnum.FirstCustomStyle)
         RetardStyle.Name = "RetardStyle"
         RetardStyle.ForeColor = Color.Red
         RetardStyle.BackColor = Color.LightYellow
