@@ -18,7 +18,7 @@ Friend Class FrmGestionUniques
     ''' </summary>
     Private BoolVerrou As Short
     Private strFreqPiece As String
-    Private strReferentPiece As String 'Evol 033
+    Private strReferentPiece As String
     Private sngPrixPiece As Single
     Private sngTarifLocPiece As Single
 
@@ -83,7 +83,7 @@ Friend Class FrmGestionUniques
         If Not IsDBNull(tablo.Tables(0).Rows(0).Item(1)) Then
             strReferentPiece = tablo.Tables(0).Rows(0).Item(1)
         Else
-            strReferentPiece = "" 'Evol 033
+            strReferentPiece = ""
         End If
         If Not IsDBNull(tablo.Tables(0).Rows(0).Item(2)) Then
             sngPrixPiece = CSng(tablo.Tables(0).Rows(0).Item(2))
@@ -106,7 +106,7 @@ Friend Class FrmGestionUniques
                 C1FGPieces.Item(iColPiece, 2) = vgIdMagasin
                 C1FGPieces.Item(iColPiece, 3) = vgIdAdresse
                 C1FGPieces.Item(iColPiece, 5) = vgStrEtatDispo
-                C1FGPieces.Item(iColPiece, 7) = strReferentPiece 'Evol 033
+                C1FGPieces.Item(iColPiece, 7) = strReferentPiece
                 C1FGPieces.Item(iColPiece, 10) = strFreqPiece 'Probleme 2B
             Next
             ' Items are counted with separators, so this hides add (0), the first separator (1)
@@ -213,7 +213,7 @@ Friend Class FrmGestionUniques
                     .TxtPU2.Text = vgIdMagasin
                     .TxtPU3.Text = vgIdAdresse
                     .TxtPU5.Text = sngPrixPiece
-                    .TxtPU6.Text = sngTarifLocPiece 'Evol 032
+                    .TxtPU6.Text = sngTarifLocPiece
                     If vgGestVerif = True Then
                         'creation verif simult 1A
                         .chkVerif.Checked = True
@@ -221,8 +221,8 @@ Friend Class FrmGestionUniques
                     If strFreqPiece <> "" Then
                         .CboFreq.Text = strFreqPiece
                     End If
-                    If strReferentPiece <> "" Then 'Evol 033
-                        .C1Cbo_Referent.Text = strReferentPiece 'Evol 033
+                    If strReferentPiece <> "" Then
+                        .C1Cbo_Referent.Text = strReferentPiece
                     End If
                     .chkLoc.Checked = False
                     .ShowDialog()
@@ -244,8 +244,8 @@ Friend Class FrmGestionUniques
                         ' For referent and third party, index 0 and an unlisted entry (-1) both
                         ' store null. The frequency test below treats only index 0 as none, so a
                         ' typed frequency is stored as text.
-                        If .C1Cbo_Referent.SelectedIndex > 0 Then 'Evol 033
-                            col9 = FcStr(.C1Cbo_Referent.Text) 'Evol 033
+                        If .C1Cbo_Referent.SelectedIndex > 0 Then
+                            col9 = FcStr(.C1Cbo_Referent.Text)
                         Else
                             col9 = "null"
                         End If
@@ -253,7 +253,7 @@ Friend Class FrmGestionUniques
                             If .chkVerif.Checked = True Then
                                 Contrat = 1
                             Else
-                                Contrat = 0 'Evol 025
+                                Contrat = 0
                             End If
                             If .CboFreq.SelectedIndex = 0 Then
                                 col4 = "null"
@@ -366,8 +366,8 @@ Friend Class FrmGestionUniques
                                 If C1FGPieces.Item(shLigne, 0) = "" Then 'creation d'une unique 
                                     .iGestionNS = 2
                                     .chkVerif.Checked = False
-                                    .TxtPU5.Text = sngPrixPiece 'Evol 032
-                                    .TxtPU6.Text = sngTarifLocPiece 'Evol 032
+                                    .TxtPU5.Text = sngPrixPiece
+                                    .TxtPU6.Text = sngTarifLocPiece
                                     .chkLoc.Checked = False
                                 Else 'modification d'une unique
                                     .iGestionNS = 1 ' de modification
@@ -377,8 +377,8 @@ Friend Class FrmGestionUniques
                                     If C1FGPieces.Item(shLigne, 4) <> "" Then
                                         .CboFK0.Text = C1FGPieces.Item(shLigne, 4)
                                     End If
-                                    .TxtPU4.Text = C1FGPieces.GetDataDisplay(shLigne, 8) 'Evol 011
-                                    .TxtPU7.Text = C1FGPieces.GetDataDisplay(shLigne, 9) 'Evol 011
+                                    .TxtPU4.Text = C1FGPieces.GetDataDisplay(shLigne, 8)
+                                    .TxtPU7.Text = C1FGPieces.GetDataDisplay(shLigne, 9)
                                     .TxtPU8.Text = C1FGPieces.GetDataDisplay(shLigne, 11)
                                     If C1FGPieces.Item(shLigne, 12) <> "" Then
                                         .C1Cbo_Tiers.Text = CStr(C1FGPieces.Item(shLigne, 12))
@@ -404,7 +404,7 @@ Friend Class FrmGestionUniques
                                 End If
                                 .TxtPU2.Text = C1FGPieces.Item(shLigne, 2)
                                 .TxtPU3.Text = C1FGPieces.Item(shLigne, 3)
-                                If C1FGPieces.Item(shLigne, 7) <> "" Then .C1Cbo_Referent.Text = C1FGPieces.Item(shLigne, 7) 'Evol 033
+                                If C1FGPieces.Item(shLigne, 7) <> "" Then .C1Cbo_Referent.Text = C1FGPieces.Item(shLigne, 7)
                                 'modif 35
                                 If C1FGPieces.Item(shLigne, 10) <> "" Then
                                     .CboFreq.Text = CStr(C1FGPieces.Item(shLigne, 10))
@@ -424,8 +424,8 @@ Friend Class FrmGestionUniques
                                     Else
                                         col2 = FcStr(.TxtPU2.Text) : col3 = FcStr(.TxtPU3.Text)
                                     End If
-                                    If .C1Cbo_Referent.SelectedIndex > 0 Then 'Evol 033
-                                        col9 = FcStr(.C1Cbo_Referent.Text) 'Evol 033
+                                    If .C1Cbo_Referent.SelectedIndex > 0 Then
+                                        col9 = FcStr(.C1Cbo_Referent.Text)
                                     Else
                                         col9 = "null"
                                     End If
@@ -433,7 +433,7 @@ Friend Class FrmGestionUniques
                                         If .chkVerif.Checked = True Then
                                             Contrat = 1
                                         Else
-                                            Contrat = 0 'Evol 025
+                                            Contrat = 0
                                         End If
                                         If .CboFreq.SelectedIndex = 0 Then
                                             col4 = "null"
@@ -533,7 +533,7 @@ Friend Class FrmGestionUniques
                                     C1FGPieces.Item(shLigne, 2) = .TxtPU2.Text
                                     C1FGPieces.Item(shLigne, 3) = .TxtPU3.Text
                                     C1FGPieces.Item(shLigne, 4) = col1
-                                    C1FGPieces.Item(shLigne, 7) = col9 'Evol 033
+                                    C1FGPieces.Item(shLigne, 7) = col9
                                     C1FGPieces.Item(shLigne, 8) = .TxtPU4.Text
                                     C1FGPieces.Item(shLigne, 9) = .TxtPU7.Text
                                     C1FGPieces.Item(shLigne, 10) = col4
@@ -605,7 +605,7 @@ Gestionerreurinsert:
                 If tablo.Tables(0).Rows(0).Item(0) = 0 Then
                     ArticleEnVerif = False
                 Else
-                    ArticleEnVerif = True 'Evol 25
+                    ArticleEnVerif = True
                 End If
             End If
         End If
