@@ -184,14 +184,14 @@ Module Declarations
             End If
 
             'Récupération des dimensions du format d'impression
-            MargeHauteChoisie = objDataSet.Tables(0).Rows(0)(9) * 3.937008F '***** Conversion en pixels
-            MargeGaucheChoisie = objDataSet.Tables(0).Rows(0)(10) * 3.937008F '***** Conversion en pixels
+            MargeHauteChoisie = objDataSet.Tables(0).Rows(0)(9) * 3.937008F '***** Conversion en centièmes de pouce
+            MargeGaucheChoisie = objDataSet.Tables(0).Rows(0)(10) * 3.937008F '***** Conversion en centièmes de pouce
             NbColEtiq = objDataSet.Tables(0).Rows(0)(6)
             NbLignEtiq = objDataSet.Tables(0).Rows(0)(5)
-            EspaceInterColonnes = objDataSet.Tables(0).Rows(0)(11) * 3.937008F '***** Conversion en pixels
-            EspaceInterLignes = objDataSet.Tables(0).Rows(0)(12) * 3.937008F '***** Conversion en pixels
-            HauteurEtiquette = objDataSet.Tables(0).Rows(0)(8) * 3.937008F '***** Conversion en pixels
-            LargeurEtiquette = objDataSet.Tables(0).Rows(0)(7) * 3.937008F '***** Conversion en pixels
+            EspaceInterColonnes = objDataSet.Tables(0).Rows(0)(11) * 3.937008F '***** Conversion en centièmes de pouce
+            EspaceInterLignes = objDataSet.Tables(0).Rows(0)(12) * 3.937008F '***** Conversion en centièmes de pouce
+            HauteurEtiquette = objDataSet.Tables(0).Rows(0)(8) * 3.937008F '***** Conversion en centièmes de pouce
+            LargeurEtiquette = objDataSet.Tables(0).Rows(0)(7) * 3.937008F '***** Conversion en centièmes de pouce
 
             If LargeurPapier < (MargeGaucheChoisie + (NbColEtiq * LargeurEtiquette) + (NbColEtiq - 1) * EspaceInterColonnes) Then
                 '***** Ecart entre les étiquettes trop grand

@@ -135,9 +135,9 @@ Friend Class FrmInformationPiece
             .Cols(6).Caption = strTabVocab(TAB_ETAT)
             .Cols(7).Caption = LireChaine(_LlQteAvantRepa)
             .Cols(8).Caption = LireChaine(33)
-            .Cols(9).Caption = LireChaine(180) 'Remarque
-            .Cols(10).Caption = LireChaine(670) 'Date début reparation
-            .Cols(11).Caption = LireChaine(669) 'Date fin Reparation
+            .Cols(9).Caption = LireChaine(180) 'Date de retour réelle
+            .Cols(10).Caption = LireChaine(670) 'État après
+            .Cols(11).Caption = LireChaine(669) 'État avant
             .Cols(12).Caption = LireChaine(33)
             .Cols(13).Caption = LireChaine(_LlNumCmande)
         End With
@@ -146,8 +146,8 @@ Friend Class FrmInformationPiece
         Me.LblVsF8.Text = LireChaine(323)
         With C1FGMvts
             .Cols(0).Caption = LireChaine(248) 'date mouvement
-            .Cols(1).Caption = strTabVocab(TAB_QTE) 'quantité
-            .Cols(2).Caption = LireChaine(204) 'numserie
+            .Cols(1).Caption = strTabVocab(TAB_QTE) 'numserie
+            .Cols(2).Caption = LireChaine(204) 'quantité
             .Cols(3).Caption = LireChaine(_LlPortLigPret)
             .Cols(4).Caption = LireChaine(_LlNumCmande)
             .Cols(5).Caption = LireChaine(246)

@@ -57,8 +57,8 @@ Partial Friend Class FrmRetourLignePret
 
            LblPieces0.Text = strTabVocab(11) 'REF
            LblPieces1.Text = LireChaine(29) 'DESIGNATION
-           LblPieces2.Text = strTabVocab(12) 'STYLE
-           LblPieces3.Text = strTabVocab(13) 'COLORIS
+           LblPieces2.Text = strTabVocab(12) 'N° de série
+           LblPieces3.Text = strTabVocab(13) 'Configuration
            LblPieces4.Text = LireChaine(669) 'ANCIEN ETAT
            LblPieces5.Text = LireChaine(670) 'NOUVEAU ETAT
            LblPieces6.Text = LireChaine(180) 'DATE
