@@ -23,26 +23,26 @@ Friend Class FrmInformationPiece
         Call Obj_Res_SYP.InitToolStrip(Me.TlbPieces, 2, New Short() {0, 2}, New Short() {46, 27}, New Short() {295, 22})
 
         LblPieces0.Text = strTabVocab(TAB_REF)
-        LblPieces1.Text = LireChaine(_LlRefFabricantPiece)
+        LblPieces1.Text = LireChaine(_LlDesignation)
         LblPieces2.Text = LireChaine(270)
-        LblPieces3.Text = strTabVocab(TAB_DESIGN)
-        LblPieces4.Text = LireChaine(_LlQteMoyQte)
+        LblPieces3.Text = strTabVocab(TAB_FAMILLE)
+        LblPieces4.Text = LireChaine(_LlMarque)
         LblPieces5.Text = LireChaine(272)
-        LblPieces6.Text = LireChaine(_LlPieVolMin)
+        LblPieces6.Text = LireChaine(_LlPrixAchatMoyen)
         LblPieces7.Text = LireChaine(312)
         LblPieces8.Text = LireChaine(843)
-        LblPieces9.Text = LireChaine(_LlPieXDeleg)
-        LblPieces10.Text = LireChaine(_LlPieXSiegeDg)
-        LblPieces13.Text = LireChaine(_LlMiniMini)
+        LblPieces9.Text = LireChaine(_LlQteCommandee)
+        LblPieces10.Text = LireChaine(_LlQteDemandee)
+        LblPieces13.Text = LireChaine(_LlImage)
         LblPieces14.Text = LireChaine(865)
         LblPieces15.Text = LireChaine(866)
-        LblPieces16.Text = LireChaine(_LlMiniTel)
+        LblPieces16.Text = LireChaine(_LlUnite)
         LblPieces17.Text = LireChaine(_LlPieMagDat)
         LblPieces11.Text = LireChaine(480)
-        LblPieces12.Text = LireChaine(_LlNumNomencla)
+        LblPieces12.Text = LireChaine(_LlEnReparation)
         LblPieces18.Text = LireChaine(511)
         LblPieces19.Text = LireChaine(685)
-        LblPieces20.Text = LireChaine(_Lpiecotigra)
+        LblPieces20.Text = LireChaine(_LlRepertoire)
         lblHabil.Text = LireChaine(926)
 
         '-->Initialisation des titres
@@ -55,7 +55,7 @@ Friend Class FrmInformationPiece
 
         LblVsF1.Text = LireChaine(_LlListDepotStocke)
         With Me.C1FGPieces1
-            .Cols(0).Caption = LireChaine(_LlNumDelegation)
+            .Cols(0).Caption = LireChaine(_LlQuantite)
             .Cols(1).Caption = strTabVocab(TAB_MAGASIN)
             .Cols(2).Caption = strTabVocab(TAB_ADRESSE)
         End With
@@ -66,19 +66,19 @@ Friend Class FrmInformationPiece
             .Cols(0).Caption = LireChaine(30)
             .Cols(1).Caption = LireChaine(_LlNumLigne)
             .Cols(2).Caption = LireChaine(_LlPortLigPret)
-            .Cols(3).Caption = LireChaine(_LlNumElemPret)
-            .Cols(4).Caption = strTabVocab(TAB_QTE)
-            .Cols(5).Caption = strTabVocab(TAB_ETAT)
-            .Cols(6).Caption = LireChaine(_LlPiecYDest)
-            .Cols(7).Caption = LireChaine(_LlPieCDemPre)
-            .Cols(8).Caption = LireChaine(_LlPieCDemRet)
-            .Cols(9).Caption = LireChaine(_LlPieCRetAr)
+            .Cols(3).Caption = LireChaine(_LlQuantitePret)
+            .Cols(4).Caption = strTabVocab(TAB_NUM_SERIE)
+            .Cols(5).Caption = strTabVocab(TAB_CONFIGURATION)
+            .Cols(6).Caption = LireChaine(_LlCout)
+            .Cols(7).Caption = LireChaine(_LlDatePretDemandee)
+            .Cols(8).Caption = LireChaine(_LlDatePretReelle)
+            .Cols(9).Caption = LireChaine(_LlDateRetourDemandee)
             .Cols(10).Caption = LireChaine(490)
             .Cols(11).Caption = LireChaine(_LlNumCmande)
-            .Cols(12).Caption = LireChaine(_LlLibeCdep)
-            .Cols(13).Caption = LireChaine(_LlLibeCdes)
-            .Cols(14).Caption = LireChaine(_LlPieRprCommAppro)
-            .Cols(15).Caption = LireChaine(_LlPieRprCommSiegDlg)
+            .Cols(12).Caption = LireChaine(_LlEtatDepart)
+            .Cols(13).Caption = LireChaine(_LlEtatRetour)
+            .Cols(14).Caption = LireChaine(_LlCommentaireDepart)
+            .Cols(15).Caption = LireChaine(_LlCommentaireRetour)
         End With
         Call Init_C1FG(Me.C1FGPrets, 1)
 
@@ -86,8 +86,8 @@ Friend Class FrmInformationPiece
         With C1FGPieces3
             .Cols(0).Caption = LireChaine(_LlCatLibeTier)
             .Cols(1).Caption = LireChaine(_LlCatRefCdtTi)
-            .Cols(2).Caption = LireChaine(_LlNumUnit)
-            .Cols(3).Caption = LireChaine(_LlUnitDevis)
+            .Cols(2).Caption = LireChaine(_LlPrixCatalogue)
+            .Cols(3).Caption = LireChaine(_LlDevise)
             .Cols(4).Caption = LireChaine(_LlEffeDelaLivr)
             .Cols(5).Caption = LireChaine(31)
         End With
@@ -95,11 +95,11 @@ Friend Class FrmInformationPiece
 
         LblVsF5.Text = LireChaine(318)
         With C1FGPieces4
-            .Cols(0).Caption = LireChaine(_LlCdeNumCde)
-            .Cols(1).Caption = LireChaine(_LlDelivCde)
-            .Cols(2).Caption = LireChaine(_LlCmdeVotrNumCd)
-            .Cols(3).Caption = LireChaine(_LlPieNumLigne)
-            .Cols(4).Caption = LireChaine(_LlQtePPieces)
+            .Cols(0).Caption = LireChaine(_LlFournisseur)
+            .Cols(1).Caption = LireChaine(_LlNumCommandeCde)
+            .Cols(2).Caption = LireChaine(_LlNumLigneCde)
+            .Cols(3).Caption = LireChaine(_LlQteCommandeeLigne)
+            .Cols(4).Caption = LireChaine(_LlPrixUnitaire)
             .Cols(5).Caption = LireChaine(_LlPieLigCmdQteLivr)
             .Cols(6).Caption = LireChaine(33)
             .Cols(0).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.LeftCenter
@@ -114,11 +114,11 @@ Friend Class FrmInformationPiece
 
         Me.LblVsF6.Text = LireChaine(319)
         With C1FGPIeces5
-            .Cols(0).Caption = LireChaine(_LlCdeNumCde)
-            .Cols(1).Caption = LireChaine(_LlDelivCde)
-            .Cols(2).Caption = LireChaine(_LlCmdeVotrNumCd)
-            .Cols(3).Caption = LireChaine(_LlPieNumLigne)
-            .Cols(4).Caption = LireChaine(_LlQtePPieces)
+            .Cols(0).Caption = LireChaine(_LlFournisseur)
+            .Cols(1).Caption = LireChaine(_LlNumCommandeCde)
+            .Cols(2).Caption = LireChaine(_LlNumLigneCde)
+            .Cols(3).Caption = LireChaine(_LlQteCommandeeLigne)
+            .Cols(4).Caption = LireChaine(_LlPrixUnitaire)
             .Cols(5).Caption = LireChaine(_LlPieLigCmdQteLivr)
         End With
         Call Init_C1FG(Me.C1FGPIeces5, 1)
@@ -128,12 +128,12 @@ Friend Class FrmInformationPiece
         With C1FGRepa
             .Cols(0).Caption = LireChaine(_LlNumReparation)
             .Cols(1).Caption = LireChaine(_LlLibelRepar)
-            .Cols(2).Caption = LireChaine(_LlObjeReparat)
-            .Cols(3).Caption = LireChaine(_LlDemaRepar)
-            .Cols(4).Caption = LireChaine(_LlRepaPrevu)
-            .Cols(5).Caption = strTabVocab(TAB_QTE)
-            .Cols(6).Caption = strTabVocab(TAB_ETAT)
-            .Cols(7).Caption = LireChaine(_LlQteAvantRepa)
+            .Cols(2).Caption = LireChaine(_LlTypeReparation)
+            .Cols(3).Caption = LireChaine(_LlTiersReparation)
+            .Cols(4).Caption = LireChaine(_LlObjetReparation)
+            .Cols(5).Caption = strTabVocab(TAB_NUM_SERIE)
+            .Cols(6).Caption = strTabVocab(TAB_CONFIGURATION)
+            .Cols(7).Caption = LireChaine(_LlDateDepartReelle)
             .Cols(8).Caption = LireChaine(33)
             .Cols(9).Caption = LireChaine(180) 'Date de retour réelle
             .Cols(10).Caption = LireChaine(670) 'État après
@@ -146,7 +146,7 @@ Friend Class FrmInformationPiece
         Me.LblVsF8.Text = LireChaine(323)
         With C1FGMvts
             .Cols(0).Caption = LireChaine(248) 'date mouvement
-            .Cols(1).Caption = strTabVocab(TAB_QTE) 'numserie
+            .Cols(1).Caption = strTabVocab(TAB_NUM_SERIE) 'numserie
             .Cols(2).Caption = LireChaine(204) 'quantité
             .Cols(3).Caption = LireChaine(_LlPortLigPret)
             .Cols(4).Caption = LireChaine(_LlNumCmande)
@@ -165,24 +165,24 @@ Friend Class FrmInformationPiece
         ' Caption indexes 0 to 17 must match the field order built by AddItem and the cell writes
         ' in AfficheGrilles.
         With Me.C1FGUniq
-            .Cols(0).Caption = LireChaine(_LlLibeUniqMvts)
-            .Cols(1).Caption = LireChaine(_LlLibeUniqMvts_1)
+            .Cols(0).Caption = LireChaine(_LlNumSerie)
+            .Cols(1).Caption = LireChaine(_LlConfiguration)
             .Cols(2).Caption = LireChaine(33)
-            .Cols(3).Caption = LireChaine(_LlNumIntUniq)
-            .Cols(4).Caption = LireChaine(_LlUniqCreation)
-            .Cols(5).Caption = LireChaine(_LlNumCarteElec)
+            .Cols(3).Caption = LireChaine(_LlStatut)
+            .Cols(4).Caption = LireChaine(_LlElementReservation)
+            .Cols(5).Caption = LireChaine(_LlMagasin)
             .Cols(6).Caption = LireChaine(220)
-            .Cols(7).Caption = LireChaine(_LlNumFabri)
+            .Cols(7).Caption = LireChaine(_LlReferent)
             .Cols(8).Caption = LireChaine(31)
             .Cols(9).Caption = LireChaine(114)
-            .Cols(10).Caption = LireChaine(_LlPieDoDFabr)
+            .Cols(10).Caption = LireChaine(_LlFrequenceVerif)
             .Cols(11).Caption = LireChaine(877)
             .Cols(12).Caption = LireChaine(106)
             .Cols(13).Caption = LireChaine(33)
             .Cols(14).Caption = LireChaine(121)
             .Cols(15).Caption = LireChaine(_LlPieMagDat)
-            .Cols(16).Caption = LireChaine(_LlPieInve)
-            .Cols(17).Caption = LireChaine(_LlPieDtInv)
+            .Cols(16).Caption = LireChaine(_LlEnLocation)
+            .Cols(17).Caption = LireChaine(_LlDateRetourLocation)
         End With
 
         Call Init_C1FG(Me.C1FGUniq, 1)
@@ -223,7 +223,7 @@ Friend Class FrmInformationPiece
             ' the uniques and repairs grids are filled or hidden.
             intUnique = adoTemp.Tables(0).Rows(0).Item(23)
             If intUnique = 1 Then
-                LblUniques.Text = LireChaine(603) & strTabVocab(12)
+                LblUniques.Text = LireChaine(603) & strTabVocab(TAB_NUM_SERIE)
             Else : LblUniques.Text = ""
             End If
             Me.TxtPieces15.Text = AfficheStr(adoTemp.Tables(0).Rows(0).Item(20))
