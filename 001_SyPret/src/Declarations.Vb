@@ -1450,20 +1450,20 @@ L1:
     End Sub
     'Catégories de FrmDElem lues par AfficheDonnee (valeurs de NumDElem)
     Public Enum SousCategorieDElem
-        frais = 0
-        tva = 2
-        emprunt = 3
-        inflation = 4
-        dureesemaine = 5
-        intervalle = 7
-        duree = 8
-        prod = 9
-        empruntactif = 16
-        Prix = 20
-        graph = 21
-        SauvegardeGraphe = 22
-        Prt = 23
-        CoupeOVE = 24
+        Etats = 0
+        Marques = 2
+        Habilitations = 3
+        MetiersTiers = 4
+        Devises = 5
+        Intervenants = 7
+        Frequences = 8
+        UnitesStock = 9
+        Affaires = 16
+        ZonesMag = 20
+        Tiers = 21
+        CentresCharge = 22
+        AdrFacturation = 23
+        AdrLivraison = 24
     End Enum
 
     'Types de FcDate : 1=Date / 2=Date et heure

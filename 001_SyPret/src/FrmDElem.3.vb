@@ -8,7 +8,7 @@ Partial Friend Class FrmDElem
     ''' </summary>
     Private Sub AfficheDonnee()
         Select Case NumDElem
-            Case SousCategorieDElem.frais
+            Case SousCategorieDElem.Etats
                 TxtDElem48.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(0)
                 TxtDElem47.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(1))
                 ' Any nonzero value counts as usable, not just 1.
@@ -19,19 +19,19 @@ Partial Friend Class FrmDElem
                 End If
             ' Both categories share the same two text boxes, so their tables must have the same
             ' column layout.
-            Case SousCategorieDElem.tva, SousCategorieDElem.inflation
+            Case SousCategorieDElem.Marques, SousCategorieDElem.MetiersTiers
                 TxtDElem3.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(0)
                 TxtDElem4.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(1))
-            Case SousCategorieDElem.emprunt
+            Case SousCategorieDElem.Habilitations
                 TxtDElem49.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(0)
                 TxtDElem50.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(1))
                 TxtDElem51.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(2))
             ' Both columns are assigned without AfficheStr, so they are shown as returned by the
             ' data set.
-            Case SousCategorieDElem.dureesemaine
+            Case SousCategorieDElem.Devises
                 TxtDElem5.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(0)
                 TxtDElem6.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(1)
-            Case SousCategorieDElem.intervalle
+            Case SousCategorieDElem.Intervenants
                 TxtInterv0.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(0)
                 TxtInterv1.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(1))
                 TxtInterv2.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(2))
@@ -45,7 +45,7 @@ Partial Friend Class FrmDElem
                 Else
                     ChkPresent.Checked = True
                 End If
-            Case SousCategorieDElem.duree
+            Case SousCategorieDElem.Frequences
                 TxtDElem9.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(0)
                 TxtDElem10.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(1)
                 If oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(2) = 0 Then
@@ -59,7 +59,7 @@ Partial Friend Class FrmDElem
                         RdbFreq2.Checked = True
                     End If
                 End If
-            Case SousCategorieDElem.graph
+            Case SousCategorieDElem.Tiers
                 TxtDElem7.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(0)
                 TxtDElem8.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(1))
                 ' Only exactly 1 checks these boxes. A value of 2 leaves them unchecked, unlike
@@ -81,13 +81,13 @@ Partial Friend Class FrmDElem
                 Else
                     ChkNature3.CheckState = System.Windows.Forms.CheckState.Unchecked
                 End If
-            Case SousCategorieDElem.prod
+            Case SousCategorieDElem.UnitesStock
                 TxtDElem11.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(0)
                 TxtDElem12.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(1))
                 TxtDElem13.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(2)
             ' This category reuses the emprunt text boxes for its first three columns and adds the
             ' column 3 flag.
-            Case SousCategorieDElem.empruntactif
+            Case SousCategorieDElem.Affaires
                 TxtDElem49.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(0)
                 TxtDElem50.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(1))
                 TxtDElem51.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(2))
@@ -98,19 +98,19 @@ Partial Friend Class FrmDElem
                 Else
                     chkEtatAffaire.Checked = False
                 End If
-            Case SousCategorieDElem.Prix
+            Case SousCategorieDElem.ZonesMag
                 TxtDElem23.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(0)
                 TxtDElem24.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(1))
-            Case SousCategorieDElem.SauvegardeGraphe
+            Case SousCategorieDElem.CentresCharge
                 TxtDElem25.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(0)
                 TxtDElem26.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(1))
-            Case SousCategorieDElem.Prt
+            Case SousCategorieDElem.AdrFacturation
                 TxtDElem27.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(0)
                 TxtDElem28.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(1))
                 TxtDElem29.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(2))
                 TxtDElem30.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(3))
                 TxtDElem31.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(4))
-            Case SousCategorieDElem.CoupeOVE
+            Case SousCategorieDElem.AdrLivraison
                 TxtDElem32.Text = oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(0)
                 TxtDElem33.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(1))
                 TxtDElem34.Text = AfficheStr(oDataSetDElem.Tables(0).Rows(iLigneEnCours).Item(2))
