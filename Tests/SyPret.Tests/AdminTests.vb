@@ -96,6 +96,8 @@ Public Class AdminTests
 
     <Fact>
     Public Sub A4_Utilisateurs_CreerModifierSupprimer()
+        ' deux utilisateurs de même nom, sans prénom (id = mot de passe & nom)
+        Pilote.Executer("insert into utilisateurs select m || 'ADMSEUL','ADMSEUL','',m,0,0,droits,0,null,null,null,0 from utilisateurs,(values ('P1'),('P2')) v(m) where nom='SYP'")
         Dim p As Pilote = Nothing
         Dim f = Pilote.AdminConnecte(p)
         Using p
@@ -126,8 +128,15 @@ Public Class AdminTests
             p.Cliquer(f, "_TlbUtil_Button5")
             RepondreMsgBox(p, "Yes")
             Assert.True(p.Attendre(f, Function() Not DirectCast(Pilote.Ctl(f, "LstvUtil"), ListView).Items.Cast(Of ListViewItem)().Any(Function(x) x.Text = "ADMTEST")))
+
+            ' sans prénom, seul l'utilisateur affiché est supprimé
+            ChoisirDansListe(p, f, "LstvUtil", "ADMSEUL")
+            p.Cliquer(f, "_TlbUtil_Button5")
+            RepondreMsgBox(p, "Yes")
+            Assert.True(p.Attendre(f, Function() CLng(Pilote.Valeur("select count(*) from utilisateurs where nom='ADMSEUL'")) < 2))
         End Using
         Assert.Equal(0L, Pilote.Valeur("select count(*) from utilisateurs where nom='ADMTEST'"))
+        Assert.Equal(1L, Pilote.Valeur("select count(*) from utilisateurs where nom='ADMSEUL'"))
     End Sub
 
     <Fact>
@@ -161,6 +170,10 @@ Public Class AdminTests
             Using p
                 p.Cliquer(f, "ToolStripButton7")
                 Assert.Equal(zone, Texte(p, f, "TxtVocab1"))
+                ' une case cochée sans valider est relue de la base au retour sur le cadre
+                Cocher(p, f, "ChkTarifs")
+                p.Cliquer(f, "_TlbPrincipale_Button1")
+                p.Cliquer(f, "ToolStripButton7")
                 p.Saisir(f, "TxtVocab1", "Secteur ADM")
                 Cocher(p, f, "ChkCodesBarres")
                 p.Saisir(f, "TxtParam0", "/tmp/adm-echange")
@@ -172,11 +185,11 @@ Public Class AdminTests
                 Assert.True(p.Attendre(f, Function() Pilote.Ctl(f, "txtJret").Text = "1"))
             End Using
             Assert.Equal("Secteur ADM", Pilote.Valeur("select nom_zone from vocab"))
-            Assert.Equal(1L, Pilote.Valeur("select count(*) from configuration where util_cb=2 and repechange='/tmp/adm-echange'"))
+            Assert.Equal(1L, Pilote.Valeur("select count(*) from configuration where util_cb=2 and rspplages=0 and repechange='/tmp/adm-echange'"))
             Assert.Equal(1L, Pilote.Valeur("select count(*) from relancesauto where gestrelauto=1 and nbjanticip=1 and txtrelanticip='Retour ADM proche'"))
         Finally
             Pilote.Executer("update vocab set nom_zone=@p0", zone)
-            Pilote.Executer("update configuration set util_cb=@p0,repechange=null", cb)
+            Pilote.Executer("update configuration set util_cb=@p0,rspplages=0,repechange=null", cb)
             Pilote.Executer("update relancesauto set gestrelauto=0,nbjanticip=0,txtrelanticip=null")
         End Try
     End Sub
