@@ -147,6 +147,7 @@ Public Class PiecesTests
     Public Sub J14_CreerUnePieceDansFrmCreaPieces_DepuisLeCatalogueDUnFournisseur()
         Pilote.BaseNeuve()
         Pilote.Executer("insert into tiers (id_tiers,nom_tiers,fourni,presta,transport) values('P14T','Fournisseur J14',1,0,0)")
+        Pilote.Executer("insert into intervenants(idinterv,nominterv,present) values('P14I','Référent J14',1)")
         Dim p As Pilote = Nothing
         Dim f = Pilote.SyPretConnecte(p)
         Using p
@@ -164,6 +165,13 @@ Public Class PiecesTests
             p.Cliquer(cp, "CmdVA0")
             Assert.True(p.Attendre(cp, Function() Not Pilote.Ctl(cp, "CmdVA0").Visible))
             Assert.Equal("Pièce créée depuis le catalogue|P14C|0", Pilote.Valeur("select des_piece||'|'||cbarres||'|'||qte_stock from pieces where id_piece='P14C'"))
+            ' Modifier : le référent choisi est enregistré.
+            p.Cliquer(cp, "_TlbPieces_Button3")
+            p.Saisir(cp, "C1Cbo_Referent", "P14I")
+            p.Sur(cp, Sub() Pilote.Evenement(Pilote.Ctl(cp, "C1Cbo_Referent"), "OnLostFocus", EventArgs.Empty))
+            p.Cliquer(cp, "CmdVA0")
+            Assert.True(p.Attendre(cp, Function() Not Pilote.Ctl(cp, "CmdVA0").Visible))
+            Assert.Equal("P14I", Pilote.Valeur("select coalesce(idinterv,'-') from pieces where id_piece='P14C'"))
             ' En quittant, la pièce est proposée au catalogue du fournisseur.
             p.Cliquer(cp, "_TlbPieces_Button9")
             Assert.True(p.Fermee("FrmCreaPieces"))
@@ -255,6 +263,7 @@ Public Class PiecesTests
         Magasin("P15N", "A1")
         Pilote.Executer("insert into ad_stockage values('P15N','A2','Adresse A2')")
         PieceEnStock("P15U", "P15N", "A1", 2, "P15-SN1", "P15-SN2")
+        Pilote.Executer("update uniques set enlocation=1, dretloca=current_date+30 where num_serie='P15-SN1'")
         Dim p As Pilote = Nothing
         Dim f = Pilote.SyPretConnecte(p)
         Using p
@@ -268,10 +277,20 @@ Public Class PiecesTests
             ChoisirNoeud(p, p.Fenetre("FrmChoixAdrMag"), "TRVMag", "P15NA2")
             ' Le numéro de série déplacé est coché dans la liste des unités disponibles.
             Dim ch = p.Fenetre("FrmChoixEditPU")
+            ' Éditer P15-SN1 : plus en location ; l'éditer à nouveau sans rien changer la laisse ainsi.
+            ClicCellule(p, ch, "C1FGPieces", 1, 1)
+            For Each decocher In {True, False}
+                p.Cliquer(ch, "_TlbFonctions_Button1")
+                Dim el = p.Fenetre("FrmEditionLigne")
+                If decocher Then p.Sur(el, Sub() DirectCast(Pilote.Ctl(el, "chkLoc"), CheckBox).Checked = False)
+                p.Cliquer(el, "CmdVA0")
+                Assert.True(p.Fermee("FrmEditionLigne"))
+            Next
             ClicCellule(p, ch, "C1FGPieces", 2, 0)
             p.Cliquer(ch, "_TlbPieces_Button1")
             Assert.True(p.Fermee("FrmChoixEditPU"))
             Assert.True(p.Attendre(fp, Function() CLng(Pilote.Valeur("select count(*) from mvts_pieces where id_piece='P15U'")) = 1))
+            Assert.Equal(0, Pilote.Valeur("select enlocation from uniques where num_serie='P15-SN1'"))
             Assert.Equal("P15-SN1:A1,P15-SN2:A2", Pilote.Valeur("select string_agg(num_serie||':'||id_adr, ',' order by num_serie) from uniques where id_piece='P15U'"))
             Assert.Equal("A1:1,A2:1", Pilote.Valeur("select string_agg(id_adr||':'||qte_stockee, ',' order by id_adr) from stock where id_piece='P15U'"))
             Assert.Equal("P15-SN2|1|A2", Pilote.Valeur("select numserie||'|'||qte||'|'||idadr from mvts_pieces where id_piece='P15U'"))
