@@ -271,6 +271,8 @@ Public Class PretsTests
             Assert.Equal(2, p.Lire(reste, Function() DirectCast(Pilote.Ctl(reste, "LstvLignes"), ListView).Items.Count))
             p.Cliquer(reste, "CmdVa0")
             Assert.True(p.Attendre(g, Function() CInt(Pilote.Valeur("select etat from prets where num_pr='PRT-36'")) = 3))
+            ' une ligne sans nombre de jours (pctrempret nul) n'ajoute rien à la facture
+            Pilote.Executer("insert into lignes_prets(id_elem,num_pr,nl_pr,id_piece,qs_pr,cout,etat) values('PRT36E','PRT-36',3,'PRT36A',1,1.5,3)")
             ChoisirPret(p, g, "PRT-36")
             p.Cliquer(g, "TlbPrets_Button14")
             Dim fa = p.Fenetre("FrmFacturation")
@@ -283,7 +285,7 @@ Public Class PretsTests
             p.Saisir(lf, "TxtPieces5", "2.5")
             p.Cliquer(lf, "CmdVA0")
             p.Cliquer(fl, "_TlbLignes_Button1")
-            Assert.True(p.Fermee("FrmFactLignes"))
+            Assert.True(p.Fermee("FrmFactLignes"), String.Join(" ", p.Alertes()))
             p.Saisir(fa, "TxtF0", "FA-36")
             p.Cliquer(fa, "CmdVA0")
             Assert.True(p.Fermee("FrmFacturation"))

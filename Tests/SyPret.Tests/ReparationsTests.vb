@@ -81,36 +81,46 @@ Public Class ReparationsTests
             Dim r = NouveauLot(p, f, "R29-1", "R29", False)
             Dim c = p.Fenetre("FrmContenuRepa")
             ' ligne 1 : la pièce prise dans la liste, l'unité par le choix des n° de série
+            Dim ajouter = Sub(ns As String, remarque As String)
+                              Assert.True(Choisir(p, c, "C1FGPieces", 0, "PR29") > 0)
+                              p.Cliquer(c, "__TlbFonctions_1_Button1")
+                              Dim lr = p.Fenetre("FrmLigneRepa")
+                              p.Cliquer(lr, "CmdNS")
+                              Dim u = p.Fenetre("FrmChoixUniques")
+                              Dim k = Choisir(p, u, "C1FGUniques", 1, ns)
+                              p.Sur(u, Sub() CObj(Pilote.Ctl(u, "C1FGUniques")).Item(k, 0) = True)
+                              p.Cliquer(u, "CmdVa0")
+                              Assert.True(p.Fermee("FrmChoixUniques"))
+                              p.Saisir(lr, "TxtPieces7", remarque)
+                              p.Cliquer(lr, "CmdVA0")
+                              Assert.True(p.Fermee("FrmLigneRepa"))
+                          End Sub
             p.Cliquer(c, "RdbFiltre0")
-            Assert.True(Choisir(p, c, "C1FGPieces", 0, "PR29") > 0)
-            p.Cliquer(c, "__TlbFonctions_1_Button1")
-            Dim l = p.Fenetre("FrmLigneRepa")
-            p.Cliquer(l, "CmdNS")
-            Dim u = p.Fenetre("FrmChoixUniques")
-            Dim k = Choisir(p, u, "C1FGUniques", 1, "NSR29-1")
-            p.Sur(u, Sub() CObj(Pilote.Ctl(u, "C1FGUniques")).Item(k, 0) = True)
-            p.Cliquer(u, "CmdVa0")
-            Assert.True(p.Fermee("FrmChoixUniques"))
-            p.Cliquer(l, "CmdVA0")
-            Assert.True(p.Fermee("FrmLigneRepa"))
-            ' ligne 2 : par lecture du n° de série (l'unité lue est proposée cochée)
+            ajouter("NSR29-1", "")
+            ' ligne 2 : par lecture du n° de série (l'unité lue est proposée cochée), avec une remarque
             p.Saisir(c, "txtIdPiece", "NSR29-2")
             c.BeginInvoke(New Action(Sub() Pilote.Ctl(c, "C1FGPieces").Focus()))
             p.Cliquer(p.Fenetre("FrmChoixUniques"), "CmdVa0")
+            p.Saisir(p.Fenetre("FrmLigneRepa"), "TxtPieces7", "Rem 2")
             p.Cliquer(p.Fenetre("FrmLigneRepa"), "CmdVA0")
             Assert.True(p.Fermee("FrmLigneRepa"))
-            ' modifier la ligne 2, supprimer la ligne 1
+            ' ligne 3, la ligne 2 choisie : chaque remarque va sur sa nouvelle ligne
+            ajouter("NSR29-3", "Rem 3")
+            Assert.Equal("|Rem 2|Rem 3", p.Lire(c, Function() String.Join("|", Enumerable.Range(1, 3).Select(Function(i) CObj(Pilote.Ctl(c, "C1FGLignes")).Item(i, 13)))))
+            ' modifier la ligne 2, supprimer les lignes 1 et 3
             Choisir(p, c, "C1FGLignes", 4, "NSR29-2")
             p.Cliquer(c, "__TlbFonctions_0_Button1")
-            l = p.Fenetre("FrmLigneRepa")
+            Dim l = p.Fenetre("FrmLigneRepa")
             p.Saisir(l, "TxtPieces5", "Écran cassé")
             p.Saisir(l, "TxtPieces8", "120")
             p.Cliquer(l, "CmdVA0")
             Assert.True(p.Fermee("FrmLigneRepa"))
-            Choisir(p, c, "C1FGLignes", 4, "NSR29-1")
-            p.Cliquer(c, "__TlbFonctions_0_Button3")
-            p.Repondre("BtnOui")
-            Assert.Equal("NSR29-2:Écran cassé:120", Pilote.Valeur("select string_agg(numserie||':'||objet||':'||coutrepa, ',') from lignes_repa where id_repa='R29-1'"))
+            For Each ns In {"NSR29-1", "NSR29-3"}
+                Choisir(p, c, "C1FGLignes", 4, ns)
+                p.Cliquer(c, "__TlbFonctions_0_Button3")
+                p.Repondre("BtnOui")
+            Next
+            Assert.Equal("NSR29-2:Écran cassé:120:Rem 2", Pilote.Valeur("select string_agg(numserie||':'||objet||':'||coutrepa||':'||remavant, ',') from lignes_repa where id_repa='R29-1'"))
             ' envoyer et imprimer le bon : l'unité quitte le stock
             p.Cliquer(c, "_TlbLignes_Button3")
             p.Repondre("BtnOui")
@@ -154,6 +164,8 @@ Public Class ReparationsTests
         Semer("R29E", 2)
         Pilote.Executer("update uniques set id_adr='A2' where num_serie='NSR29E-2'")
         Lot("R29E-1", "R29E", 0, 0, "NSR29E-1", "NSR29E-2")
+        ' le taux de change du lot n'est plus celui de sa devise : valider l'en-tête le garde
+        Pilote.Executer("update reparations set v_change=1.25 where id_repa='R29E-1'")
         Dim p As Pilote = Nothing
         Dim f = Pilote.SyPretConnecte(p)
         Using p
@@ -165,7 +177,7 @@ Public Class ReparationsTests
             p.Cliquer(p.Fenetre("FrmContenuRepa"), "_TlbLignes_Button3")
             p.Repondre("BtnOui")
             Assert.Contains(SyPret.LireChaine(311), p.Repondre())
-            Assert.Equal("0|0|0|2|2|0", Pilote.Valeur("select r.etat||'|'||l.etat||'|'||u.etat_u||'|'||s.qte_stockee||'|'||pc.qt_dispo||'|'||(select count(*) from mvts_pieces where idrepa='R29E-1') from reparations r, lignes_repa l, uniques u, stock s, pieces pc where r.id_repa='R29E-1' and l.id_repa='R29E-1' and l.nl_repa=1 and u.num_serie='NSR29E-1' and s.id_piece='PR29E' and pc.id_piece='PR29E'"))
+            Assert.Equal("1.25|0|0|0|2|2|0", Pilote.Valeur("select r.v_change||'|'||r.etat||'|'||l.etat||'|'||u.etat_u||'|'||s.qte_stockee||'|'||pc.qt_dispo||'|'||(select count(*) from mvts_pieces where idrepa='R29E-1') from reparations r, lignes_repa l, uniques u, stock s, pieces pc where r.id_repa='R29E-1' and l.id_repa='R29E-1' and l.nl_repa=1 and u.num_serie='NSR29E-1' and s.id_piece='PR29E' and pc.id_piece='PR29E'"))
         End Using
     End Sub
 
