@@ -426,6 +426,9 @@ Public Class MouvementsTests
             Filtrer(p, pl, 0, "MVT40E")
             Assert.True(p.Attendre(pl, Function() Colonne(p, pl, "C1FGPrets", 1, "MVT40") = "MVT40-1"))
             Assert.Equal(6, p.Lire(pl, Function() DirectCast(Pilote.Ctl(pl, "C1FGPrets"), C1FlexGrid).Cols.Count))
+            ' Le bouton des lignes montre celles du premier prêt (ligne 2, sous les deux lignes fixes).
+            p.Cliquer(pl, "CmdLigne")
+            Assert.True(p.Attendre(pl, Function() Colonne(p, pl, "C1FGLignes", 1, "MVT40") = "MVT40Q", 5))
             ' Sans les prêts en cours (case décochée) : celui-ci disparaît.
             Geste(p, pl, "ChkEtat1", "OnClick")
             Assert.True(p.Attendre(pl, Function() DirectCast(Pilote.Ctl(pl, "C1FGPrets"), C1FlexGrid).Rows.Count = 2))
@@ -437,6 +440,7 @@ Public Class MouvementsTests
         Pilote.BaseNeuve()
         Element("MVT41E")
         Pret("MVT41E", "MVT41-1")
+        Pret("MVT41E", "MVT41-2")
         ' Les signatures sont en service le temps de la connexion (réglage lu à la connexion).
         Pilote.Executer("update configuration set ireserv2=1")
         Dim p As Pilote = Nothing
@@ -463,11 +467,22 @@ Public Class MouvementsTests
             Assert.True(p.Attendre(a, Function() a.Visible AndAlso DirectCast(Pilote.Ctl(a, "pBoxSignature"), PictureBox).Image IsNot Nothing))
             Assert.True(File.Exists(fichier))
             Assert.Equal("MVT41E Emprunteur MVT41E", p.Lire(a, Function() Pilote.Ctl(a, "txtTexteTrouve").Text))
+            Dim octets = File.ReadAllBytes(fichier)
             ' Effacer, après confirmation.
             p.Cliquer(a, "TlbSign_Button2")
             p.Repondre("BtnOui")
             Assert.False(File.Exists(fichier))
             Assert.True(p.Lire(a, Function() DirectCast(Pilote.Ctl(a, "pBoxSignature"), PictureBox).Image Is Nothing))
+            ' La fenêtre resservant : le prêt signé (fichier remis), puis un prêt sans signature, que l'on efface.
+            File.WriteAllBytes(fichier, octets)
+            For Each n In {"MVT41-1", "MVT41-2"}
+                Choisir(p, g, "C1FGPrets", 4, n)
+                Geste(p, g, "C1FGPrets", "OnClick")
+            Next
+            Assert.Equal("MVT41-2", p.Lire(a, Function() a.Text))
+            p.Cliquer(a, "TlbSign_Button2")
+            p.Repondre("BtnOui")
+            Assert.True(File.Exists(fichier))
         End Using
     End Sub
 
