@@ -128,12 +128,15 @@ Public Class CommandesTests
             Assert.Equal("DC25", Pilote.Valeur("select id_devise from commandes where n_cde='C25-0100' and id_tiers='FC25' and etat_cde=1 and v_change=2"))
             Assert.Equal(90.0, Nombre("select mt_cde from commandes where n_cde='C25-0100'"))
             Assert.Equal(4.0, Nombre("select qt_cde from pieces where id_piece='PC25'"))
+            ' Le taux de la devise change ensuite : la commande garde le sien.
+            Pilote.Executer("update devises set v_change=3 where id_devise='DC25'")
 
-            ' Modifier : la commande redevient une demande, la ligne passe à 6.
+            ' Modifier : la commande redevient une demande, payée 40, la ligne passe à 6.
             Choisir(p, m, "C1FGCdes", 1, "C25-0100")
             p.Cliquer(m, "_TlbCdes_Button3")
             e = p.Fenetre("FrmEnteteCde")
             p.Cliquer(e, "RdbEtat0")
+            p.Saisir(e, "TxtCde5", "40")
             p.Cliquer(e, "CmdVA0")
             c = p.Fenetre("FrmContenuCde")
             Choisir(p, c, "C1FGCde", 3, "PC25")
@@ -146,8 +149,9 @@ Public Class CommandesTests
             Fermee(p, "FrmContenuCde")
             Assert.Equal(0.0, Nombre("select qt_cde from pieces where id_piece='PC25'"))
             Assert.Equal(6.0, Nombre("select qt_pcde from pieces where id_piece='PC25'"))
+            Assert.Equal(2.0, Nombre("select v_change from commandes where n_cde='C25-0100' and mt_paye=40"))
 
-            ' Dupliquer en commande : nouveau numéro, mêmes lignes.
+            ' Dupliquer en commande : nouveau numéro, mêmes lignes, rien de payé.
             Choisir(p, m, "C1FGCdes", 1, "C25-0100")
             p.Cliquer(m, "_TlbCdes_Button5")
             e = p.Fenetre("FrmEnteteCde")
@@ -160,6 +164,7 @@ Public Class CommandesTests
             p.Repondre("BtnNon")
             Fermee(p, "FrmContenuCde")
             Assert.Equal(2.0, Nombre("select count(*) from lignes where n_cde=@p0", copie))
+            Assert.Equal(DBNull.Value, Pilote.Valeur("select mt_paye from commandes where n_cde=@p0", copie))
             Assert.Equal(6.0, Nombre("select qt_cde from pieces where id_piece='PC25'"))
 
             ' Supprimer la demande, après confirmation.
@@ -295,6 +300,21 @@ Public Class CommandesTests
             Assert.Equal(6.0, Nombre("select qt_cde from pieces where id_piece='PC27'"))
             Assert.Equal(6.0, Nombre("select qt_alivrer from lignes where n_cde='CDE27A'"))
 
+            ' Aucun état coché, tous sont listés : clôturée puis réactivée, la commande reste
+            ' dans la liste sous son nouvel état.
+            For Each c In "012345"
+                Cocher(p, m, "ChkEtat" & c)
+            Next
+            Dim g = Grille(m, "C1FGCdes")
+            Choisir(p, m, "C1FGCdes", 1, "CDE27A")
+            For Each etat In {5, 1}
+                p.Cliquer(m, "_TlbCdes_Button11")
+                p.Repondre("BtnOui")
+                Assert.True(p.Attendre(m, Function() CInt(Pilote.Valeur("select etat_cde from commandes where n_cde='CDE27A'")) = etat))
+                Choisir(p, m, "C1FGCdes", 1, "CDE27A")
+                Assert.Equal(SyPret.LireChaine(If(etat = 5, 454, 455)), p.Lire(m, Function() CStr(g(g.Row, 6))))
+            Next
+
             p.Cliquer(m, "_TlbCdes_Button17")
             Assert.True(p.Attendre(m, Function() p.DerniereImpression() IsNot Nothing))
             Dim i = p.DerniereImpression()
@@ -338,7 +358,7 @@ Public Class CommandesTests
     Public Sub J28_AnalyseParFournisseurEtParMois_EtSonGraphique()
         Preparer("C28")
         Preparer("D28")
-        For Each c In {"CDE28A|C28|1996-03-05|2|100|10|5", "CDE28B|C28|1996-04-10|5|50|0|0", "CDE28C|D28|1996-04-20|1|200|0|0", "CDE28D|D28|1996-04-21|0|999|0|0", "CDE28E|D28|1996-06-02|1|70|0|0"}
+        For Each c In {"CDE28A|C28|1996-03-05|2|100|10|5", "CDE28B|C28|1996-04-10|5|50|0|0", "CDE28C|D28|1996-04-20|1|200|0|0", "CDE28D|D28|1996-04-21|0|999|0|0", "CDE28E|D28|1996-06-02|1|70|0|0", "CDE28F|C28|1996-06-01|1|30|0|0"}
             Dim v = c.Split("|"c)
             Commande(v(0), v(1), CInt(v(3)))
             Pilote.Executer("update commandes set dcde=@p1::timestamp, mt_cde=@p2, frais_cde=@p3, mtav_ded=@p4 where n_cde=@p0", v(0), v(2), CDec(v(4)), CDec(v(5)), CDec(v(6)))
@@ -350,7 +370,7 @@ Public Class CommandesTests
             p.Cliquer(m, "_TlbCdes_Button13")
             Dim a = p.Fenetre("FrmAnalysesCdes")
             Dim g = Grille(a, "C1FGBilans")
-            ' Du 1er mars au 31 mai 1996 ; chaque date est prise en quittant son champ.
+            ' Du 1er mars au 31 mai 1996 (CDE28F, du 1er juin, n'en est pas) ; chaque date est prise en quittant son champ.
             p.Saisir(a, "TxtDate0", New Date(1996, 3, 1).ToShortDateString())
             p.Saisir(a, "TxtDate1", New Date(1996, 5, 31).ToShortDateString())
             p.Sur(a, Sub() g.Focus())
