@@ -187,6 +187,8 @@ Public Class PretsTests
         Pret("PRT35E", "PRT-35", 1)
         Ligne("PRT35E", "PRT-35", 1, "PRT35A", 3, True)
         Ligne("PRT35E", "PRT-35", 2, "PRT35U", 1, True, "PRT35U-1")
+        ' ligne 1 : 4 demandées, 3 sorties
+        Pilote.Executer("update lignes_prets set qte_pr=4 where num_pr='PRT-35' and nl_pr=1")
         Dim p As Pilote = Nothing
         Dim g = Gestion(p)
         Using p
@@ -196,9 +198,18 @@ Public Class PretsTests
             p.Cliquer(r, "_TlbFonctions_Button1")
             p.Repondre("BtnOui")
             Assert.True(p.Attendre(r, Function() CStr(Grille(r, "C1FGLignes")(2, 2)) = SyPret.LireChaine(175)))
+            ' les 3 sorties sont rentrées : la modifier est un retour complet, sans quantité ni adresse
+            p.Sur(r, Sub() Grille(r, "C1FGLignes").Row = 1)
+            p.Cliquer(r, "_TlbFonctions_Button3")
+            Dim l = p.Fenetre("FrmRetourLignePret")
+            Assert.False(p.Lire(l, Function() Pilote.Ctl(l, "TxtPieces8").Visible OrElse Pilote.Ctl(l, "FraRange").Visible))
+            p.Saisir(l, "TxtPieces7", "Complet")
+            p.Cliquer(l, "CmdVA0")
+            Assert.True(p.Fermee("FrmRetourLignePret"))
             p.Cliquer(r, "_TlbLignes_Button1")
             Assert.True(p.Fermee("FrmRetourPret"))
         End Using
+        Assert.Equal("Complet", Pilote.Valeur("select comret from lignes_prets where num_pr='PRT-35' and nl_pr=1"))
         Assert.Equal(2, CInt(Pilote.Valeur("select etat from prets where num_pr='PRT-35'")))
         Assert.Equal(3D, CDec(Pilote.Valeur("select qretour from lignes_prets where num_pr='PRT-35' and nl_pr=1")))
         Assert.Equal(4D, CDec(Pilote.Valeur("select qte_stockee from stock where id_piece='PRT35A'")))

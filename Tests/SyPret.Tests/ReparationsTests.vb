@@ -273,6 +273,19 @@ Public Class ReparationsTests
             p.Cliquer(r, "_TlbCdes_Button9")
             p.Repondre("BtnOui")
             Assert.True(p.Attendre(r, Function() Pilote.Valeur("select etat from reparations where id_repa='R31-1'").Equals(2)))
+            ' aucun état coché (tous listés) : clôturer puis rouvrir garde la ligne, renommée
+            For Each k In {"ChkEtat0", "ChkEtat1", "ChkEtat2", "ChkEtat3"}
+                Cocher(p, r, k)
+            Next
+            For Each etat In {454, 133}
+                Assert.True(Choisir(p, r, "C1FGRepa", 0, "R31-1") > 0)
+                p.Cliquer(r, "_TlbCdes_Button9")
+                p.Repondre("BtnOui")
+                Assert.True(p.Attendre(r, Function()
+                                              Dim i = Choisir(p, r, "C1FGRepa", 0, "R31-1")
+                                              Return i > 0 AndAlso CObj(Pilote.Ctl(r, "C1FGRepa")).Item(i, 5) = SyPret.LireChaine(etat)
+                                          End Function))
+            Next
         End Using
     End Sub
 
