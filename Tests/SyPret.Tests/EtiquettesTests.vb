@@ -158,6 +158,18 @@ Public Class EtiquettesTests
                     Assert.InRange(t.Taille, 1, hauteur)
                     Assert.InRange(t.Y, haut, haut + hauteur)
                 Next
+
+                ' la liste vidée, l'impression n'a rien à faire : elle va à son terme (la fenêtre d'impression
+                ' libérée), sans erreur, et la fenêtre des étiquettes reste en service
+                p.Sur(e, Sub() e.C1FGPieces.Row = 1)
+                p.Cliquer(e, "_TlbFonctions_Button5")
+                Assert.True(p.Attendre(e, Function() e.C1FGPieces.Rows.Count = 1))
+                p.Cliquer(e, "_TlbPieces_Button3")
+                q = p.Fenetre("FrmCBImprime")
+                p.Cliquer(q, "CmdVA0")
+                Assert.True(p.Attendre(e, Function() q.IsDisposed, 10))
+                Assert.Empty(p.Alertes())
+                Assert.True(p.Lire(e, Function() e.Visible))
             End Using
         Finally
             SyPret.Imprimante.PrintController = controleur

@@ -105,10 +105,11 @@ Public Class MagasinsTests
 
     <Fact>
     Public Sub J20_RechercheEtFicheDePiece_TousLesOnglets()
-        Preparer("MG20", {"A1"}, "MGP20A", "MGP20")
+        Preparer("MG20", {"A1"}, "MGP20A", "MGP20", "MGP20B")
         Stocker("MGP20A", "MG20", "A1", 1)
         Stocker("MGP20", "MG20", "A1", 2)
         Pilote.Executer("update pieces set unicite=1,des_piece='Perceuse J20' where id_piece='MGP20'")
+        Pilote.Executer("update pieces set unicite=1 where id_piece='MGP20B'")
         Pilote.Executer("insert into uniques(id_piece,num_serie,id_etat,id_mag,id_adr,etatutil,etat_u,verifactive,enlocation) values('MGP20','MGNS20','BON','MG20','A1',1,0,0,0)")
         Pilote.Executer("insert into reparations(id_repa,etat,dc_repa,type_rep) values('MGR20',1,now(),0)")
         Pilote.Executer("insert into lignes_repa(id_repa,nl_repa,id_piece,etat,numserie) values('MGR20',1,'MGP20',1,'MGNS20')")
@@ -143,6 +144,25 @@ Public Class MagasinsTests
             For Each g In {"C1FGUniq", "C1FGRepa", "C1FGPieces1", "C1FGPrets", "C1FGPieces3", "C1FGPieces4", "C1FGPIeces5", "C1FGMvts"}
                 Assert.True(Lignes(p, fi, g) = 1, g)
             Next
+            ' Unités montrées : l'unité de MGP20 cliquée, puis MGP20B (sans unité) : OK rend MGP20B sans numéro de série.
+            p.Cliquer(fi, "_TlbPieces_Button1")
+            c = p.Fenetre("FrmCherchePiece")
+            p.Sur(c, Sub() DirectCast(Pilote.Ctl(c, "RdbFiltre0"), RadioButton).Checked = True)
+            p.Saisir(c, "TxtChamp", "MGP20")
+            p.Sur(c, Sub()
+                         Pilote.Ctl(c, "C1FGPieces").Focus()
+                         DirectCast(Pilote.Ctl(c, "ChkUniques"), CheckBox).Checked = True
+                     End Sub)
+            Assert.True(p.Attendre(c, Function() Lignes(p, c, "C1FGPieces") = 2 AndAlso Lignes(p, c, "C1FGUniques") = 1))
+            p.Sur(c, Sub()
+                         Pilote.Evenement(Pilote.Ctl(c, "C1FGUniques"), "OnClick", EventArgs.Empty)
+                         Dim g = DirectCast(Pilote.Ctl(c, "C1FGPieces"), C1.Win.C1FlexGrid.C1FlexGrid)
+                         g.Row = 2
+                         Pilote.Evenement(g, "OnClick", EventArgs.Empty)
+                     End Sub)
+            p.Cliquer(c, "CmdVA0")
+            Assert.True(p.Attendre(fi, Function() Pilote.Ctl(fi, "TxtPieces0").Text = "MGP20B"))
+            Assert.Equal("", SyPret.vgNS)
         End Using
     End Sub
 
