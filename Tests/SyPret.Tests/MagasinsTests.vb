@@ -116,7 +116,7 @@ Public Class MagasinsTests
         Pilote.Executer("insert into elements(id_elem,pn1,niv,utilisable,int_ext) values('MGE20','MGE20',1,1,0)")
         Pilote.Executer("insert into prets(id_elem,num_pr,etat,type_bs,dcrea_bs,ddprdem,drprdem,nbrelanticip) values('MGE20','MGPR20',1,1,now(),now(),now()+interval '30 days',0)")
         Pilote.Executer("insert into lignes_prets(id_elem,num_pr,nl_pr,id_piece,qte_pr,etat,dr_pr_dem) values('MGE20','MGPR20',1,'MGP20',1,1,now())")
-        Pilote.Executer("insert into tiers(id_tiers,nom_tiers) values('MGT20','Tiers J20')")
+        Pilote.Executer("insert into tiers(id_tiers,nom_tiers,fourni,presta,transport) values('MGT20','Tiers J20',1,0,0)")
         Pilote.Executer("insert into catalogues(id_tiers,id_piece,prix_cat) values('MGT20','MGP20',12)")
         Pilote.Executer("insert into commandes(n_cde,id_tiers,etat_cde) values('MGC20A','MGT20',1),('MGC20B','MGT20',0)")
         Pilote.Executer("insert into lignes(n_cde,id_ligne,id_piece,vol_cde,prix,qt_livr) values('MGC20A',1,'MGP20',1,12,0),('MGC20B',1,'MGP20',2,12,0)")
