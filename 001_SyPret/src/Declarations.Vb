@@ -942,22 +942,22 @@ L1:
     '========================================================
     Public Function SortiePieceSurPret(ByVal strIdPiece As String, ByVal numQte As Single, ByVal numQtePrev As Single, ByVal strMag As String, ByVal strAdr As String, ByVal strObjet As String, ByVal DateSortie As Date, ByVal strElement As String, ByVal iNouveauPret As Short, ByVal strdem As String, ByVal DateRetourDem As Date, Optional ByVal strNumSerie As String = "", Optional ByVal strNumConfig As String = "") As Boolean
         Dim objDataSet As DataSet
-        Dim iNbLignePret As Short, iReserve As Short
+        Dim iNbLignePret As Short, iEtatPret As Short
         Dim singCout As Single
         Dim DatePrevuePrg As Date
         If numQte = 0 Then
-            iReserve = 0
+            iEtatPret = 0
         Else
-            iReserve = 1
+            iEtatPret = 1
         End If
         'Récupération de l'état de la pièce
-        Dim strCoutPiece As String = "null"
+        Dim strIdEtatAv As String = "null"
         Dim strNumSerieEntoure As String, strNumConfigEntoure As String
         If strNumSerie <> "" Then
             strNumSerieEntoure = FcStr(strNumSerie)
             strNumConfigEntoure = FcStr(strNumConfig)
             OuvrirDataSet("select id_etat,coutpret from uniques where id_piece=" + FcStr(strIdPiece) + " and num_serie=" + strNumSerieEntoure, objDataSet)
-            strCoutPiece = FcStr(objDataSet.Tables(0).Rows(0)(0))
+            strIdEtatAv = FcStr(objDataSet.Tables(0).Rows(0)(0))
             If IsDBNull(objDataSet.Tables(0).Rows(0)(1)) Then
                 singCout = 0
             Else
@@ -983,7 +983,7 @@ L1:
                 vgNumPret = ComposeNum(2)
                 iNbLignePret = 1
 
-                ExecuteSQL("insert into prets values(" + FcStr(strElement) + "," + FcStr(vgNumPret) + ",null,null,null," + FcStr(strObjet) + ",null," + FcDate(1, DateSortie) + "," + FcDate(1, DateSortie) + "," + FcDate(1, DateRetourDem) + ",0," + iReserve.ToString + ",null,0,null,0,0,0,0,0,0,null,null,null,0," + FcStr(vgId_Util) + "," + FcStr(strdem) + ",0,0,0,null)")
+                ExecuteSQL("insert into prets values(" + FcStr(strElement) + "," + FcStr(vgNumPret) + ",null,null,null," + FcStr(strObjet) + ",null," + FcDate(1, DateSortie) + "," + FcDate(1, DateSortie) + "," + FcDate(1, DateRetourDem) + ",0," + iEtatPret.ToString + ",null,0,null,0,0,0,0,0,0,null,null,null,0," + FcStr(vgId_Util) + "," + FcStr(strdem) + ",0,0,0,null)")
 
                 DatePrevuePrg = DateSortie
             Else
@@ -1008,15 +1008,15 @@ L1:
 
             '***** Les champs vgNumPret et iNbLignePret sont bien mis à jour (entrée et retour OK)
             '***** DateDepart= DateSortie, DateRetour=Date retour demandé
-            If iReserve = 1 Then '***** il y a une sortie de pièces
-                ExecuteSQL("insert into lignes_prets values(" + FcStr(strElement) + "," + FcStr(vgNumPret) + "," + iNbLignePret.ToString + "," + FcStr(strIdPiece) + "," + FcStr(strMag) + "," + FcStr(strAdr) + "," + FcNum(numQtePrev) + "," + FcStr(strObjet) + "," + FcNum(numQte) + ",1," + FcDate(1, DateSortie) + "," + FcNum(singCout) + "," + FcNum(DateDiff(DateInterval.Day, DateSortie, DateRetourDem)) + ",0," + strNumSerieEntoure + "," + strNumConfigEntoure + "," + FcDate(1, DatePrevuePrg) + "," + FcDate(1, DateSortie) + "," + FcDate(1, DateRetourDem) + ",null,null,null," + strCoutPiece + ",null,0)")
+            If iEtatPret = 1 Then '***** il y a une sortie de pièces
+                ExecuteSQL("insert into lignes_prets values(" + FcStr(strElement) + "," + FcStr(vgNumPret) + "," + iNbLignePret.ToString + "," + FcStr(strIdPiece) + "," + FcStr(strMag) + "," + FcStr(strAdr) + "," + FcNum(numQtePrev) + "," + FcStr(strObjet) + "," + FcNum(numQte) + ",1," + FcDate(1, DateSortie) + "," + FcNum(singCout) + "," + FcNum(DateDiff(DateInterval.Day, DateSortie, DateRetourDem)) + ",0," + strNumSerieEntoure + "," + strNumConfigEntoure + "," + FcDate(1, DatePrevuePrg) + "," + FcDate(1, DateSortie) + "," + FcDate(1, DateRetourDem) + ",null,null,null," + strIdEtatAv + ",null,0)")
                 If strNumSerie <> "" Then
                     SortirPieceMagAdr(strIdPiece, numQte, iNbLignePret, strMag, strAdr, strObjet, DateSortie, strElement, strNumSerie, strNumConfig)
                 Else
                     SortirPieceMagAdr(strIdPiece, numQte, iNbLignePret, strMag, strAdr, strObjet, DateSortie, strElement, "", "")
                 End If
             Else
-                ExecuteSQL("insert into lignes_prets values(" + FcStr(strElement) + "," + FcStr(vgNumPret) + "," + iNbLignePret.ToString + "," + FcStr(strIdPiece) + "," + FcStr(strMag) + "," + FcStr(strAdr) + "," + FcNum(numQtePrev) + "," + FcStr(strObjet) + ",0,0,null," + FcNum(singCout) + ",0,0," + strNumSerieEntoure + "," + strNumConfigEntoure + "," + FcDate(1, DatePrevuePrg) + ",null," + FcDate(1, DateRetourDem) + ",null,null,null," + strCoutPiece + ",null,0)")
+                ExecuteSQL("insert into lignes_prets values(" + FcStr(strElement) + "," + FcStr(vgNumPret) + "," + iNbLignePret.ToString + "," + FcStr(strIdPiece) + "," + FcStr(strMag) + "," + FcStr(strAdr) + "," + FcNum(numQtePrev) + "," + FcStr(strObjet) + ",0,0,null," + FcNum(singCout) + ",0,0," + strNumSerieEntoure + "," + strNumConfigEntoure + "," + FcDate(1, DatePrevuePrg) + ",null," + FcDate(1, DateRetourDem) + ",null,null,null," + strIdEtatAv + ",null,0)")
             End If
 
             vgTransaction.Commit()
@@ -1036,8 +1036,8 @@ L1:
         Dim objDataSet As DataSet
         OuvrirDataSet("select prix,qte_stock from pieces where id_piece=" + FcStr(strIdPiece), objDataSet)
         Dim strcoutpiece As String = FcNum(objDataSet.Tables(0).Rows(0)(0))
-        Dim singQteStockDepart As Single = objDataSet.Tables(0).Rows(0)(0)
-        Dim singpahtotal As Single = objDataSet.Tables(0).Rows(0)(1)
+        Dim singPrixPiece As Single = objDataSet.Tables(0).Rows(0)(0)
+        Dim singQteStock As Single = objDataSet.Tables(0).Rows(0)(1)
         objDataSet.Dispose()
 
         '***** stock pièces
@@ -1058,7 +1058,7 @@ L1:
             ExecuteSQL("insert into adr_bs values(" + FcStr(strElement) + "," + FcStr(vgNumPret) + "," + numLigneBS.ToString + "," + FcStr(strMag) + "," + FcStr(strAdr) + "," + FcNum(numQte) + "," + FcDate(1, DateSortie) + "," + strcoutpiece + ")")
         Else
             Dim singPAHfinal As Single
-            singPAHfinal = (((singQteStockDepart * numQte) + (objDataSet.Tables(0).Rows(0)(0) * objDataSet.Tables(0).Rows(0)(1))) / (objDataSet.Tables(0).Rows(0)(1) + numQte))
+            singPAHfinal = (((singPrixPiece * numQte) + (objDataSet.Tables(0).Rows(0)(0) * objDataSet.Tables(0).Rows(0)(1))) / (objDataSet.Tables(0).Rows(0)(1) + numQte))
             ExecuteSQL("update adr_bs set qte_sort=qte_sort+" + FcNum(numQte) + ",prix=" + FcNum(singPAHfinal) + " where num_pr=" + FcStr(vgNumPret) + " and id_elem=" + FcStr(strElement) + " and nl_pr=" + numLigneBS.ToString + " and id_mag=" + FcStr(strMag) + " and id_adr=" + FcStr(strAdr))
         End If
         objDataSet.Dispose()
@@ -1078,7 +1078,7 @@ L1:
             strNumserieEntoure = "null" : strNumConfigEntoure = "null"
             strIdEtat = "null"
         End If
-        ExecuteSQL("insert into mvts_pieces values(" + FcStr(strIdPiece) + "," + FcStr(strObjet) + "," + FcDate(2, Now) + "," + FcNum(numQte * -1) + "," + FcNum(singpahtotal) + "," + strcoutpiece + "," + FcStr(strElement) + ",null,null," + FcStr(strMag) + "," + FcStr(strAdr) + "," + strRef + ",null," + FcStr(vgNumPret) + ",null,10,null," + strNumserieEntoure + "," + strNumConfigEntoure + "," + strIdEtat + ",null,null," + FcStr(vgId_Util) + ")")
+        ExecuteSQL("insert into mvts_pieces values(" + FcStr(strIdPiece) + "," + FcStr(strObjet) + "," + FcDate(2, Now) + "," + FcNum(numQte * -1) + "," + FcNum(singQteStock) + "," + strcoutpiece + "," + FcStr(strElement) + ",null,null," + FcStr(strMag) + "," + FcStr(strAdr) + "," + strRef + ",null," + FcStr(vgNumPret) + ",null,10,null," + strNumserieEntoure + "," + strNumConfigEntoure + "," + strIdEtat + ",null,null," + FcStr(vgId_Util) + ")")
         ExecuteSQL("update prets set etat=1 where num_pr=" + FcStr(vgNumPret) + " and id_elem=" + FcStr(strElement))
         vgBoolCalcEcrPiece = True
     End Sub
@@ -1136,7 +1136,7 @@ L1:
     '= Fonction de retour de stock sur le BE                =
     '========================================================
     Public Function RetourStockAdrBS(ByVal QteARetourner As Single, ByVal strMag As String, ByVal strAdr As String) As Boolean
-        Dim singCoutPiece, singpah As Single
+        Dim singCoutPiece, singQteStock As Single
         Dim Unicite As Short
         Dim strIdMagasin, strIdAdresse, strCondMagAdr As String
         Dim objDataSet As DataSet
@@ -1149,7 +1149,7 @@ L1:
         Try
             OuvrirDataSet("select qte_stock,unicite from pieces where id_piece=" + FcStr(vgIdPiece), objDataSet)
             Unicite = objDataSet.Tables(0).Rows(0)(1)
-            singpah = objDataSet.Tables(0).Rows(0)(0)
+            singQteStock = objDataSet.Tables(0).Rows(0)(0)
             objDataSet.Dispose()
             OuvrirDataSet("select prix from adr_bs where num_pr=" + FcStr(vgNumPret) + " and id_elem=" + FcStr(vgIdElem) + " and nl_pr=" + vgNLPret.ToString + " and " + strCondMagAdr, objdataset2)
             singCoutPiece = objdataset2.Tables(0).Rows(0)(0)
@@ -1160,11 +1160,11 @@ L1:
 
             If Unicite = 1 Then  '**** pièce Unique
                 OuvrirDataSet("select numserie,numconfig from lignes_prets where num_pr=" + FcStr(vgNumPret) + " and id_elem=" + FcStr(vgIdElem) + " and nl_pr=" + vgNLPret.ToString, objdataset2)
-                ExecuteSQL("insert into mvts_pieces values(" + FcStr(vgIdPiece) + "," + FcStr(LireChaine(542)) + "," + FcDate(2, Now) + "," + FcNum(QteARetourner) + "," + FcNum(singpah) + "," + FcNum(singCoutPiece) + "," + FcStr(vgIdElem) + ",null," + (vgNLPret).ToString + "," + strIdMagasin + "," + strIdAdresse + "," + LireReferent(1, vgIdPiece, objdataset2.Tables(0).Rows(0)(0)) + ",null," + FcStr(vgNumPret) + ",null,11,null," & FcStr(objdataset2.Tables(0).Rows(0)(0)) & "," & FcStr(objdataset2.Tables(0).Rows(0)(1)) & ",null,null,null," & FcStr(vgId_Util) & ")")
+                ExecuteSQL("insert into mvts_pieces values(" + FcStr(vgIdPiece) + "," + FcStr(LireChaine(542)) + "," + FcDate(2, Now) + "," + FcNum(QteARetourner) + "," + FcNum(singQteStock) + "," + FcNum(singCoutPiece) + "," + FcStr(vgIdElem) + ",null," + (vgNLPret).ToString + "," + strIdMagasin + "," + strIdAdresse + "," + LireReferent(1, vgIdPiece, objdataset2.Tables(0).Rows(0)(0)) + ",null," + FcStr(vgNumPret) + ",null,11,null," & FcStr(objdataset2.Tables(0).Rows(0)(0)) & "," & FcStr(objdataset2.Tables(0).Rows(0)(1)) & ",null,null,null," & FcStr(vgId_Util) & ")")
                 ExecuteSQL("update uniques set etat_u=0,id_mag=" + strIdMagasin + ",id_adr=" + strIdAdresse + " where id_piece=" + FcStr(vgIdPiece) + " and num_serie=" & FcStr(objdataset2.Tables(0).Rows(0)(0)))
                 objdataset2.Dispose()
             Else    '*** Non unique
-                ExecuteSQL("insert into mvts_pieces values(" + FcStr(vgIdPiece) + "," + FcStr(LireChaine(542)) + "," + FcDate(2, Now) + "," + FcNum(QteARetourner) + "," + FcNum(singpah) + "," + FcNum(singCoutPiece) + "," + FcStr(vgIdElem) + ",null," + (vgNLPret.ToString) + "," + strIdMagasin + "," + strIdAdresse + "," + LireReferent(0, vgIdPiece, "") + ",null," + FcStr(vgNumPret) + ",null,11,null,null,null,null,null,null," + FcStr(vgId_Util) + ")")
+                ExecuteSQL("insert into mvts_pieces values(" + FcStr(vgIdPiece) + "," + FcStr(LireChaine(542)) + "," + FcDate(2, Now) + "," + FcNum(QteARetourner) + "," + FcNum(singQteStock) + "," + FcNum(singCoutPiece) + "," + FcStr(vgIdElem) + ",null," + (vgNLPret.ToString) + "," + strIdMagasin + "," + strIdAdresse + "," + LireReferent(0, vgIdPiece, "") + ",null," + FcStr(vgNumPret) + ",null,11,null,null,null,null,null,null," + FcStr(vgId_Util) + ")")
 
             End If
 
