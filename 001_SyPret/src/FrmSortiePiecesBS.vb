@@ -386,16 +386,16 @@ Partial Friend Class FrmSortiePiecesBS
     Private Function RetournePiecesLigne(ByVal iNumLigne As Short, ByVal strPiece As String) As Boolean
         Dim R As DataSet
         Dim Rs As DataSet
-        Dim strMag As String, strAdrMag As String, vOpBase As String
+        Dim strMag As String, strAdrMag As String, strCondMagAdr As String
         Dim iUni As Short
         Dim L As Integer
         Dim sSQL As String
-        Dim Q1, Q4, Q5 As Single
+        Dim sngQteSortie, sngQteStock, sngPrix As Single
 
         OuvrirDataSet("select qte_stock,unicite from pieces where id_piece=" & FcStr(strPiece), R)
         ' Read once before the loop, so every movement logged below records the stock value from
         ' before these returns.
-        Q4 = R.Tables(0).Rows(0).Item(0)
+        sngQteStock = R.Tables(0).Rows(0).Item(0)
         iUni = R.Tables(0).Rows(0).Item(1)
         R.Dispose()
 
@@ -406,14 +406,14 @@ Partial Friend Class FrmSortiePiecesBS
         For L = 0 To Rs.Tables(0).Rows.Count - 1
             strMag = FcStr(Rs.Tables(0).Rows(L).Item(0))
             strAdrMag = FcStr(Rs.Tables(0).Rows(L).Item(1))
-            Q1 = Rs.Tables(0).Rows(L).Item(2)
-            Q5 = Rs.Tables(0).Rows(L).Item(3)
+            sngQteSortie = Rs.Tables(0).Rows(L).Item(2)
+            sngPrix = Rs.Tables(0).Rows(L).Item(3)
 
-            vOpBase = " id_mag=" & strMag & " and id_adr=" & strAdrMag
+            strCondMagAdr = " id_mag=" & strMag & " and id_adr=" & strAdrMag
 
             vgTransaction = vgConnexion.BeginTransaction()
             Try
-                OuvrirDataSet("select * from ad_stockage where" & vOpBase, R)
+                OuvrirDataSet("select * from ad_stockage where" & strCondMagAdr, R)
                 ' The store and the address are created first, since the stock row inserted below
                 ' refers to them.
                 If R.Tables(0).Rows.Count = 0 Then 'S'il n'existe aucun stockage de cette piece a cette adresse
@@ -430,7 +430,7 @@ Partial Friend Class FrmSortiePiecesBS
                 R.Dispose()
 
                 ' Moves the quantity from the lent count back to the available count.
-                ExecuteSQL("update pieces set qt_dispo=qt_dispo+" & FcNum(Q1) & ",qt_pret=qt_pret-" & FcNum(Q1) & " where id_piece=" & FcStr(strPiece))
+                ExecuteSQL("update pieces set qt_dispo=qt_dispo+" & FcNum(sngQteSortie) & ",qt_pret=qt_pret-" & FcNum(sngQteSortie) & " where id_piece=" & FcStr(strPiece))
 
                 ' For serial-numbered pieces the movement carries the line's serial and
                 ' configuration. The unit is set back to etat_u 0, the state that the scan lookup
@@ -438,21 +438,21 @@ Partial Friend Class FrmSortiePiecesBS
                 If iUni = 1 Then
                     OuvrirDataSet("select numserie,numconfig from lignes_prets where num_pr=" & FcStr(vgNumPret) & " and id_elem=" & FcStr(strLocalIdElem) & " and nl_pr=" & CStr(iNumLigne), R)
 
-                    sSQL = "insert into mvts_pieces values(" & FcStr(strPiece) & "," & FcStr(LireChaine(542)) & "," & FcDate(ModeDate.ModDateHeur, Now) & "," & FcNum(Q1) & "," & FcNum(Q4) & "," & FcNum(Q5) & "," & FcStr(strLocalIdElem) & ",null,null," & strMag & "," & strAdrMag & "," & LireReferent(1, strPiece, R.Tables(0).Rows(0).Item(0)) & ",null," & FcStr(vgNumPret) & ",null,6,null," & FcStr(R.Tables(0).Rows(0).Item(0)) & "," & FcStr(R.Tables(0).Rows(0).Item(1)) & ",null,null,null," & FcStr(vgId_Util) & ")"
+                    sSQL = "insert into mvts_pieces values(" & FcStr(strPiece) & "," & FcStr(LireChaine(542)) & "," & FcDate(ModeDate.ModDateHeur, Now) & "," & FcNum(sngQteSortie) & "," & FcNum(sngQteStock) & "," & FcNum(sngPrix) & "," & FcStr(strLocalIdElem) & ",null,null," & strMag & "," & strAdrMag & "," & LireReferent(1, strPiece, R.Tables(0).Rows(0).Item(0)) & ",null," & FcStr(vgNumPret) & ",null,6,null," & FcStr(R.Tables(0).Rows(0).Item(0)) & "," & FcStr(R.Tables(0).Rows(0).Item(1)) & ",null,null,null," & FcStr(vgId_Util) & ")"
                     ExecuteSQL(sSQL)
 
                     ExecuteSQL("update uniques set etat_u=0 where id_piece=" & FcStr(strPiece) & " and num_serie=" & FcStr(R.Tables(0).Rows(0).Item(0)))
 
                     R.Dispose()
                 Else
-                    ExecuteSQL("insert into mvts_pieces values(" & FcStr(strPiece) & "," & FcStr(LireChaine(542)) & "," & FcDate(ModeDate.ModDateHeur, Now) & "," & FcNum(Q1) & "," & FcNum(Q4) & "," & FcNum(Q5) & "," & FcStr(strLocalIdElem) & ",null,null," & strMag & "," & strAdrMag & "," & LireReferent(0, strPiece, "") & ",null," & FcStr(vgNumPret) & ",null,6,null,null,null,null,null,null," & FcStr(CStr(vgId_Util)) & ")")
+                    ExecuteSQL("insert into mvts_pieces values(" & FcStr(strPiece) & "," & FcStr(LireChaine(542)) & "," & FcDate(ModeDate.ModDateHeur, Now) & "," & FcNum(sngQteSortie) & "," & FcNum(sngQteStock) & "," & FcNum(sngPrix) & "," & FcStr(strLocalIdElem) & ",null,null," & strMag & "," & strAdrMag & "," & LireReferent(0, strPiece, "") & ",null," & FcStr(vgNumPret) & ",null,6,null,null,null,null,null,null," & FcStr(CStr(vgId_Util)) & ")")
                 End If
-                OuvrirDataSet("select qte_stockee from stock where " & vOpBase & " and id_piece=" & FcStr(strPiece), R)
+                OuvrirDataSet("select qte_stockee from stock where " & strCondMagAdr & " and id_piece=" & FcStr(strPiece), R)
                 ' Adds to an existing stock row for this piece and address, or creates one.
                 If R.Tables(0).Rows.Count > 0 Then
-                    ExecuteSQL("update stock set qte_stockee=qte_stockee+" & FcNum(Q1) & " where " & vOpBase & " and id_piece=" & FcStr(strPiece))
+                    ExecuteSQL("update stock set qte_stockee=qte_stockee+" & FcNum(sngQteSortie) & " where " & strCondMagAdr & " and id_piece=" & FcStr(strPiece))
                 Else
-                    ExecuteSQL("insert into stock values(" & FcStr(strPiece) & "," & strMag & "," & strAdrMag & "," & FcNum(Q1) & ")")
+                    ExecuteSQL("insert into stock values(" & FcStr(strPiece) & "," & strMag & "," & strAdrMag & "," & FcNum(sngQteSortie) & ")")
                 End If
                 R.Dispose()
 
