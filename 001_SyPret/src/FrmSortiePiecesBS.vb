@@ -389,7 +389,6 @@ Partial Friend Class FrmSortiePiecesBS
         Dim strMag As String, strAdrMag As String, strCondMagAdr As String
         Dim iUni As Short
         Dim L As Integer
-        Dim sSQL As String
         Dim sngQteSortie, sngQteStock, sngPrix As Single
 
         OuvrirDataSet("select qte_stock,unicite from pieces where id_piece=" & FcStr(strPiece), R)
@@ -438,14 +437,13 @@ Partial Friend Class FrmSortiePiecesBS
                 If iUni = 1 Then
                     OuvrirDataSet("select numserie,numconfig from lignes_prets where num_pr=" & FcStr(vgNumPret) & " and id_elem=" & FcStr(strLocalIdElem) & " and nl_pr=" & CStr(iNumLigne), R)
 
-                    sSQL = "insert into mvts_pieces values(" & FcStr(strPiece) & "," & FcStr(LireChaine(542)) & "," & FcDate(ModeDate.ModDateHeur, Now) & "," & FcNum(sngQteSortie) & "," & FcNum(sngQteStock) & "," & FcNum(sngPrix) & "," & FcStr(strLocalIdElem) & ",null,null," & strMag & "," & strAdrMag & "," & LireReferent(1, strPiece, R.Tables(0).Rows(0).Item(0)) & ",null," & FcStr(vgNumPret) & ",null,6,null," & FcStr(R.Tables(0).Rows(0).Item(0)) & "," & FcStr(R.Tables(0).Rows(0).Item(1)) & ",null,null,null," & FcStr(vgId_Util) & ")"
-                    ExecuteSQL(sSQL)
+                    ExecuteSQL("insert into mvts_pieces values(" & FcStr(strPiece) & "," & FcStr(LireChaine(542)) & "," & FcDate(ModeDate.ModDateHeur, Now) & "," & FcNum(sngQteSortie) & "," & FcNum(sngQteStock) & "," & FcNum(sngPrix) & "," & FcStr(strLocalIdElem) & ",null,null," & strMag & "," & strAdrMag & "," & LireReferent(1, strPiece, R.Tables(0).Rows(0).Item(0)) & ",null," & FcStr(vgNumPret) & ",null,6,null," & FcStr(R.Tables(0).Rows(0).Item(0)) & "," & FcStr(R.Tables(0).Rows(0).Item(1)) & ",null,null,null," & FcStr(vgId_Util) & ")")
 
                     ExecuteSQL("update uniques set etat_u=0 where id_piece=" & FcStr(strPiece) & " and num_serie=" & FcStr(R.Tables(0).Rows(0).Item(0)))
 
                     R.Dispose()
                 Else
-                    ExecuteSQL("insert into mvts_pieces values(" & FcStr(strPiece) & "," & FcStr(LireChaine(542)) & "," & FcDate(ModeDate.ModDateHeur, Now) & "," & FcNum(sngQteSortie) & "," & FcNum(sngQteStock) & "," & FcNum(sngPrix) & "," & FcStr(strLocalIdElem) & ",null,null," & strMag & "," & strAdrMag & "," & LireReferent(0, strPiece, "") & ",null," & FcStr(vgNumPret) & ",null,6,null,null,null,null,null,null," & FcStr(CStr(vgId_Util)) & ")")
+                    ExecuteSQL("insert into mvts_pieces values(" & FcStr(strPiece) & "," & FcStr(LireChaine(542)) & "," & FcDate(ModeDate.ModDateHeur, Now) & "," & FcNum(sngQteSortie) & "," & FcNum(sngQteStock) & "," & FcNum(sngPrix) & "," & FcStr(strLocalIdElem) & ",null,null," & strMag & "," & strAdrMag & "," & LireReferent(0, strPiece, "") & ",null," & FcStr(vgNumPret) & ",null,6,null,null,null,null,null,null," & FcStr(vgId_Util) & ")")
                 End If
                 OuvrirDataSet("select qte_stockee from stock where " & strCondMagAdr & " and id_piece=" & FcStr(strPiece), R)
                 ' Adds to an existing stock row for this piece and address, or creates one.
@@ -472,8 +470,6 @@ Partial Friend Class FrmSortiePiecesBS
     End Function 'ok pour les mouvements de retour
 	
 	Private Sub TlbLignes_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _TlbLignes_Button1.Click
-		Dim SDMode As System.Windows.Forms.ToolStripItem
-		SDMode = CType(eventSender, System.Windows.Forms.ToolStripItem)
 		' Hands this form's element back to the caller.
 		vgIdElem = strLocalIdElem
 		Me.Close()
@@ -661,8 +657,6 @@ Partial Friend Class FrmSortiePiecesBS
     End Sub
 	
 	Private Sub __TlbFonctions_2_Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles __TlbFonctions_2_Button1.Click
-		Dim SDMode As System.Windows.Forms.ToolStripItem
-		SDMode = CType(sender, System.Windows.Forms.ToolStripItem)
 		
 		Dim F As New FrmCherchePiece
 		
@@ -783,9 +777,9 @@ Partial Friend Class FrmSortiePiecesBS
                     If F.C1FGUniques.Rows.Count > 1 Then
                         F.LblStock.Text = LireChaine(614) & vgQteUniques
 
-                        QR = F.C1FGUniques.FindRow(CStr(Me.txtIdPiece.Text), 1, 1, False)
+                        QR = F.C1FGUniques.FindRow(Me.txtIdPiece.Text, 1, 1, False)
                         If QR > 0 Then
-                            F.C1FGUniques.Item(QR, 0) = CBool(1)
+                            F.C1FGUniques.Item(QR, 0) = True
                             F.C1FGUniques.Row = QR
                             F.C1FGUniques.ShowCell(QR, 1)
                         End If
