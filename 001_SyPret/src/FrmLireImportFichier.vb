@@ -59,16 +59,16 @@ Friend Class FrmLireImportFichier
         Dim [lib] As String
         Dim id_art As String
         Dim NumSerie As String
-        Dim CP As String
+        Dim configuration As String
         Dim defmag As String, defadr As String, PrixAchat As String, CoutPret As String, dat As String, id_etat As String
-        Dim user As String, id_elem As String, qte_ord As String
-        Dim dat_event As String, dat_retour_prev As String, dat_retour_reel As String, user_produit_retour As String
-        Dim id_event As String
+        Dim id_freq As String, id_elem As String, qte_ord As String
+        Dim dat_cq As String, dat_proch_verif As String, dat_ret_loca As String, rem_unique As String
+        Dim id_tiers As String
         Dim NouveauNomFichierImport As String
         Dim DateSql As String, DateTmp As String
         Dim RecupStockEntier As Integer
         Dim i As Integer
-        Dim etat As Short, actreserv As Short, delai As Short
+        Dim etat As Short, verif_active As Short, en_location As Short
         Dim i_nb_art As Short, unicite As Short, i_cpt_par_piece As Short, i_pos As Short, i_Entete As Short
         Dim NbEnr As Short = 0
         Dim BaseOK As Boolean, NumPretOK As Boolean
@@ -102,7 +102,7 @@ Friend Class FrmLireImportFichier
                         defadr = FcStr(l_rs.Tables(0).Rows(0).Item(3))
                         CoutPret = FcNum(l_rs.Tables(0).Rows(0).Item(4))
                         [lib] = FcStr(l_rs.Tables(0).Rows(0).Item(5))
-                        user = FcStr(l_rs.Tables(0).Rows(0).Item(6))
+                        id_freq = FcStr(l_rs.Tables(0).Rows(0).Item(6))
                         RecupStockEntier = CInt(l_rs.Tables(0).Rows(0).Item(7))
                         l_rs.Dispose()
 
@@ -115,21 +115,21 @@ Friend Class FrmLireImportFichier
                             'Si il n'y est pas déjà, on le créer
                             '------------------------------------
                             id_etat = "null"
-                            CP = "null"
+                            configuration = "null"
                             dat = FcDate(1, Today)
-                            dat_event = "null"
-                            dat_retour_prev = "null"
-                            id_event = "null"
-                            dat_retour_reel = "null"
-                            user_produit_retour = "null"
+                            dat_cq = "null"
+                            dat_proch_verif = "null"
+                            id_tiers = "null"
+                            dat_ret_loca = "null"
+                            rem_unique = "null"
                             etat = 1
-                            actreserv = 0
-                            delai = 0
+                            verif_active = 0
+                            en_location = 0
 
                             Try
 
                                 If i_nb_art >= 2 Then
-                                    CP = FcStr(Trim(Tabs(2)))
+                                    configuration = FcStr(Trim(Tabs(2)))
                                     If i_nb_art >= 4 Then
                                         If Trim(Tabs(3)) <> "" Then
                                             defmag = FcStr(UCase(Trim(Tabs(3))))
@@ -156,24 +156,24 @@ Friend Class FrmLireImportFichier
                                                         If i_nb_art >= 9 Then
                                                             [lib] = FcStr(UCase(Trim(Tabs(9))))
                                                             If i_nb_art >= 10 Then
-                                                                actreserv = CShort(Tabs(10))
-                                                                If actreserv <> 0 And actreserv <> 1 Then actreserv = 0
+                                                                verif_active = CShort(Tabs(10))
+                                                                If verif_active <> 0 And verif_active <> 1 Then verif_active = 0
 
                                                                 If i_nb_art >= 11 Then
-                                                                    user = FcStr(UCase(Trim(Tabs(11))))
+                                                                    id_freq = FcStr(UCase(Trim(Tabs(11))))
                                                                     If i_nb_art >= 12 Then
-                                                                        dat_event = FcDate(1, CStr(Tabs(12)))
+                                                                        dat_cq = FcDate(1, CStr(Tabs(12)))
                                                                         If i_nb_art >= 13 Then
-                                                                            dat_retour_prev = FcDate(1, CStr(Tabs(13)))
+                                                                            dat_proch_verif = FcDate(1, CStr(Tabs(13)))
                                                                             If i_nb_art >= 14 Then
-                                                                                id_event = FcStr(UCase(Trim(Tabs(14))))
+                                                                                id_tiers = FcStr(UCase(Trim(Tabs(14))))
                                                                                 If i_nb_art >= 15 Then
-                                                                                    delai = CShort(Tabs(15))
-                                                                                    If delai <> 0 And delai <> 1 Then delai = 0
+                                                                                    en_location = CShort(Tabs(15))
+                                                                                    If en_location <> 0 And en_location <> 1 Then en_location = 0
                                                                                     If i_nb_art >= 16 Then
-                                                                                        dat_retour_reel = FcDate(1, CStr(Tabs(16)))
+                                                                                        dat_ret_loca = FcDate(1, CStr(Tabs(16)))
                                                                                         If i_nb_art >= 17 Then
-                                                                                            user_produit_retour = FcStr(Trim(Tabs(17)))
+                                                                                            rem_unique = FcStr(Trim(Tabs(17)))
                                                                                         End If
                                                                                     End If
                                                                                 End If
@@ -208,8 +208,8 @@ Friend Class FrmLireImportFichier
                                         End If
 
                                         ExecuteSQL("update pieces set qte_stock=qte_stock+1,qt_dispo=qt_dispo+1 where id_piece=" & id_art)
-                                        ExecuteSQL("insert into uniques values(" & id_art & "," & NumSerie & "," & id_etat & "," & defmag & "," & defadr & "," & CP & "," & etat & "," & dat_event & ",null," & CoutPret & "," & dat & "," & PrixAchat & ",null,0," & user_produit_retour & "," & id_event & "," & user & "," & actreserv & "," & dat_retour_prev & ",0," & [lib] & ",0," & delai & "," & dat_retour_reel & ",null)")
-                                        ExecuteSQL("insert into mvts_pieces values(" & id_art & "," & FcStr(LireChaine(692)) & "," & FcDate(2, Now) & ",1," & FcNum(RecupStockEntier + 1) & "," & PrixAchat & ",null,null,null," & defmag & "," & defadr & "," & [lib] & ",null,null,null,7,null," & NumSerie & "," & CP & "," & id_etat & ",null,null," & FcStr(vgId_Util) & ")")
+                                        ExecuteSQL("insert into uniques values(" & id_art & "," & NumSerie & "," & id_etat & "," & defmag & "," & defadr & "," & configuration & "," & etat & "," & dat_cq & ",null," & CoutPret & "," & dat & "," & PrixAchat & ",null,0," & rem_unique & "," & id_tiers & "," & id_freq & "," & verif_active & "," & dat_proch_verif & ",0," & [lib] & ",0," & en_location & "," & dat_ret_loca & ",null)")
+                                        ExecuteSQL("insert into mvts_pieces values(" & id_art & "," & FcStr(LireChaine(692)) & "," & FcDate(2, Now) & ",1," & FcNum(RecupStockEntier + 1) & "," & PrixAchat & ",null,null,null," & defmag & "," & defadr & "," & [lib] & ",null,null,null,7,null," & NumSerie & "," & configuration & "," & id_etat & ",null,null," & FcStr(vgId_Util) & ")")
 
                                         vgTransaction.Commit()
                                         NbEnr += CShort(1)
@@ -325,7 +325,7 @@ Suivant:
 
                                             NumSerie = FcStr(Tabs(0))
 
-                                            CP = FcStr(l_rs.Tables(0).Rows(0).Item(1))
+                                            configuration = FcStr(l_rs.Tables(0).Rows(0).Item(1))
                                             defmag = FcStr(l_rs.Tables(0).Rows(0).Item(2))
                                             defadr = FcStr(l_rs.Tables(0).Rows(0).Item(3))
                                             id_etat = FcStr(l_rs.Tables(0).Rows(0).Item(4))
@@ -335,7 +335,7 @@ Suivant:
                                         Else
                                             'c'est un produit stocké en masse
                                             NumSerie = "null"
-                                            CP = "null"
+                                            configuration = "null"
                                             defmag = "null"
                                             defadr = "null"
                                             id_etat = "null"
@@ -351,7 +351,7 @@ Suivant:
 
                                             ExecuteSQL("insert into pieces_sorties values(" & FcStr(l_rs.Tables(0).Rows(0).Item(0)) & "," & DateSql & "," &
                                                 id_etat & ",''," & qte_ord & "," & id_elem & "," & defmag & "," & defadr & ",null," &
-                                                NumSerie & "," & CP & "," & [lib] & "," & unicite & ",''," & DateSql & ")")
+                                                NumSerie & "," & configuration & "," & [lib] & "," & unicite & ",''," & DateSql & ")")
 
                                             i_cpt_par_piece = (i_cpt_par_piece - 1)
                                             i_pos = (i_pos + 1)
@@ -479,7 +479,7 @@ Suivant:
 
                                                 NumSerie = FcStr(Tabs(0))
 
-                                                CP = FcStr(l_rs.Tables(0).Rows(0).Item(1))
+                                                configuration = FcStr(l_rs.Tables(0).Rows(0).Item(1))
                                                 defmag = FcStr(l_rs.Tables(0).Rows(0).Item(2))
                                                 defadr = FcStr(l_rs.Tables(0).Rows(0).Item(3))
                                                 id_etat = FcStr(l_rs.Tables(0).Rows(0).Item(4))
@@ -498,7 +498,7 @@ Suivant:
                                             Else
                                                 'c'est un produit stocké en masse
                                                 NumSerie = "null"
-                                                CP = "null"
+                                                configuration = "null"
                                                 defmag = "null"
                                                 defadr = "null"
                                                 id_etat = "null"
@@ -514,7 +514,7 @@ Suivant:
                                                 DateSql = FcDate(2, CStr(DateAdd(DateInterval.Second, i_pos, CDate(DateTmp))))
 
                                                 ExecuteSQL("insert into retours values(" & FcStr(l_rs.Tables(0).Rows(0).Item(0)) & "," & DateSql & "," &
-                                                    id_etat & "," & num_pr & "," & id_elem & "," & qte_ord & ",null," & NumSerie & "," & CP & ",null," &
+                                                    id_etat & "," & num_pr & "," & id_elem & "," & qte_ord & ",null," & NumSerie & "," & configuration & ",null," &
                                                     defmag & "," & defadr & "," & unicite & ",null)")
 
                                                 i_cpt_par_piece = (i_cpt_par_piece - 1)
