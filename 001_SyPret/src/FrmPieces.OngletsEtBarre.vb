@@ -245,7 +245,7 @@ Partial Friend Class FrmPieces
     End Sub
     Private Sub CmdVa0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVA0.Click
         Dim vPlusCBPiece As Boolean
-        Dim vFamFP, vMarque, vIdInterv As String
+        Dim vUnite, vMarque, vIdInterv As String
         Dim vStFreq As String
         Dim vUnicite As Short
         Dim viMagasin, viAdresse As String
@@ -285,7 +285,7 @@ Partial Friend Class FrmPieces
         ' Index 0 of these combos is the empty choice. "Null" stays unquoted so that SQL stores
         ' NULL rather than the text.
         If CboDP0.SelectedIndex = 0 Then vMarque = "Null" Else vMarque = FcStr(CboDP0.Text)
-        If CboDP2.SelectedIndex = 0 Then vFamFP = "Null" Else vFamFP = FcStr(CboDP2.Text)
+        If CboDP2.SelectedIndex = 0 Then vUnite = "Null" Else vUnite = FcStr(CboDP2.Text)
         If strInterv = "" Then vIdInterv = "null" Else vIdInterv = FcStr(strInterv)
         If ChkUnique.CheckState = System.Windows.Forms.CheckState.Checked Then
             vUnicite = 1
@@ -316,7 +316,7 @@ Partial Friend Class FrmPieces
                 If vUnicite = 1 Then TxtPieces7.Text = Int(CDbl(TxtPieces7.Text))
                 ' Values are positional and must follow the column order of pieces. TxtPieces7 is
                 ' passed twice: once as stock quantity and once as the remaining loan quantity.
-                ExecuteSQL("insert into pieces values(" & FcStr(TxtPieces0.Text) & "," & vFamFP & "," & FcStr(TxtPieces3.Text) & "," & FcStr(TxtPieces4.Text) & "," & vMarque & "," & FcStr(TxtPieces1.Text) & "," & FcStr(TxtPieces16.Text) & "," & FcStr(TxtPieces2.Text) & "," & FcStr(TxtPieces17.Text) & "," & FcStr(TxtPieces5.Text) & "," & FcNum(TxtPieces6.Text) & "," & FcNum(TxtPieces7.Text) & ",0,0,0,0,0,0,0,0," & FcStr(TxtPieces15.Text) & "," & viMagasin & "," & viAdresse & "," & vUnicite & "," & FcNum(TxtPieces21.Text) & "," & FcNum(TxtPieces7.Text) & ",0,0," & vIdInterv & "," & vStFreq & "," & FcStr(TxtPieces20.Text) & ",0,null)")
+                ExecuteSQL("insert into pieces values(" & FcStr(TxtPieces0.Text) & "," & vUnite & "," & FcStr(TxtPieces3.Text) & "," & FcStr(TxtPieces4.Text) & "," & vMarque & "," & FcStr(TxtPieces1.Text) & "," & FcStr(TxtPieces16.Text) & "," & FcStr(TxtPieces2.Text) & "," & FcStr(TxtPieces17.Text) & "," & FcStr(TxtPieces5.Text) & "," & FcNum(TxtPieces6.Text) & "," & FcNum(TxtPieces7.Text) & ",0,0,0,0,0,0,0,0," & FcStr(TxtPieces15.Text) & "," & viMagasin & "," & viAdresse & "," & vUnicite & "," & FcNum(TxtPieces21.Text) & "," & FcNum(TxtPieces7.Text) & ",0,0," & vIdInterv & "," & vStFreq & "," & FcStr(TxtPieces20.Text) & ",0,null)")
                 ' .id_mag,defadr=null,unicite,coutpret,qterestantpret,nbrepretencours,nbrecumulepret,idinterv,id_freq,nbreutil,dateachat)")
                 If vgGestCB = 1 And Not vUnicite = 1 Then
                     ' The shared counter is advanced only when the saved barcode is the next
@@ -364,7 +364,7 @@ Partial Friend Class FrmPieces
                 ' The WHERE clause uses ValCleId, the key captured when editing started, so
                 ' renaming id_piece updates the existing row.
                 ExecuteSQL("update pieces set id_piece=" & FcStr(TxtPieces0.Text) & _
-                        ",id_unit=" & vFamFP & ",id_grfp=" & FcStr(TxtPieces3.Text) & _
+                        ",id_unit=" & vUnite & ",id_grfp=" & FcStr(TxtPieces3.Text) & _
                         ",id_fp=" & FcStr(TxtPieces4.Text) & ",id_marque=" & vMarque & _
                         ",des_piece=" & FcStr(TxtPieces1.Text) & ",cbarres=" & FcStr(TxtPieces16.Text) & _
                         ",comm=" & FcStr(TxtPieces2.Text) & ",champ_cb=" & FcStr(TxtPieces17.Text) & _
