@@ -687,7 +687,7 @@ Friend Class FrmElements
 		'Validation Annulation
 		'A - Valide la modif, l'insertion ou la copie d'un équipement.
 		Dim Niv, i As Short
-		Dim strIdGFam, strIdFourn As String
+		Dim strIdGFam, strIdFam As String
 		Dim InUt As Short
 		Dim IntExt As Short
 		Dim vLevel As String
@@ -705,14 +705,14 @@ Friend Class FrmElements
 		TxtEquip_11.Text = Trim(TxtEquip_11.Text)
 		vIdElem = FcStr(TxtEquip_0.Text)
 		
-		' The group and supplier fields are filled and cleared together. If either one is empty,
+		' The group and family fields are filled and cleared together. If either one is empty,
 		' both are stored as null.
 		If TxtEquip_5.Text = "" Or TxtEquip_6.Text = "" Then
 			strIdGFam = "null"
-			strIdFourn = "null"
+			strIdFam = "null"
 		Else
 			strIdGFam = FcStr(TxtEquip_5.Text)
-			strIdFourn = FcStr(TxtEquip_6.Text)
+			strIdFam = FcStr(TxtEquip_6.Text)
 		End If
 		
 		If ChkUtilisable.CheckState = System.Windows.Forms.CheckState.Checked Then
@@ -767,7 +767,7 @@ Friend Class FrmElements
 				ExecuteSQL("update elements set pn2=" & vIdElem & " where pn2=" & vIdCopie)
 				ExecuteSQL("update elements set pn1=" & vIdElem & " where pn1=" & vIdCopie)
 			End If
-			ExecuteSQL("update elements set id_elem=" & vIdElem & vLevel & ",id_grpfam=" & strIdGFam & ",id_felem=" & strIdFourn & ",id_second=" & FcStr(TxtEquip_4.Text) & ",des_elem=" & FcStr(TxtEquip_1.Text) & ",comm=" & FcStr(TxtEquip_2.Text) & ",utilisable=" & InUt & ",ref_compta=" & FcStr(TxtEquip_3.Text) & ",numtel=" & FcStr(TxtEquip_7.Text) & ",numport=" & FcStr(TxtEquip_8.Text) & ",email=" & FcStr(TxtEquip_9.Text) & ",int_ext=" & IntExt & ",emailsh=" & FcStr(TxtEquip_10.Text) & ",f_image=" & FcStr(TxtEquip_11.Text) & " where id_elem=" & vIdCopie)
+			ExecuteSQL("update elements set id_elem=" & vIdElem & vLevel & ",id_grpfam=" & strIdGFam & ",id_felem=" & strIdFam & ",id_second=" & FcStr(TxtEquip_4.Text) & ",des_elem=" & FcStr(TxtEquip_1.Text) & ",comm=" & FcStr(TxtEquip_2.Text) & ",utilisable=" & InUt & ",ref_compta=" & FcStr(TxtEquip_3.Text) & ",numtel=" & FcStr(TxtEquip_7.Text) & ",numport=" & FcStr(TxtEquip_8.Text) & ",email=" & FcStr(TxtEquip_9.Text) & ",int_ext=" & IntExt & ",emailsh=" & FcStr(TxtEquip_10.Text) & ",f_image=" & FcStr(TxtEquip_11.Text) & " where id_elem=" & vIdCopie)
 			' These tables store the element id, so they follow the rename inside the same
 			' transaction.
 			ExecuteSQL("update mvts_pieces set element=" & vIdElem & " where element=" & vIdCopie)
@@ -812,7 +812,7 @@ Friend Class FrmElements
 			
             ' Values are positional and must follow the elements column order: niv at 11,
             ' utilisable at 13, int_ext at 20. The literal zeros fill positions 15, 19 and 21.
-            ExecuteSQL("insert into elements values(" & vIdElem & "," & TabPnModif(1) & "," & TabPnModif(2) & "," & TabPnModif(3) & "," & TabPnModif(4) & "," & TabPnModif(5) & "," & TabPnModif(6) & "," & strIdGFam & "," & strIdFourn & "," & FcStr(TxtEquip_4.Text) & "," & FcStr(TxtEquip_1.Text) & "," & Niv & "," & FcStr(TxtEquip_2.Text) & "," & InUt & "," & FcStr(TxtEquip_3.Text) & ",0," & FcStr(TxtEquip_7.Text) & "," & FcStr(TxtEquip_8.Text) & "," & FcStr(TxtEquip_9.Text) & ",0," & IntExt & ",0," & FcStr(TxtEquip_10.Text) & "," & FcStr(TxtEquip_11.Text) & ")")
+            ExecuteSQL("insert into elements values(" & vIdElem & "," & TabPnModif(1) & "," & TabPnModif(2) & "," & TabPnModif(3) & "," & TabPnModif(4) & "," & TabPnModif(5) & "," & TabPnModif(6) & "," & strIdGFam & "," & strIdFam & "," & FcStr(TxtEquip_4.Text) & "," & FcStr(TxtEquip_1.Text) & "," & Niv & "," & FcStr(TxtEquip_2.Text) & "," & InUt & "," & FcStr(TxtEquip_3.Text) & ",0," & FcStr(TxtEquip_7.Text) & "," & FcStr(TxtEquip_8.Text) & "," & FcStr(TxtEquip_9.Text) & ",0," & IntExt & ",0," & FcStr(TxtEquip_10.Text) & "," & FcStr(TxtEquip_11.Text) & ")")
 			
 			If NumActionEnCours = 0 Then
 				If C1FGDesti.Rows.Count = 1 Then
