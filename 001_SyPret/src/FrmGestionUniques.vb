@@ -198,7 +198,7 @@ Friend Class FrmGestionUniques
 
     Private Sub TlbFonctions_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _TlbFonctions_Button1.Click, _TlbFonctions_Button3.Click, _TlbFonctions_Button5.Click
         Dim ssql As String, ChctNS As String
-        Dim shetatu As Short, shutility As Short, Contrat As Short, shLigne As Short
+        Dim shEtatUtil As Short, shEnLocation As Short, shVerifActive As Short, shLigne As Short
         Dim col1 As String, col2 As String, col3 As String, col4 As String, col5 As String, col9 As String
         Dim LgGrid As FrmEditionLigne
         Dim button As ToolStripItem = CType(eventSender, ToolStripItem)
@@ -230,9 +230,9 @@ Friend Class FrmGestionUniques
                         ' Index 0 means no state: null is stored and etatutil becomes 1. Otherwise
                         ' etatutil comes from LireUtile.
                         If .CboFK0.SelectedIndex = 0 Then
-                            col1 = "null" : shetatu = 1
+                            col1 = "null" : shEtatUtil = 1
                         Else
-                            col1 = FcStr(.CboFK0.Text) : shetatu = LireUtile(col1)
+                            col1 = FcStr(.CboFK0.Text) : shEtatUtil = LireUtile(col1)
                         End If
                         ' An empty store makes both store and address null, even if an address was
                         ' typed.
@@ -251,9 +251,9 @@ Friend Class FrmGestionUniques
                         End If
                         If vgGestVerif = True Then
                             If .chkVerif.Checked = True Then
-                                Contrat = 1
+                                shVerifActive = 1
                             Else
-                                Contrat = 0
+                                shVerifActive = 0
                             End If
                             If .CboFreq.SelectedIndex = 0 Then
                                 col4 = "null"
@@ -268,14 +268,14 @@ Friend Class FrmGestionUniques
                         Else
                             ' Without verification management, the contract is forced off and the
                             ' next check date is cleared before FcDate reads it.
-                            .TxtPU8.Text = "" : col4 = "null" : col5 = "null" : Contrat = 0
+                            .TxtPU8.Text = "" : col4 = "null" : col5 = "null" : shVerifActive = 0
                         End If
                         If .chkLoc.Checked Then
-                            shutility = 1
+                            shEnLocation = 1
                         Else
                             ' The return date is cleared when the unit is not on rental, so it is
                             ' not written.
-                            shutility = 0 : .TxtPU10.Text = ""
+                            shEnLocation = 0 : .TxtPU10.Text = ""
                         End If
                         ' From here on, any runtime error in this procedure jumps to
                         ' Gestionerreurinsert, including errors in the grid updates after the SQL.
@@ -292,7 +292,7 @@ Friend Class FrmGestionUniques
                                 col2 & "," & _
                                 col3 & "," & _
                                 FcStr(.TxtPU1.Text) & "," & _
-                                shetatu & "," & _
+                                shEtatUtil & "," & _
                                 FcDate(1, .TxtPU7.Text) & _
                                 ",null," & _
                                 FcNum(.TxtPU6.Text) & "," & _
@@ -302,10 +302,10 @@ Friend Class FrmGestionUniques
                                 FcStr(.TxtPU9.Text) & "," & _
                                 col5 & "," & _
                                 col4 & "," & _
-                                Contrat & "," & _
+                                shVerifActive & "," & _
                                 FcDate(1, .TxtPU8.Text) & "," & _
                                 "0" & "," & col9 & "," & _
-                                "0" & "," & shutility & "," & _
+                                "0" & "," & shEnLocation & "," & _
                                 FcDate(1, .TxtPU10.Text) & ",null)")
                         ' Turns the "null" markers back into display text for the grid.
                         If col1 = "null" Then
@@ -332,7 +332,7 @@ Friend Class FrmGestionUniques
                         ' empty, matching the null inserted.
                         C1FGPieces.AddItem(.TxtPU0.Text & vbTab & .TxtPU1.Text & vbTab & .TxtPU2.Text & vbTab & .TxtPU3.Text & vbTab & col1 & vbTab & vgStrEtatDispo & vbTab & vbTab & col9 & vbTab & .TxtPU4.Text & vbTab & .TxtPU7.Text & vbTab & col4 & vbTab & .TxtPU8.Text & vbTab & col5)
                         C1FGPieces.Item(C1FGPieces.Rows.Count - 1, 13) = .TxtPU9.Text
-                        If shutility = 1 Then
+                        If shEnLocation = 1 Then
                             C1FGPieces.Item(C1FGPieces.Rows.Count - 1, 14) = True
                             ' CDate fails when the text is not a date. The row is already inserted
                             ' at that point, so the error handler runs and the grid does not show
@@ -415,9 +415,9 @@ Friend Class FrmGestionUniques
                                 .ShowDialog()
                                 If RetourValide Then
                                     If .CboFK0.SelectedIndex = 0 Then
-                                        col1 = "null" : shetatu = 1
+                                        col1 = "null" : shEtatUtil = 1
                                     Else
-                                        col1 = FcStr(.CboFK0.Text) : shetatu = LireUtile(col1)
+                                        col1 = FcStr(.CboFK0.Text) : shEtatUtil = LireUtile(col1)
                                     End If
                                     If .TxtPU2.Text = "" Then
                                         col2 = "null" : col3 = "null"
@@ -431,9 +431,9 @@ Friend Class FrmGestionUniques
                                     End If
                                     If vgGestVerif = True Then
                                         If .chkVerif.Checked = True Then
-                                            Contrat = 1
+                                            shVerifActive = 1
                                         Else
-                                            Contrat = 0
+                                            shVerifActive = 0
                                         End If
                                         If .CboFreq.SelectedIndex = 0 Then
                                             col4 = "null"
@@ -446,12 +446,12 @@ Friend Class FrmGestionUniques
                                             col5 = "null"
                                         End If
                                     Else
-                                        .TxtPU8.Text = "" : col4 = "null" : col5 = "null" : Contrat = 0
+                                        .TxtPU8.Text = "" : col4 = "null" : col5 = "null" : shVerifActive = 0
                                     End If
                                     If .chkLoc.Checked Then
-                                        shutility = 1
+                                        shEnLocation = 1
                                     Else
-                                        shutility = 0 : .TxtPU10.Text = ""
+                                        shEnLocation = 0 : .TxtPU10.Text = ""
                                     End If
                                     On Error GoTo Gestionerreurinsert
 
@@ -465,7 +465,7 @@ Friend Class FrmGestionUniques
                                         col2 & "," & _
                                         col3 & "," & _
                                         FcStr(.TxtPU1.Text) & "," & _
-                                        shetatu & "," & _
+                                        shEtatUtil & "," & _
                                         FcDate(1, .TxtPU7.Text) & _
                                         ",null," & _
                                         FcNum(.TxtPU6.Text) & "," & _
@@ -475,10 +475,10 @@ Friend Class FrmGestionUniques
                                         FcStr(.TxtPU9.Text) & "," & _
                                         col5 & "," & _
                                         col4 & "," & _
-                                        Contrat & "," & _
+                                        shVerifActive & "," & _
                                         FcDate(1, .TxtPU8.Text) & "," & _
                                         "0" & "," & col9 & "," & _
-                                        "0" & "," & shutility & "," & _
+                                        "0" & "," & shEnLocation & "," & _
                                         FcDate(1, .TxtPU10.Text) & ",null)")
                                     Else
                                         ' The where clause takes the serial still held in grid
@@ -489,7 +489,7 @@ Friend Class FrmGestionUniques
                                         ",id_mag=" & col2 & _
                                         ",id_adr=" & col3 & _
                                     ",configuration=" & FcStr(.TxtPU1.Text) & _
-                                        ",etatutil=" & shetatu & _
+                                        ",etatutil=" & shEtatUtil & _
                                     ",datcq=" & FcDate(1, .TxtPU7.Text) & _
                                         ",coutpret=" & FcNum(.TxtPU6.Text) & _
                                     ",dateacq=" & FcDate(1, .TxtPU4.Text) & _
@@ -497,10 +497,10 @@ Friend Class FrmGestionUniques
                                         ",remunique=" & FcStr(.TxtPU9.Text) & _
                                         ",id_tiers=" & col5 & _
                                         ",id_freq=" & col4 & _
-                                        ",verifactive=" & Contrat & _
+                                        ",verifactive=" & shVerifActive & _
                                         ",dprochverif=" & FcDate(1, .TxtPU8.Text) & _
                                         ",idinterv=" & col9 & _
-                                        ",enlocation=" & shutility & _
+                                        ",enlocation=" & shEnLocation & _
                                         ",dretloca=" & FcDate(1, .TxtPU10.Text) & _
                                         " where id_piece=" & FcStr(vgIdPiece) & _
                                         " and num_serie=" & FcStr(C1FGPieces.Item(shLigne, 0)))
@@ -541,7 +541,7 @@ Friend Class FrmGestionUniques
                                     ' With verification management on, the date is still written
                                     ' to dprochverif when the contract is off. Only its display is
                                     ' blanked.
-                                    If Contrat = 1 Then
+                                    If shVerifActive = 1 Then
                                         C1FGPieces.Item(shLigne, 11) = .TxtPU8.Text
                                     Else
                                         C1FGPieces.Item(shLigne, 11) = ""
@@ -549,7 +549,7 @@ Friend Class FrmGestionUniques
 
                                     C1FGPieces.Item(shLigne, 12) = col5
                                     C1FGPieces.Item(shLigne, 13) = CStr(.TxtPU9.Text)
-                                    If shutility = 1 Then
+                                    If shEnLocation = 1 Then
                                         C1FGPieces.Item(shLigne, 14) = True
                                         C1FGPieces.Item(shLigne, 15) = AfficheDate(0, CDate(.TxtPU10.Text))
                                     Else
@@ -631,12 +631,12 @@ Gestionerreurinsert:
     ''' 5, and message 610 is shown once per failing row.
     ''' </summary>
     Private Function F_ControleUniques() As Boolean
-        Dim sight As Short
+        Dim iLigne As Short
         Dim cr As CellRange
         F_ControleUniques = True
-        For sight = 1 To C1FGPieces.Rows.Count - 1
-            cr = C1FGPieces.GetCellRange(sight, 0, sight, 5)
-            If C1FGPieces.Item(sight, 0) = "" Or C1FGPieces.Item(sight, 2) = "" Or C1FGPieces.Item(sight, 3) = "" Then
+        For iLigne = 1 To C1FGPieces.Rows.Count - 1
+            cr = C1FGPieces.GetCellRange(iLigne, 0, iLigne, 5)
+            If C1FGPieces.Item(iLigne, 0) = "" Or C1FGPieces.Item(iLigne, 2) = "" Or C1FGPieces.Item(iLigne, 3) = "" Then
                 F_ControleUniques = False
                 Obj_Res_SYP.Message(610, "")
                 cr.Style = C1FGPieces.Styles(CellStyleEnum.Subtotal1)
