@@ -548,7 +548,7 @@ Friend Class FrmGestionUniques
                                     End If
 
                                     C1FGPieces.Item(shLigne, 12) = col5
-                                    C1FGPieces.Item(shLigne, 13) = CStr(.TxtPU9.Text)
+                                    C1FGPieces.Item(shLigne, 13) = .TxtPU9.Text
                                     If shEnLocation = 1 Then
                                         C1FGPieces.Item(shLigne, 14) = True
                                         C1FGPieces.Item(shLigne, 15) = AfficheDate(0, CDate(.TxtPU10.Text))
