@@ -150,14 +150,14 @@ Friend Class FrmChoixEditPU
 		Dim Button As System.Windows.Forms.ToolStripItem = eventSender
 		Dim Index As Integer = Button.Owner.Items.IndexOf(Button)
 		Dim strSql As String
-		Dim i As Short
-		Dim teretiree As Short
+		Dim shVerifActive As Short
+		Dim shEtatUtil As Short
 		Dim enloc As Short
 		Dim rsRetour As DataSet
-		Dim x As String
-		Dim tx As String
-		Dim ref As String
-		Dim refi As String
+		Dim strIdEtat As String
+		Dim strIdTiers As String
+		Dim strIdReferent As String
+		Dim strIdFreq As String
 
 		If Index = 0 Then
 			'CHEMIN NORMAL
@@ -215,43 +215,43 @@ Friend Class FrmChoixEditPU
           ' State index 0 means no state: id_etat is written as null and etatutil is forced to 1;
           ' otherwise etatutil comes from LireUtile.
           If MonForm.CboFK0.SelectedIndex = 0 Then
-            x = "null"
-            teretiree = 1
+            strIdEtat = "null"
+            shEtatUtil = 1
           Else
-            x = FcStr(MonForm.CboFK0.Text)
-            teretiree = LireUtile(x)
+            strIdEtat = FcStr(MonForm.CboFK0.Text)
+            shEtatUtil = LireUtile(strIdEtat)
           End If
 					If MonForm.C1Cbo_Referent.SelectedIndex > 0 Then
-						ref = FcStr(MonForm.C1Cbo_Referent.Text)
+						strIdReferent = FcStr(MonForm.C1Cbo_Referent.Text)
 					Else
-						ref = "null"
+						strIdReferent = "null"
 					End If
 
           ' With verification management off, the date box is cleared so dprochverif gets FcDate
           ' of an empty text, frequency and third party become null, and verifactive becomes 0.
           If vgGestVerif Then
               If MonForm.chkVerif.Checked Then
-                  i = 1
+                  shVerifActive = 1
               Else
-                  i = 0
+                  shVerifActive = 0
               End If
 
               If MonForm.CboFreq.SelectedIndex = 0 Then
-                  refi = "null"
+                  strIdFreq = "null"
               Else
-                  refi = FcStr(MonForm.CboFreq.Text)
+                  strIdFreq = FcStr(MonForm.CboFreq.Text)
               End If
 
               If MonForm.C1Cbo_Tiers.SelectedIndex > 0 Then
-                  tx = FcStr(MonForm.C1Cbo_Tiers.Text)
+                  strIdTiers = FcStr(MonForm.C1Cbo_Tiers.Text)
               Else
-                  tx = "null"
+                  strIdTiers = "null"
               End If
           Else
               MonForm.TxtPU8.Text = ""
-              refi = "null"
-              tx = "null"
-              i = 0
+              strIdFreq = "null"
+              strIdTiers = "null"
+              shVerifActive = 0
           End If
 
           If MonForm.chkLoc.Checked Then
@@ -263,21 +263,21 @@ Friend Class FrmChoixEditPU
           ' From here, any failure in the update or the grid refresh shows message 609 and
           ' disposes the form; if ExecuteSQL fails, the grid keeps its old values.
           On Error GoTo erreur
-          ' The "null" sentinels are spliced in unquoted, so x, ref, refi and tx must hold either
-          ' "null" or a FcStr-quoted value at this point.
-          strSql = "update uniques set id_etat=" & x & _
+          ' The "null" sentinels are spliced in unquoted, so strIdEtat, strIdReferent, strIdFreq and
+          ' strIdTiers must hold either "null" or a FcStr-quoted value at this point.
+          strSql = "update uniques set id_etat=" & strIdEtat & _
           ",configuration=" & FcStr(MonForm.TxtPU1.Text) & _
-          ",etatutil=" & teretiree & _
+          ",etatutil=" & shEtatUtil & _
           ",datcq=" & FcDate(1, MonForm.TxtPU7.Text) & _
           ",coutpret=" & FcNum(MonForm.TxtPU6.Text) & _
           ",dateacq=" & FcDate(1, MonForm.TxtPU4.Text) & _
           ",prixha=" & FcNum(MonForm.TxtPU5.Text) & _
           ",remunique=" & FcStr(MonForm.TxtPU9.Text) & _
-          ",id_tiers=" & tx & _
-          ",id_freq=" & refi & _
-          ",verifactive=" & i & _
+          ",id_tiers=" & strIdTiers & _
+          ",id_freq=" & strIdFreq & _
+          ",verifactive=" & shVerifActive & _
           ",dprochverif=" & FcDate(1, MonForm.TxtPU8.Text) & _
-          ",idinterv=" & ref & _
+          ",idinterv=" & strIdReferent & _
           ",enlocation=" & enloc & _
           ",dretloca=" & FcDate(1, MonForm.TxtPU10.Text) & " where id_piece=" & FcStr(vgIdPiece) & " and num_serie=" & FcStr(C1FGPieces.Item(C1FGPieces.Row, 1))
 
@@ -286,44 +286,44 @@ Friend Class FrmChoixEditPU
 
           ' This turns the SQL literals back into display text, so it must run after strSql is
           ' built, never before.
-          If x = "null" Then
-            x = ""
+          If strIdEtat = "null" Then
+            strIdEtat = ""
           Else
-            x = MonForm.CboFK0.Text
+            strIdEtat = MonForm.CboFK0.Text
           End If
 
-          If refi = "null" Then
-            refi = ""
+          If strIdFreq = "null" Then
+            strIdFreq = ""
           Else
-            refi = MonForm.CboFreq.Text
+            strIdFreq = MonForm.CboFreq.Text
           End If
-          If tx = "null" Then
-            tx = ""
+          If strIdTiers = "null" Then
+            strIdTiers = ""
           Else
-            tx = MonForm.C1Cbo_Tiers.Text
+            strIdTiers = MonForm.C1Cbo_Tiers.Text
           End If
 
-					If ref = "null" Then
-						ref = ""
+					If strIdReferent = "null" Then
+						strIdReferent = ""
 					Else
-						ref = MonForm.C1Cbo_Referent.Text
+						strIdReferent = MonForm.C1Cbo_Referent.Text
 					End If
 
           'mise à jour de l'affichage
           C1FGPieces.Item(C1FGPieces.Row, 2) = MonForm.TxtPU1.Text
           C1FGPieces.Item(C1FGPieces.Row, 5) = MonForm.TxtPU4.Text
-          C1FGPieces.Item(C1FGPieces.Row, 6) = x
-          C1FGPieces.Item(C1FGPieces.Row, 7) = ref
+          C1FGPieces.Item(C1FGPieces.Row, 6) = strIdEtat
+          C1FGPieces.Item(C1FGPieces.Row, 7) = strIdReferent
           C1FGPieces.Item(C1FGPieces.Row, 8) = MonForm.TxtPU9.Text
           C1FGPieces.Item(C1FGPieces.Row, 9) = MonForm.TxtPU7.Text
-          C1FGPieces.Item(C1FGPieces.Row, 10) = refi
+          C1FGPieces.Item(C1FGPieces.Row, 10) = strIdFreq
           ' Column 11 shows the next check date only while verification is active.
-          If i = 1 Then
+          If shVerifActive = 1 Then
             C1FGPieces.Item(C1FGPieces.Row, 11) = MonForm.TxtPU8.Text
           Else
             C1FGPieces.Item(C1FGPieces.Row, 11) = ""
           End If
-          C1FGPieces.Item(C1FGPieces.Row, 12) = tx
+          C1FGPieces.Item(C1FGPieces.Row, 12) = strIdTiers
           C1FGPieces.Item(C1FGPieces.Row, 13) = MonForm.chkLoc.Checked
           If enloc = 1 Then
             C1FGPieces.Item(C1FGPieces.Row, 14) = MonForm.TxtPU10.Text
