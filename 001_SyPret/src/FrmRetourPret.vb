@@ -224,8 +224,8 @@ Friend Class FrmRetourPret
 		
 		Dim r_form As FrmRetourLignePret
 		Dim rSql As DataSet
-		Dim nQteRetournee As Short
-		Dim lNumDepart As Short
+		Dim nLigneSel As Short
+		Dim lRetourComplet As Short
 		Dim lActPlageNumeroSerie As Short
 		Dim nEtatUtilisation As Short
 		Dim nEtatPiece As Short
@@ -238,9 +238,7 @@ Friend Class FrmRetourPret
 		
 		If C1FGLignes.Row > 0 Then
 			
-			' Holds the selected grid row index, not a quantity; it is used to reselect the same
-			' row after the grid is refilled.
-			nQteRetournee = C1FGLignes.Row
+			nLigneSel = C1FGLignes.Row
 			
 			' Compares the displayed state text, so it must match the strings used in
 			' RemplirVsFLignes. Only states 1 and 2 can be edited; state 0 gets message 395.
@@ -252,9 +250,9 @@ Friend Class FrmRetourPret
 				If C1FGLignes.Item(C1FGLignes.Row, 6) = C1FGLignes.Item(C1FGLignes.Row, 7) Then
 					
 					'Cas retour complet
-					lNumDepart = 1
+					lRetourComplet = 1
 				Else
-					lNumDepart = 0
+					lRetourComplet = 0
 				End If
 				
 				vgIdPiece = CStr(C1FGLignes.Item(C1FGLignes.Row, 3))
@@ -296,7 +294,7 @@ Friend Class FrmRetourPret
 				End If
 				
 				
-				If lNumDepart = 1 Then
+				If lRetourComplet = 1 Then
 					
 					'Retour Complet
 					If (C1FGLignes.Item(C1FGLignes.Row, 15) <> "") And (lActPlageNumeroSerie = 1) Then
@@ -369,7 +367,7 @@ Friend Class FrmRetourPret
 						strIdEtatApres = FcStr(r_form.CboEtatApres.Text)
 					End If
 					
-					If lNumDepart = 1 Then
+					If lRetourComplet = 1 Then
 						
 						ExecuteSQL("update lignes_prets set" & " id_etat_av=" & strIdEtatAvant & "," & "id_etat_apr=" & strIdEtatApres & "," & "dr_pr_reel=" & FcDate(1, r_form.TxtPieces6.Text) & "," & "comret=" & FcStr(r_form.TxtPieces7.Text) & " where num_pr=" & FcStr(vgNumPret) & " and id_elem=" & FcStr(vgIdElem) & " and nl_pr=" & CStr(CShort(C1FGLignes.Item(C1FGLignes.Row, 1))))
 						
@@ -531,8 +529,8 @@ Friend Class FrmRetourPret
 					
 					RemplirVsFLignes()
 					' Restores the selection saved before the refill.
-					C1FGLignes.Row = nQteRetournee
-					C1FGLignes.ShowCell(nQteRetournee, 0)
+					C1FGLignes.Row = nLigneSel
+					C1FGLignes.ShowCell(nLigneSel, 0)
 					
 				End If
 				
