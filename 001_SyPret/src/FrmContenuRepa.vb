@@ -725,7 +725,7 @@ Friend Class FrmContenuRepa
 		vgDateRetMvt = vlDateRetDem
 		vgDateDepMvt = vlDateDepDem
 		Dim FrmUNI As FrmChoixUniques
-		Dim sNumSerie As String
+		Dim sEtatAvant As String
 		
 		Dim iCmpt As Integer
 		
@@ -789,27 +789,27 @@ Friend Class FrmContenuRepa
 				
 				If rsId.Tables(0).Rows.Count = 0 Then
 					If OBJ_REPA.CboEtat.SelectedIndex = 0 Then
-						' sNumSerie holds the before-state text here, as vIEtat does in the add
+						' sEtatAvant holds the before-state text here, as vIEtat does in the add
 						' button, and goes to the database as null when empty.
-						sNumSerie = ""
+						sEtatAvant = ""
 					Else
-						sNumSerie = OBJ_REPA.CboEtat.Text
+						sEtatAvant = OBJ_REPA.CboEtat.Text
 					End If
 					
 					Ligne = ProchainNumLigne()
-					C1FGLignes.AddItem(Ligne & Chr(9) & LireChaine(455) & Chr(9) & vgIdPiece & Chr(9) & OBJ_REPA.TxtPieces1.Text & Chr(9) & OBJ_REPA.TxtPieces2.Text & Chr(9) & OBJ_REPA.TxtPieces3.Text & Chr(9) & OBJ_REPA.TxtPieces5.Text & Chr(9) & OBJ_REPA.TxtPieces6.Text & Chr(9) & Chr(9) & Chr(9) & sNumSerie & Chr(9) & Chr(9) & OBJ_REPA.TxtPieces8.Text & Chr(9) & Chr(9) & OBJ_REPA.TxtPieces9.Text)
+					C1FGLignes.AddItem(Ligne & Chr(9) & LireChaine(455) & Chr(9) & vgIdPiece & Chr(9) & OBJ_REPA.TxtPieces1.Text & Chr(9) & OBJ_REPA.TxtPieces2.Text & Chr(9) & OBJ_REPA.TxtPieces3.Text & Chr(9) & OBJ_REPA.TxtPieces5.Text & Chr(9) & OBJ_REPA.TxtPieces6.Text & Chr(9) & Chr(9) & Chr(9) & sEtatAvant & Chr(9) & Chr(9) & OBJ_REPA.TxtPieces8.Text & Chr(9) & Chr(9) & OBJ_REPA.TxtPieces9.Text)
 					C1FGLignes.Item(C1FGLignes.Rows.Count - 1, 13) = OBJ_REPA.TxtPieces7.Text
 					C1FGLignes.AutoSizeCols()
 					C1FGLignes.Row = C1FGLignes.Rows.Count - 1
 					C1FGLignes.ShowCell(C1FGLignes.Row, 0)
 					
-					If sNumSerie = "" Then
-						sNumSerie = "null"
+					If sEtatAvant = "" Then
+						sEtatAvant = "null"
 					Else
-						sNumSerie = FcStr(sNumSerie)
+						sEtatAvant = FcStr(sEtatAvant)
 					End If
 					
-					ExecuteSQL("insert into lignes_repa values(" & FcStr(vgIdRepa) & "," & Ligne & "," & FcStr(vgIdPiece) & "," & sNumSerie & "," & "null," & FcStr(OBJ_REPA.TxtPieces5.Text) & "," & "0,null," & FcDate(1, OBJ_REPA.TxtPieces6.Text) & "," & "null," & FcStr(OBJ_REPA.TxtPieces7.Text) & "," & "null," & FcStr(OBJ_REPA.TxtPieces2.Text) & "," & FcStr(OBJ_REPA.TxtPieces3.Text) & "," & FcNum(OBJ_REPA.TxtPieces8.Text) & "," & FcStr(OBJ_REPA.TxtPieces9.Text) & ")")
+					ExecuteSQL("insert into lignes_repa values(" & FcStr(vgIdRepa) & "," & Ligne & "," & FcStr(vgIdPiece) & "," & sEtatAvant & "," & "null," & FcStr(OBJ_REPA.TxtPieces5.Text) & "," & "0,null," & FcDate(1, OBJ_REPA.TxtPieces6.Text) & "," & "null," & FcStr(OBJ_REPA.TxtPieces7.Text) & "," & "null," & FcStr(OBJ_REPA.TxtPieces2.Text) & "," & FcStr(OBJ_REPA.TxtPieces3.Text) & "," & FcNum(OBJ_REPA.TxtPieces8.Text) & "," & FcStr(OBJ_REPA.TxtPieces9.Text) & ")")
 				Else
 					Obj_Res_SYP.Message(397, "")
 				End If
