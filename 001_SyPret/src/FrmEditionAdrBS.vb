@@ -13,7 +13,7 @@ Partial Friend Class FrmEditionAdrBS
         '****************************
         Dim DsUnique As DataSet
         Dim DsPretMvt As DataSet
-        Dim strNumSerie As String
+        Dim strNumConfig As String
         Dim sngDiffQte As Single
         Dim sngLigne0 As Single
         Dim sngQteInit As Single
@@ -72,11 +72,11 @@ Partial Friend Class FrmEditionAdrBS
                         ' The recorded unit is issued only when RetourneEtat_U returns 0 for it.
                         ' Otherwise nothing is written.
                         If RetourneEtat_U(vgIdPiece, DsPretMvt.Tables(0).Rows(0).Item(0)) = 0 Then
-                            If Not IsDBNull(DsPretMvt.Tables(0).Rows(0).Item(1)) Then strNumSerie = DsPretMvt.Tables(0).Rows(0).Item(1) Else strNumSerie = ""
+                            If Not IsDBNull(DsPretMvt.Tables(0).Rows(0).Item(1)) Then strNumConfig = DsPretMvt.Tables(0).Rows(0).Item(1) Else strNumConfig = ""
                             vgTransaction = vgConnexion.BeginTransaction()
                             On Error GoTo NoOk2
                             'TG_ADRBS_Mvt
-                            SortirPieceMagAdr(vgIdPiece, 1, vgNLPret, C1FGSorties.Item(C1FGSorties.Row, 1), C1FGSorties.Item(C1FGSorties.Row, 2), strObjetLigneBS, CDate(TxtLigne1.Text), vgIdElem, DsPretMvt.Tables(0).Rows(0).Item(0), strNumSerie)
+                            SortirPieceMagAdr(vgIdPiece, 1, vgNLPret, C1FGSorties.Item(C1FGSorties.Row, 1), C1FGSorties.Item(C1FGSorties.Row, 2), strObjetLigneBS, CDate(TxtLigne1.Text), vgIdElem, DsPretMvt.Tables(0).Rows(0).Item(0), strNumConfig)
                             ' pctrempret is the day count from issue to due return. For example,
                             ' issued on the 1st and due on the 11th gives 10.
                             ExecuteSQL("update lignes_prets set qs_pr=qs_pr+1,etat=1,ddate=" & FcDate(1, vgDateDepMvt) & ",dd_pr_reel=" & FcDate(1, vgDateDepMvt) & ",pctrempret=" & FcNum(DateDiff(Microsoft.VisualBasic.DateInterval.Day, vgDateDepMvt, vgDateRetMvt)) & " where num_pr=" & FcStr(vgNumPret) & " and id_elem=" & FcStr(vgIdElem) & " and nl_pr=" & CStr(vgNLPret))
