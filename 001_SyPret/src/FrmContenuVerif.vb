@@ -367,7 +367,7 @@ Friend Class FrmContenuVerif
     End Function
 
     Private Function EnvoiVerif() As Boolean
-        Dim SType As String
+        Dim IdPiece As String
         Dim rsLigne As DataSet
         Dim rsMag As DataSet
         Dim rsVerif As DataSet
@@ -385,11 +385,11 @@ Friend Class FrmContenuVerif
         ' The loop stops at the first failed line because EnvoiVerif turns False right after the
         ' rollback, so no further updates run once the transaction is undone.
         Do While Not (i = rsLigne.Tables(0).Rows.Count) And EnvoiVerif ' Pour chaque piece de la réparation           
-            SType = FcStr(rsLigne.Tables(0).Rows(i)(0))
-            OuvrirDataSet("select id_mag,id_adr,idinterv from uniques where id_piece=" & SType & " and num_serie=" & FcStr(rsLigne.Tables(0).Rows(i)(1)), rsMag)
+            IdPiece = FcStr(rsLigne.Tables(0).Rows(i)(0))
+            OuvrirDataSet("select id_mag,id_adr,idinterv from uniques where id_piece=" & IdPiece & " and num_serie=" & FcStr(rsLigne.Tables(0).Rows(i)(1)), rsMag)
 
             sSynth = FcStr(rsMag.Tables(0).Rows(0)(2))
-            OuvrirDataSet("select qte_stockee from stock where id_piece=" & SType & " and id_mag=" & FcStr(rsMag.Tables(0).Rows(0)(0)) & " and id_adr=" & FcStr(rsMag.Tables(0).Rows(0)(1)), rsVerif)
+            OuvrirDataSet("select qte_stockee from stock where id_piece=" & IdPiece & " and id_mag=" & FcStr(rsMag.Tables(0).Rows(0)(0)) & " and id_adr=" & FcStr(rsMag.Tables(0).Rows(0)(1)), rsVerif)
             ' With no stock row for the unit's store and address, the piece cannot leave stock, so
             ' the whole batch is undone.
             If rsVerif.Tables(0).Rows.Count = 0 Then
@@ -401,24 +401,24 @@ Friend Class FrmContenuVerif
                 ' One unit moves from available to in-repair on the piece totals. This and the
                 ' stock change below run once per line, so two lines for the same piece move two
                 ' units.
-                ExecuteSQL("update pieces set qt_repa=qt_repa+1,qt_dispo=qt_dispo-1 where id_piece=" & SType)
+                ExecuteSQL("update pieces set qt_repa=qt_repa+1,qt_dispo=qt_dispo-1 where id_piece=" & IdPiece)
 
                 ' State 3 takes the unit out of the pieces list, which only shows units with
                 ' etat_u 0 or 1.
-                ExecuteSQL("update uniques set etat_u=3 where id_piece=" & SType & " and num_serie=" & FcStr(rsLigne.Tables(0).Rows(i)(1)))
+                ExecuteSQL("update uniques set etat_u=3 where id_piece=" & IdPiece & " and num_serie=" & FcStr(rsLigne.Tables(0).Rows(i)(1)))
                 ' Stock is read again to choose between deleting and decrementing. A quantity of 1
                 ' removes the row and a quantity of 3 becomes 2, so no row is ever left at zero.
-                OuvrirDataSet("select qte_stockee from stock where id_piece=" & SType & " and id_mag=" & FcStr(rsMag.Tables(0).Rows(0)(0)) & " and id_adr=" & FcStr(rsMag.Tables(0).Rows(0)(1)), rsVerif)
+                OuvrirDataSet("select qte_stockee from stock where id_piece=" & IdPiece & " and id_mag=" & FcStr(rsMag.Tables(0).Rows(0)(0)) & " and id_adr=" & FcStr(rsMag.Tables(0).Rows(0)(1)), rsVerif)
                 If rsVerif.Tables(0).Rows(0)(0) = 1 Then
-                    ExecuteSQL("delete from stock where id_piece=" & SType & " and id_mag=" & FcStr(rsMag.Tables(0).Rows(0)(0)) & " and id_adr=" & FcStr(rsMag.Tables(0).Rows(0)(1)))
+                    ExecuteSQL("delete from stock where id_piece=" & IdPiece & " and id_mag=" & FcStr(rsMag.Tables(0).Rows(0)(0)) & " and id_adr=" & FcStr(rsMag.Tables(0).Rows(0)(1)))
                 Else
-                    ExecuteSQL("update stock set qte_stockee=qte_stockee-1 where id_piece=" & SType & " and id_mag=" & FcStr(rsMag.Tables(0).Rows(0)(0)) & " and id_adr=" & FcStr(rsMag.Tables(0).Rows(0)(1)))
+                    ExecuteSQL("update stock set qte_stockee=qte_stockee-1 where id_piece=" & IdPiece & " and id_mag=" & FcStr(rsMag.Tables(0).Rows(0)(0)) & " and id_adr=" & FcStr(rsMag.Tables(0).Rows(0)(1)))
                 End If
                 ' The values are positional with no column list, so their order must follow the
                 ' columns of mvts_pieces. The cost, line number, serial number, configuration,
                 ' state before and remark come from the current line; store and address come from
                 ' the unit.
-                ExecuteSQL("insert into mvts_pieces values(" & SType & "," & FcStr(LireChaine(653)) & "," & FcDate(2, Now) & ",-1,0," & FcNum(rsLigne.Tables(0).Rows(i)(2)) & ",null,null," & rsLigne.Tables(0).Rows(i)(3) & "," & FcStr(rsMag.Tables(0).Rows(0)(0)) & "," & FcStr(rsMag.Tables(0).Rows(0)(1)) & "," & sSynth & ",null,null," & FcStr(vgIdRepa) & ",12,null," & FcStr(rsLigne.Tables(0).Rows(i)(1)) & "," & FcStr(rsLigne.Tables(0).Rows(i)(4)) & "," & FcStr(rsLigne.Tables(0).Rows(i)(5)) & "," & FcStr(rsLigne.Tables(0).Rows(i)(6)) & ",null," & FcStr(vgId_Util) & ")")
+                ExecuteSQL("insert into mvts_pieces values(" & IdPiece & "," & FcStr(LireChaine(653)) & "," & FcDate(2, Now) & ",-1,0," & FcNum(rsLigne.Tables(0).Rows(i)(2)) & ",null,null," & rsLigne.Tables(0).Rows(i)(3) & "," & FcStr(rsMag.Tables(0).Rows(0)(0)) & "," & FcStr(rsMag.Tables(0).Rows(0)(1)) & "," & sSynth & ",null,null," & FcStr(vgIdRepa) & ",12,null," & FcStr(rsLigne.Tables(0).Rows(i)(1)) & "," & FcStr(rsLigne.Tables(0).Rows(i)(4)) & "," & FcStr(rsLigne.Tables(0).Rows(i)(5)) & "," & FcStr(rsLigne.Tables(0).Rows(i)(6)) & ",null," & FcStr(vgId_Util) & ")")
             End If
             rsVerif.Dispose()
             rsMag.Dispose()
