@@ -113,9 +113,9 @@ Partial Friend Class FrmGestionBS
     Private Sub SolderPret(ByVal strElem As String, ByVal strNumPret As String)
         Dim Rscompl As DataSet
         Dim Rssql As DataSet
-        Dim sTypeMvt As Short
+        Dim shUnicite As Short
         Dim j As Integer
-        Dim sStock As Single
+        Dim sQteSortie As Single
         OuvrirDataSet("select * from adr_bs where num_pr=" & FcStr(strNumPret) & " and id_elem=" & FcStr(strElem), Rscompl)
         If Rscompl.Tables(0).Rows.Count > 0 Then
             Dim f19 As New FrmResteARentrer
@@ -133,19 +133,19 @@ Partial Friend Class FrmGestionBS
                     For j = 0 To Rssql.Tables(0).Rows.Count - 1
                         ' Quantity still out on the line, e.g. 5 issued and 2 returned books 3 out
                         ' of both qte_stock and qt_pret.
-                        sStock = Rssql.Tables(0).Rows(j)(0) - Rssql.Tables(0).Rows(j)(1)
-                        sTypeMvt = Rssql.Tables(0).Rows(j)(3)
-                        ExecuteSQL("update pieces set qte_stock=qte_stock-" & FcNum(sStock) & ",qt_pret=qt_pret-" & FcNum(sStock) & " where id_piece=" & FcStr(Rssql.Tables(0).Rows(j)(2)))
-                        If sTypeMvt = 1 Then            'Gestion unique, on réintègre le stock
+                        sQteSortie = Rssql.Tables(0).Rows(j)(0) - Rssql.Tables(0).Rows(j)(1)
+                        shUnicite = Rssql.Tables(0).Rows(j)(3)
+                        ExecuteSQL("update pieces set qte_stock=qte_stock-" & FcNum(sQteSortie) & ",qt_pret=qt_pret-" & FcNum(sQteSortie) & " where id_piece=" & FcStr(Rssql.Tables(0).Rows(j)(2)))
+                        If shUnicite = 1 Then            'Gestion unique, on réintègre le stock
                             ' Unique-tracked parts write 1 in the fourth value where other parts
                             ' write the quantity, and also carry serial, configuration and prior
                             ' state.
-                            ExecuteSQL("insert into mvts_pieces values(" & FcStr(Rssql.Tables(0).Rows(j)(2)) & "," & FcStr(LireChaine(850)) & "," & FcDate(2, Now) & ",1," & FcNum(sStock) & "," & FcNum(Rssql.Tables(0).Rows(j)(4)) & "," & FcStr(strElem) & ",null," & Rssql.Tables(0).Rows(j)(7) & ",null,null," & LireReferent(0, Rssql.Tables(0).Rows(j)(2), Rssql.Tables(0).Rows(j)(5)) & ",null," & FcStr(strNumPret) & ",null,20,null," & FcStr(Rssql.Tables(0).Rows(j)(5)) & "," & FcStr(Rssql.Tables(0).Rows(j)(6)) & "," & FcStr(Rssql.Tables(0).Rows(j)(8)) & ",null,null," & FcStr(vgId_Util) & ")")
+                            ExecuteSQL("insert into mvts_pieces values(" & FcStr(Rssql.Tables(0).Rows(j)(2)) & "," & FcStr(LireChaine(850)) & "," & FcDate(2, Now) & ",1," & FcNum(sQteSortie) & "," & FcNum(Rssql.Tables(0).Rows(j)(4)) & "," & FcStr(strElem) & ",null," & Rssql.Tables(0).Rows(j)(7) & ",null,null," & LireReferent(0, Rssql.Tables(0).Rows(j)(2), Rssql.Tables(0).Rows(j)(5)) & ",null," & FcStr(strNumPret) & ",null,20,null," & FcStr(Rssql.Tables(0).Rows(j)(5)) & "," & FcStr(Rssql.Tables(0).Rows(j)(6)) & "," & FcStr(Rssql.Tables(0).Rows(j)(8)) & ",null,null," & FcStr(vgId_Util) & ")")
                             ' A unique-tracked part is identified by its serial number, so its
                             ' uniques entry goes with it.
                             ExecuteSQL("delete from uniques where id_piece=" & FcStr(Rssql.Tables(0).Rows(j)(2)) & " and num_serie=" & FcStr(Rssql.Tables(0).Rows(j)(5)))
                         Else
-                            ExecuteSQL("insert into mvts_pieces values(" & FcStr(Rssql.Tables(0).Rows(j)(2)) & "," & FcStr(LireChaine(850)) & "," & FcDate(2, Now) & "," & FcNum(sStock) & "," & FcNum(sStock) & "," & FcNum(Rssql.Tables(0).Rows(j)(4)) & "," & FcStr(strElem) & ",null," & Rssql.Tables(0).Rows(j)(7) & ",null,null," & LireReferent(0, Rssql.Tables(0).Rows(j)(2)) & ",null," & FcStr(strNumPret) & ",null,20,null,null,null,null,null,null," & FcStr(vgId_Util) & ")")
+                            ExecuteSQL("insert into mvts_pieces values(" & FcStr(Rssql.Tables(0).Rows(j)(2)) & "," & FcStr(LireChaine(850)) & "," & FcDate(2, Now) & "," & FcNum(sQteSortie) & "," & FcNum(sQteSortie) & "," & FcNum(Rssql.Tables(0).Rows(j)(4)) & "," & FcStr(strElem) & ",null," & Rssql.Tables(0).Rows(j)(7) & ",null,null," & LireReferent(0, Rssql.Tables(0).Rows(j)(2)) & ",null," & FcStr(strNumPret) & ",null,20,null,null,null,null,null,null," & FcStr(vgId_Util) & ")")
                         End If
                     Next
                     Rssql.Dispose()
