@@ -62,9 +62,9 @@ Partial Friend Class FrmEntrerPieces
                 RsStock.Dispose()
                 Dim RsPieces As DataSet
                 OuvrirDataSet("select qte_stock,prix,qt_dispo,idinterv from pieces where id_piece=" & FcStr(IdPiece), RsPieces)
-                Dim RefIdinne As String
+                Dim strIdInterv As String
                 ' A piece missing from pieces raises here, which rolls back the whole receipt.
-                RefIdinne = FcStr(RsPieces.Tables(0).Rows(0)(3))
+                strIdInterv = FcStr(RsPieces.Tables(0).Rows(0)(3))
                 QteAnc = RsPieces.Tables(0).Rows(0)(0)
                 Dim QteNouv As Single
                 Dim PrixNouv As Single
@@ -91,7 +91,7 @@ Partial Friend Class FrmEntrerPieces
                 End If
                 ' Positional insert, so the values must follow the table's column order. QteEntre
                 ' here is the quantity after any negative-stock adjustment.
-                ExecuteSQL("insert into mvts_pieces values(" & FcStr(IdPiece) & "," & FcStr(LireChaine(286)) & "," & FcDate(2, Now) & "," & FcNum(QteEntre) & "," & FcNum(QteNouv) & "," & FcNum(PrixEntre) & ",null,null,null," & FcStr(vgIdMagasin) & "," & FcStr(vgIdAdresse) & "," & RefIdinne & ",null,null,null,5,null,null,null,null,null,null," & FcStr(vgId_Util) & ")")
+                ExecuteSQL("insert into mvts_pieces values(" & FcStr(IdPiece) & "," & FcStr(LireChaine(286)) & "," & FcDate(2, Now) & "," & FcNum(QteEntre) & "," & FcNum(QteNouv) & "," & FcNum(PrixEntre) & ",null,null,null," & FcStr(vgIdMagasin) & "," & FcStr(vgIdAdresse) & "," & strIdInterv & ",null,null,null,5,null,null,null,null,null,null," & FcStr(vgId_Util) & ")")
                 ExecuteSQL("update pieces set prix=" & FcNum(PrixNouv) & ",qte_stock=" & FcNum(QteNouv) & ",qt_dispo=" & FcNum(QtDispo) & " where id_piece=" & FcStr(IdPiece))
                 RsPieces.Dispose()
                 Lig = Lig + 1

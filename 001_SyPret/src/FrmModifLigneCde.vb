@@ -70,7 +70,7 @@ Friend Class FrmModifLigneCde
         Dim sngPrix1 As Single
         Dim sngQte2 As Single
         Dim sngPrix2 As Single
-        Dim strCode As String
+        Dim strIdInterv As String
 
         sngQteLivree = vgFrmLigneLivr.TxtPieces5.Text
         sngConv = vgFrmLigneLivr.TxtPieces4.Text
@@ -79,7 +79,7 @@ Friend Class FrmModifLigneCde
         ' × 1 / 2 = 4.
         sngPrix1 = sngPrixAvant * (1 - sngRemiseAvant / 100) * vgValChange / sngConv
         OuvrirDataSet("select qte_stock,prix,idinterv from pieces where id_piece=" & FcStr(vgIdPiece), rstLocPiece)
-        strCode = FcStr(rstLocPiece.Tables(0).Rows(0).Item(2))
+        strIdInterv = FcStr(rstLocPiece.Tables(0).Rows(0).Item(2))
         sngQte2 = rstLocPiece.Tables(0).Rows(0).Item(0) + sngQte1
         ' With negative stock, the average cost takes the reversal price instead of a weighted
         ' mean.
@@ -105,7 +105,7 @@ Friend Class FrmModifLigneCde
             ExecuteSQL("insert into mvts_pieces values(" & FcStr(vgIdPiece) & "," & FcStr(LireChaine(547) & " " & vgIdCde) &
                         "," & FcDate(2, Now) & "," & FcNum(sngQte1) & "," & FcNum(sngQte2) & "," & FcNum(sngPrix1) & ",null," &
                         FcStr(vgIdCde) & "," & IdLigne() & "," & FcStr(vgFrmLigneLivr.TxtMag0.Text) & "," &
-                        FcStr(vgFrmLigneLivr.TxtMag1.Text) & "," & strCode & ",null,null,null,4,null,null,null,null,null,null," &
+                        FcStr(vgFrmLigneLivr.TxtMag1.Text) & "," & strIdInterv & ",null,null,null,4,null,null,null,null,null,null," &
                         FcStr(vgId_Util) & ")")
         Catch
             vgTransaction.Rollback()
@@ -126,7 +126,7 @@ Friend Class FrmModifLigneCde
             ExecuteSQL("insert into mvts_pieces values(" & FcStr(vgIdPiece) & "," & FcStr(LireChaine(509) & " " & vgIdCde) &
                         "," & FcDate(2, Now) & "," & FcNum(sngQte1) & "," & FcNum(sngQte2) & "," & FcNum(sngPrix1) & ",null," &
                         FcStr(vgIdCde) & "," & IdLigne() & "," & FcStr(vgFrmLigneLivr.TxtMag0.Text) & "," &
-                        FcStr(vgFrmLigneLivr.TxtMag1.Text) & "," & strCode & ",null,null,null,1,null,null,null,null,null,null," &
+                        FcStr(vgFrmLigneLivr.TxtMag1.Text) & "," & strIdInterv & ",null,null,null,1,null,null,null,null,null,null," &
                         FcStr(vgId_Util) & ")")
             'mise à jour pieces
             ExecuteSQL("update pieces set prix=" & FcNum(sngPrix2) & " where id_piece=" & FcStr(vgIdPiece))
