@@ -166,7 +166,7 @@ Friend Class FrmLigneCde
 
 	Private Sub CmdVa0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVA0.Click
 		
-		Dim rs As DataSet, lUnit As String, Q_cde As Single, Q_alivrer As Single, Q_us As Short, Q_pcde_deg As Single
+		Dim rs As DataSet, lUnit As String, Q_cde As Single, Q_alivrer As Single, Q_us As Short, Q_livree As Single
         Dim SensLigne As Short, Q_ligne As Single
 
         If vgTypeLigneCde = 0 Then
@@ -201,7 +201,7 @@ Friend Class FrmLigneCde
             If vgActionLigneCde = 1 Then
                 OuvrirDataSet("select vol_cde,vconv_u,qt_livr from lignes where n_cde=" & FcStr(vgIdCde) & " and id_ligne=" & TxtPieces0.Tag, rs)
                 Q_alivrer = Q_cde - (rs.Tables(0).Rows(0).Item(0) * rs.Tables(0).Rows(0).Item(1))
-                Q_pcde_deg = rs.Tables(0).Rows(0).Item(2)
+                Q_livree = rs.Tables(0).Rows(0).Item(2)
                 rs.Dispose()
             Else
                 Q_alivrer = Q_cde
@@ -237,7 +237,7 @@ Friend Class FrmLigneCde
                         " where id_piece=" & FcStr(vgIdPiece))
                     End If
                 Else
-                    Q_ligne = TxtPieces2.Text - Q_pcde_deg
+                    Q_ligne = TxtPieces2.Text - Q_livree
                     If Q_ligne < 0 Then Q_ligne = 0
                     ExecuteSQL("update lignes set " & _
                     "id_ligne=" & TxtPieces0.Text & "," & _
