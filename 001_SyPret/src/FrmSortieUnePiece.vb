@@ -46,8 +46,8 @@ Friend Class FrmSortieUnePiece
 	Private Sub CmdVa0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdVA0.Click
 		
 		Dim vppret As Short
-		Dim vpi As Short
-		Dim vpj As Short
+		Dim vNbSorties As Short
+		Dim vLigne As Short
 		Dim bMvtOK As Boolean
 		
 		TxtPieces4.Text = Trim(TxtPieces4.Text)
@@ -104,25 +104,25 @@ Friend Class FrmSortieUnePiece
 				
 				If RetourValide Then
 					
-					vpi = 0
-					vpj = 1
+					vNbSorties = 0
+					vLigne = 1
 					' Row 0 of the grid is the header, so the scan starts at row 1. Each row
 					' ticked in column 0 gets its own movement of quantity 1, and the loop stops
 					' after vgQteUniques movements.
-					While vpi <> vgQteUniques
+					While vNbSorties <> vgQteUniques
 						
-						While prCh.C1FGUniques.Item(vpj, 0) <> True
-							vpj = vpj + 1
+						While prCh.C1FGUniques.Item(vLigne, 0) <> True
+							vLigne = vLigne + 1
 						End While
 						
-						If SortiePieceSurPret(vgIdPiece, 1, 0, vgIdMagasin, vgIdAdresse, TxtPieces2.Text, vgDateDepMvt, TxtPieces4.Text, vppret, strInterv, vgDateRetMvt, prCh.C1FGUniques.Item(vpj, 1), prCh.C1FGUniques.Item(vpj, 2)) Then bMvtOK = True
+						If SortiePieceSurPret(vgIdPiece, 1, 0, vgIdMagasin, vgIdAdresse, TxtPieces2.Text, vgDateDepMvt, TxtPieces4.Text, vppret, strInterv, vgDateRetMvt, prCh.C1FGUniques.Item(vLigne, 1), prCh.C1FGUniques.Item(vLigne, 2)) Then bMvtOK = True
 						
-						vpj = vpj + 1
+						vLigne = vLigne + 1
 						
 						' Only the first movement uses the loan choice from the combo; every later
 						' one is recorded with vppret = 1.
 						vppret = 1
-						vpi = vpi + 1
+						vNbSorties = vNbSorties + 1
 					End While
 					RetourValide = bMvtOK
 					
