@@ -17,8 +17,8 @@ Friend Class FrmSortieUnePiece
 	End Sub
 	Private Sub FrmSortieUnePiece_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
-		Obj_Res_SYP.InitBouton(CmdVA0, CType(2S, Short), 0S, 0S)
-		Obj_Res_SYP.InitBouton(CmdVA1, CType(3S, Short), 0S, 0S)
+		Obj_Res_SYP.InitBouton(CmdVA0, 2S, 0S, 0S)
+		Obj_Res_SYP.InitBouton(CmdVA1, 3S, 0S, 0S)
 		
 		LblPieces0.Text = strTabVocab(11)
 		LblPieces1.Text = LireChaine(29)
