@@ -548,7 +548,7 @@ Friend Class FrmMvtsRapides
         Dim zIdPiece As String
         Dim zDesPiece As String
         Dim zConfig As String
-        Dim alQT As Single
+        Dim zQte As Single
         Dim restr As Boolean
         Dim i As Integer
 
@@ -615,12 +615,12 @@ Friend Class FrmMvtsRapides
                                 frmNum.LblVNum.Text = LireChaine(541)
                                 frmNum.TxtVNum.Text = "1"
                                 frmNum.ShowDialog()
-                                If RetourValide Then alQT = frmNum.TxtVNum.Text
+                                If RetourValide Then zQte = frmNum.TxtVNum.Text
                                 frmNum.Dispose()
 
-                                ' A cancelled quantity dialog leaves alQT at 0, and so does any
+                                ' A cancelled quantity dialog leaves zQte at 0, and so does any
                                 ' entry above qt_pret. Both end in message 26.
-                                If ds.Tables(0).Rows(0).Item(3) >= alQT And alQT > 0 Then
+                                If ds.Tables(0).Rows(0).Item(3) >= zQte And zQte > 0 Then
                                     zIdPiece = CStr(ds.Tables(0).Rows(0).Item(0))
                                     zDesPiece = CStr(ds.Tables(0).Rows(0).Item(1))
 
@@ -629,13 +629,13 @@ Friend Class FrmMvtsRapides
                                     ' Only lines with etat up to 1 whose outstanding quantity
                                     ' covers the scanned quantity can take this return. No match
                                     ' gives message 518.
-                                    OuvrirDataSet("select * from lignes_prets where id_piece=" & FcStr(zIdPiece) & " and etat<=1 and qs_pr-qretour>=" & FcNum(alQT), ds)
+                                    OuvrirDataSet("select * from lignes_prets where id_piece=" & FcStr(zIdPiece) & " and etat<=1 and qs_pr-qretour>=" & FcNum(zQte), ds)
                                     If ds.Tables(0).Rows.Count = 0 Then
                                         Obj_Res_SYP.Message(518)
                                     Else
                                         If ds.Tables(0).Rows.Count = 1 Then
                                             C1FGRetours.AddItem(vbTab & zIdPiece & vbTab & zDesPiece & vbTab & "" & vbTab & ds.Tables(0).Rows(0).Item(0) & vbTab & ds.Tables(0).Rows(0).Item(1) & vbTab &
-                                                                 ds.Tables(0).Rows(0).Item(2) & vbTab & ds.Tables(0).Rows(0).Item(4) & vbTab & ds.Tables(0).Rows(0).Item(5) & vbTab & AfficheNum(7, alQT))
+                                                                 ds.Tables(0).Rows(0).Item(2) & vbTab & ds.Tables(0).Rows(0).Item(4) & vbTab & ds.Tables(0).Rows(0).Item(5) & vbTab & AfficheNum(7, zQte))
                                             AjoutLigneRetour = True
                                         Else
                                             ' il y a plus d'une ligne de prets
@@ -644,7 +644,7 @@ Friend Class FrmMvtsRapides
                                             FrmChoix.ShowDialog()
                                             If RetourValide Then
                                                 C1FGRetours.AddItem(vbTab & zIdPiece & vbTab & zDesPiece & vbTab & "" & vbTab & vgIdElem & vbTab & vgNumPretChoisi & vbTab & CStr(vgNLPret) & vbTab & vgIdMagasin & vbTab & vgIdAdresse &
-                                                                     vbTab & AfficheNum(7, alQT))
+                                                                     vbTab & AfficheNum(7, zQte))
                                                 AjoutLigneRetour = True
                                             End If
                                         End If
