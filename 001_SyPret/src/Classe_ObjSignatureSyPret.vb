@@ -64,15 +64,15 @@ Public Class Classe_ObjSignatureSyPret
                         AjouterTexte()
                     End If
 
-                    Dim lObjStreamEcrituere As New IO.MemoryStream
-                    Dim lbytTabEcrituere As Byte()
-                    vObjSignatureAvecTexte.Save(lObjStreamEcrituere, ImageFormat.Png)
-                    lbytTabEcrituere = lObjStreamEcrituere.ToArray()
+                    Dim lObjStreamEcriture As New IO.MemoryStream
+                    Dim lbytTabEcriture As Byte()
+                    vObjSignatureAvecTexte.Save(lObjStreamEcriture, ImageFormat.Png)
+                    lbytTabEcriture = lObjStreamEcriture.ToArray()
 
                     Dim lintIndice As Integer
-                    Dim lbytTabCrypte(UBound(lbytTabEcrituere)) As Byte
-                    For lintIndice = LBound(lbytTabEcrituere) To UBound(lbytTabEcrituere)
-                        lbytTabCrypte(lintIndice) = lbytTabEcrituere(lintIndice) Xor 5
+                    Dim lbytTabCrypte(UBound(lbytTabEcriture)) As Byte
+                    For lintIndice = LBound(lbytTabEcriture) To UBound(lbytTabEcriture)
+                        lbytTabCrypte(lintIndice) = lbytTabEcriture(lintIndice) Xor 5
                     Next lintIndice
 
                     File.WriteAllBytes(strNomFichier, lbytTabCrypte)
@@ -216,7 +216,7 @@ Public Class Classe_ObjSignatureSyPret
 
     Private Sub RecupererTexte()
 
-        Dim lintIndice1, lintIndice2, lintLargeur, lintlongueur As Integer
+        Dim lintIndice1, lintXvGrille, lintLargeur, lintYvGrille As Integer
         Dim lintvacii As Char
         Dim lintCodeAscii As Integer
         Dim lintTabPChar(7) As Integer
@@ -237,8 +237,8 @@ Public Class Classe_ObjSignatureSyPret
                 intTailleChaine = intTailleChaine + ((&HFFFF And lintTLTaillePChar(lintIndice1)) << (15 - lintIndice1))
             Next lintIndice1
 
-            lintIndice2 = 0
-            lintlongueur = 0
+            lintXvGrille = 0
+            lintYvGrille = 0
             lintLargeur = vgObjBitmapSignature.Width()
 
             For lintIndice1 = 0 To (intTailleChaine - 1)
@@ -247,15 +247,15 @@ Public Class Classe_ObjSignatureSyPret
 
                 'obtenir La donnée du caractere code ascii
                 For j = 0 To 7
-                    lobjColorVGrille = vgObjBitmapSignature.GetPixel(lintIndice2, lintlongueur)
+                    lobjColorVGrille = vgObjBitmapSignature.GetPixel(lintXvGrille, lintYvGrille)
                     lintTabPChar(j) = (lobjColorVGrille.B And &H1)
                     lintCodeAscii = lintCodeAscii + ((&HFF And lintTabPChar(j)) << (7 - j))
 
-                    If lintIndice2 = (lintLargeur - 1) Then
-                        lintIndice2 = 0
-                        lintlongueur = lintlongueur + 1
+                    If lintXvGrille = (lintLargeur - 1) Then
+                        lintXvGrille = 0
+                        lintYvGrille = lintYvGrille + 1
                     Else
-                        lintIndice2 = lintIndice2 + 1
+                        lintXvGrille = lintXvGrille + 1
                     End If
                 Next j
 
