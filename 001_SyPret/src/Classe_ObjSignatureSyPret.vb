@@ -217,7 +217,6 @@ Public Class Classe_ObjSignatureSyPret
     Private Sub RecupererTexte()
 
         Dim lintIndice1, lintXvGrille, lintLargeur, lintYvGrille As Integer
-        Dim lintvacii As Char
         Dim lintCodeAscii As Integer
         Dim lintTabPChar(7) As Integer
         Dim lintTLTaillePChar(15) As Integer
@@ -259,8 +258,7 @@ Public Class Classe_ObjSignatureSyPret
                     End If
                 Next j
 
-                lintvacii = Chr(lintCodeAscii)
-                vgStrTexteInclusSignature = vgStrTexteInclusSignature & lintvacii
+                vgStrTexteInclusSignature &= Chr(lintCodeAscii)
 
             Next lintIndice1
 
