@@ -79,17 +79,17 @@ Partial Friend Class FrmAdmin_Sypret
             Case 3
                 'Tarifs / Mail
                 If RdbMethMess0.Checked Then
-                    Dim cht_1, cht_2 As String
+                    Dim strUserSMTP, strPasswSMTP As String
                     Dim intAuth, intPort As Short
                     'Envoi par Email
                     If ChkAuth.Checked Then
                         intAuth = 1
-                        cht_1 = TxtEmail1.Text
-                        cht_2 = TxtEmail2.Text
+                        strUserSMTP = TxtEmail1.Text
+                        strPasswSMTP = TxtEmail2.Text
                     Else
                         intAuth = 0
-                        cht_1 = ""
-                        cht_2 = ""
+                        strUserSMTP = ""
+                        strPasswSMTP = ""
                     End If
                     If IsNumeric(TxtEmail3.Text) Then
                         intPort = CType(TxtEmail3.Text, Short)
@@ -98,31 +98,31 @@ Partial Friend Class FrmAdmin_Sypret
                     End If
 
                     Try
-                        ExecuteSQL("update conf_email set typeenvoi=0,server_smtp=" & FcStr(TxtEmail0.Text) & ",numportsmtp=" & intPort & ",auth=" & intAuth & ",user_smtp=" & FcStr(cht_1) & ",passw_smtp=" & FcStr(cht_2) & ",sep_desti=','")
+                        ExecuteSQL("update conf_email set typeenvoi=0,server_smtp=" & FcStr(TxtEmail0.Text) & ",numportsmtp=" & intPort & ",auth=" & intAuth & ",user_smtp=" & FcStr(strUserSMTP) & ",passw_smtp=" & FcStr(strPasswSMTP) & ",sep_desti=','")
                     Catch excep As Exception
                         MessageErreur(excep.Source, excep.Message)
                         Exit Sub
                     End Try
                 Else
-                    Dim cht_1 As String
+                    Dim strPhraseCde As String
                     Dim intTypeEmail As Short
 
                     If RdbMethMess1.Checked Then
                         'via cdo
                         intTypeEmail = 1
-                        cht_1 = "''"
+                        strPhraseCde = "''"
                     Else
                         If RdbMethMess2.Checked Then
                             'via métamail
                             intTypeEmail = 2
-                            cht_1 = FcStr(TxtEmail4.Text)
+                            strPhraseCde = FcStr(TxtEmail4.Text)
                         Else
                             'via outlook
                             intTypeEmail = 3
-                            cht_1 = "'Outlook.Application'"
+                            strPhraseCde = "'Outlook.Application'"
                         End If
                     End If
-                    ExecuteSQL("update conf_email set typeenvoi=" & intTypeEmail & ",phrase_cde=" & cht_1 & ",phrase_desti=" & FcStr(TxtEmail5.Text) & ",phrase_sujet=" & FcStr(TxtEmail7.Text) & ",phrase_corps=" _
+                    ExecuteSQL("update conf_email set typeenvoi=" & intTypeEmail & ",phrase_cde=" & strPhraseCde & ",phrase_desti=" & FcStr(TxtEmail5.Text) & ",phrase_sujet=" & FcStr(TxtEmail7.Text) & ",phrase_corps=" _
                     & FcStr(TxtEmail8.Text) & ",phrase_attach=" & FcStr(TxtEmail9.Text) & ",phrase_fin=" & FcStr(TxtEmail10.Text) & ",phrase_cc=" & FcStr(TxtEmail6.Text) & ",sep_desti=" & FcStr(TxtEmail11.Text))
                 End If
 
