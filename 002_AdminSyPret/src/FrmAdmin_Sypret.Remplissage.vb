@@ -6,49 +6,49 @@ Partial Friend Class FrmAdmin_Sypret
 
     Private Sub AffichageMethMess()
 
-        Dim RegEmailAPI As DataSet
+        Dim RsConfEmail As DataSet
 
-        OuvrirDataSet("select * from conf_email", RegEmailAPI)
+        OuvrirDataSet("select * from conf_email", RsConfEmail)
 
 
         ' Only the first row of conf_email is read, so the table must hold at least one row or
         ' this line throws. Item(0) selects the sending method: 0 and 3 have their own
         ' branches, 2 adds TxtEmail4, and any other value is shown as method 1.
-        If RegEmailAPI.Tables(0).Rows(0).Item(0) = 0 Then
-            TxtEmail0.Text = AfficheStr(RegEmailAPI.Tables(0).Rows(0).Item(1))
+        If RsConfEmail.Tables(0).Rows(0).Item(0) = 0 Then
+            TxtEmail0.Text = AfficheStr(RsConfEmail.Tables(0).Rows(0).Item(1))
             ' A value of 1 in Item(3) turns authentication on; otherwise both credential boxes
             ' are cleared so values from a previous display do not stay.
-            If RegEmailAPI.Tables(0).Rows(0).Item(3) = 1 Then
+            If RsConfEmail.Tables(0).Rows(0).Item(3) = 1 Then
                 ChkAuth.Checked = True
-                TxtEmail1.Text = AfficheStr(RegEmailAPI.Tables(0).Rows(0).Item(4))
-                TxtEmail2.Text = AfficheStr(RegEmailAPI.Tables(0).Rows(0).Item(5))
+                TxtEmail1.Text = AfficheStr(RsConfEmail.Tables(0).Rows(0).Item(4))
+                TxtEmail2.Text = AfficheStr(RsConfEmail.Tables(0).Rows(0).Item(5))
             Else
                 ChkAuth.Checked = False
                 TxtEmail1.Text = ""
                 TxtEmail2.Text = ""
             End If
             ' A null port is shown as 25 rather than left blank.
-            If IsDBNull(RegEmailAPI.Tables(0).Rows(0).Item(2)) Then
+            If IsDBNull(RsConfEmail.Tables(0).Rows(0).Item(2)) Then
                 TxtEmail3.Text = "25"
             Else
-                TxtEmail3.Text = RegEmailAPI.Tables(0).Rows(0).Item(2)
+                TxtEmail3.Text = RsConfEmail.Tables(0).Rows(0).Item(2)
             End If
             RdbMethMess0.Checked = True
         Else
             ' Method 3 sets only its radio button and fills no text boxes.
-            If RegEmailAPI.Tables(0).Rows(0).Item(0) = 3 Then
+            If RsConfEmail.Tables(0).Rows(0).Item(0) = 3 Then
                 RdbMethMess3.Checked = True
             Else
-                TxtEmail5.Text = AfficheStr(RegEmailAPI.Tables(0).Rows(0).Item(7))
+                TxtEmail5.Text = AfficheStr(RsConfEmail.Tables(0).Rows(0).Item(7))
 
-                TxtEmail6.Text = AfficheStr(RegEmailAPI.Tables(0).Rows(0).Item(12))
-                TxtEmail7.Text = AfficheStr(RegEmailAPI.Tables(0).Rows(0).Item(8))
-                TxtEmail8.Text = AfficheStr(RegEmailAPI.Tables(0).Rows(0).Item(9))
-                TxtEmail9.Text = AfficheStr(RegEmailAPI.Tables(0).Rows(0).Item(10))
-                TxtEmail10.Text = AfficheStr(RegEmailAPI.Tables(0).Rows(0).Item(11))
-                TxtEmail11.Text = AfficheStr(RegEmailAPI.Tables(0).Rows(0).Item(14))
-                If RegEmailAPI.Tables(0).Rows(0).Item(0) = 2 Then
-                    TxtEmail4.Text = AfficheStr(RegEmailAPI.Tables(0).Rows(0).Item(6))
+                TxtEmail6.Text = AfficheStr(RsConfEmail.Tables(0).Rows(0).Item(12))
+                TxtEmail7.Text = AfficheStr(RsConfEmail.Tables(0).Rows(0).Item(8))
+                TxtEmail8.Text = AfficheStr(RsConfEmail.Tables(0).Rows(0).Item(9))
+                TxtEmail9.Text = AfficheStr(RsConfEmail.Tables(0).Rows(0).Item(10))
+                TxtEmail10.Text = AfficheStr(RsConfEmail.Tables(0).Rows(0).Item(11))
+                TxtEmail11.Text = AfficheStr(RsConfEmail.Tables(0).Rows(0).Item(14))
+                If RsConfEmail.Tables(0).Rows(0).Item(0) = 2 Then
+                    TxtEmail4.Text = AfficheStr(RsConfEmail.Tables(0).Rows(0).Item(6))
                     RdbMethMess2.Checked = True
                 Else
                     RdbMethMess1.Checked = True
@@ -56,7 +56,7 @@ Partial Friend Class FrmAdmin_Sypret
             End If
         End If
 
-        RegEmailAPI.Dispose()
+        RsConfEmail.Dispose()
 
         ' Runs after a radio button has been checked, so it sees the method just loaded.
         AfficheMethodeMess()
@@ -161,32 +161,32 @@ Partial Friend Class FrmAdmin_Sypret
 
         LstvUtil.Items.Clear()
 
-        Dim RegUti As DataSet
-        OuvrirDataSet("select nom,prenom from utilisateurs order by nom", RegUti)
+        Dim RsUtil As DataSet
+        OuvrirDataSet("select nom,prenom from utilisateurs order by nom", RsUtil)
 
-        Dim Ittm As System.Windows.Forms.ListViewItem
+        Dim ItemUtil As System.Windows.Forms.ListViewItem
 
-        For i As Integer = 0 To RegUti.Tables(0).Rows.Count - 1
+        For i As Integer = 0 To RsUtil.Tables(0).Rows.Count - 1
             ' A freshly added item holds only its own text as a subitem, so the Insert branch
             ' is what creates the second column. Null first names become an empty string, so
             ' that column is always present.
-            Ittm = LstvUtil.Items.Add(RegUti.Tables(0).Rows(i).Item(0))
-            If IsDBNull(RegUti.Tables(0).Rows(i).Item(1)) Then
-                If Ittm.SubItems.Count > 1 Then
-                    Ittm.SubItems(1).Text = ""
+            ItemUtil = LstvUtil.Items.Add(RsUtil.Tables(0).Rows(i).Item(0))
+            If IsDBNull(RsUtil.Tables(0).Rows(i).Item(1)) Then
+                If ItemUtil.SubItems.Count > 1 Then
+                    ItemUtil.SubItems(1).Text = ""
                 Else
-                    Ittm.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, ""))
+                    ItemUtil.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, ""))
                 End If
             Else
-                If Ittm.SubItems.Count > 1 Then
-                    Ittm.SubItems(1).Text = RegUti.Tables(0).Rows(i).Item(1)
+                If ItemUtil.SubItems.Count > 1 Then
+                    ItemUtil.SubItems(1).Text = RsUtil.Tables(0).Rows(i).Item(1)
                 Else
-                    Ittm.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, RegUti.Tables(0).Rows(i).Item(1)))
+                    ItemUtil.SubItems.Insert(1, New ListViewItem.ListViewSubItem(Nothing, RsUtil.Tables(0).Rows(i).Item(1)))
                 End If
             End If
         Next
 
-        RegUti.Dispose()
+        RsUtil.Dispose()
 
     End Sub
 
