@@ -208,10 +208,8 @@ Partial Friend Class FrmAdmin_Sypret
             TlbCB.Items(4).Enabled = True
             TlbCB.Items(6).Enabled = True
 
-            Dim Ittm As System.Windows.Forms.ListViewItem
-
             For i As Integer = 0 To DsetMCB.Tables(0).Rows.Count - 1
-                Ittm = LstvCB.Items.Add(DsetMCB.Tables(0).Rows(i).Item(0))
+                LstvCB.Items.Add(DsetMCB.Tables(0).Rows(i).Item(0))
             Next
         End If
 
@@ -223,24 +221,22 @@ Partial Friend Class FrmAdmin_Sypret
 
         TrvModImp.Nodes.Clear()
 
-        Dim Ode As System.Windows.Forms.TreeNode
-
         ' The keys MNU1 to MNU4 and M1F1 to M4F1 are looked up with Find(...)(0) below.
         ' Renaming one throws an index error instead of skipping it. The image index marks the
         ' level: 1 for a category, 2 for a subfolder, 3 for a template.
-        Ode = TrvModImp.Nodes.Add("MNU1", LireChaine(46), 1)
-        Ode = TrvModImp.Nodes.Find("MNU1", True)(0).Nodes.Add("M1F1", LireChaine(53), 2)
-        Ode = TrvModImp.Nodes.Find("MNU1", True)(0).Nodes.Add("M1F2", LireChaine(54), 2)
-        Ode = TrvModImp.Nodes.Find("MNU1", True)(0).Nodes.Add("M1F3", LireChaine(60), 2)
-        Ode = TrvModImp.Nodes.Add("MNU2", LireChaine(47), 1)
-        Ode = TrvModImp.Nodes.Find("MNU2", True)(0).Nodes.Add("M2F1", LireChaine(57), 2)
-        Ode = TrvModImp.Nodes.Find("MNU2", True)(0).Nodes.Add("M2F2", LireChaine(61), 2)
-        Ode = TrvModImp.Nodes.Add("MNU3", LireChaine(48), 1)
-        Ode = TrvModImp.Nodes.Find("MNU3", True)(0).Nodes.Add("M3F1", LireChaine(63), 2)
-        Ode = TrvModImp.Nodes.Find("MNU3", True)(0).Nodes.Add("M3F2", LireChaine(64), 2)
-        Ode = TrvModImp.Nodes.Find("MNU3", True)(0).Nodes.Add("M3F3", LireChaine(205), 2)
-        Ode = TrvModImp.Nodes.Add("MNU4", LireChaine(71), 1)
-        Ode = TrvModImp.Nodes.Find("MNU4", True)(0).Nodes.Add("M4F1", LireChaine(71), 2)
+        TrvModImp.Nodes.Add("MNU1", LireChaine(46), 1)
+        TrvModImp.Nodes.Find("MNU1", True)(0).Nodes.Add("M1F1", LireChaine(53), 2)
+        TrvModImp.Nodes.Find("MNU1", True)(0).Nodes.Add("M1F2", LireChaine(54), 2)
+        TrvModImp.Nodes.Find("MNU1", True)(0).Nodes.Add("M1F3", LireChaine(60), 2)
+        TrvModImp.Nodes.Add("MNU2", LireChaine(47), 1)
+        TrvModImp.Nodes.Find("MNU2", True)(0).Nodes.Add("M2F1", LireChaine(57), 2)
+        TrvModImp.Nodes.Find("MNU2", True)(0).Nodes.Add("M2F2", LireChaine(61), 2)
+        TrvModImp.Nodes.Add("MNU3", LireChaine(48), 1)
+        TrvModImp.Nodes.Find("MNU3", True)(0).Nodes.Add("M3F1", LireChaine(63), 2)
+        TrvModImp.Nodes.Find("MNU3", True)(0).Nodes.Add("M3F2", LireChaine(64), 2)
+        TrvModImp.Nodes.Find("MNU3", True)(0).Nodes.Add("M3F3", LireChaine(205), 2)
+        TrvModImp.Nodes.Add("MNU4", LireChaine(71), 1)
+        TrvModImp.Nodes.Find("MNU4", True)(0).Nodes.Add("M4F1", LireChaine(71), 2)
 
         Dim RsetModImp As DataSet
 
@@ -252,26 +248,26 @@ Partial Friend Class FrmAdmin_Sypret
             Select Case Math.Abs(RsetModImp.Tables(0).Rows(i).Item(2))
                 Case 3
                     ' The template name in Item(0) serves as both the node key and the label.
-                    Ode = TrvModImp.Nodes.Find("M1F1", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
+                    TrvModImp.Nodes.Find("M1F1", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
                 Case 4
-                    Ode = TrvModImp.Nodes.Find("M1F2", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
+                    TrvModImp.Nodes.Find("M1F2", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
                 Case 7
-                    Ode = TrvModImp.Nodes.Find("M1F3", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
+                    TrvModImp.Nodes.Find("M1F3", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
 
                 Case 9
-                    Ode = TrvModImp.Nodes.Find("M3F3", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
+                    TrvModImp.Nodes.Find("M3F3", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
                 Case 8
-                    Ode = TrvModImp.Nodes.Find("M2F1", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
+                    TrvModImp.Nodes.Find("M2F1", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
 
                 Case 11
-                    Ode = TrvModImp.Nodes.Find("M2F2", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
+                    TrvModImp.Nodes.Find("M2F2", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
 
                 Case 13
-                    Ode = TrvModImp.Nodes.Find("M3F1", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
+                    TrvModImp.Nodes.Find("M3F1", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
                 Case 14
-                    Ode = TrvModImp.Nodes.Find("M3F2", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
+                    TrvModImp.Nodes.Find("M3F2", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
                 Case 23
-                    Ode = TrvModImp.Nodes.Find("M4F1", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
+                    TrvModImp.Nodes.Find("M4F1", True)(0).Nodes.Add(RsetModImp.Tables(0).Rows(i).Item(0), RsetModImp.Tables(0).Rows(i).Item(0), 3)
             End Select
         Next
 
