@@ -72,21 +72,21 @@ Friend Class FrmCreaRelance
     End Function
 
     Private Function EnvoiSMTP() As Boolean
-        Dim OutlookSMTP As SmtpClient
+        Dim ClientSMTP As SmtpClient
         Dim MessageSMTP As MailMessage
         Try
-            OutlookSMTP = New SmtpClient
+            ClientSMTP = New SmtpClient
             MessageSMTP = New MailMessage
 
-            OutlookSMTP.Host = ObjImpression.StructMessagerie.Serveur
-            OutlookSMTP.Port = ObjImpression.StructMessagerie.NumPortSMTP
+            ClientSMTP.Host = ObjImpression.StructMessagerie.Serveur
+            ClientSMTP.Port = ObjImpression.StructMessagerie.NumPortSMTP
 
             'Authentification du Compte d'envoi
             If ObjImpression.StructMessagerie.AuthentifSMTP = 1 Then
                 If ObjImpression.StructMessagerie.UserSMTP <> "" And ObjImpression.StructMessagerie.PasswSMTP <> "" Then
-                    OutlookSMTP.Credentials = New System.Net.NetworkCredential(ObjImpression.StructMessagerie.UserSMTP, ObjImpression.StructMessagerie.PasswSMTP)
+                    ClientSMTP.Credentials = New System.Net.NetworkCredential(ObjImpression.StructMessagerie.UserSMTP, ObjImpression.StructMessagerie.PasswSMTP)
                 Else
-                    OutlookSMTP.UseDefaultCredentials = True
+                    ClientSMTP.UseDefaultCredentials = True
                 End If
             End If
             MessageSMTP.Subject = TxtRel2.Text
@@ -101,14 +101,14 @@ Friend Class FrmCreaRelance
             End If
             MessageSMTP.IsBodyHtml = False
             MessageSMTP.Body = TxtRel3.Text
-            OutlookSMTP.Send(MessageSMTP)
+            ClientSMTP.Send(MessageSMTP)
             EnvoiSMTP = True
         Catch ex As Exception
             Obj_Res_SYP.Message(348, ex.ToString)
             EnvoiSMTP = False
         Finally
             If MessageSMTP IsNot Nothing Then MessageSMTP.Dispose()
-            If OutlookSMTP IsNot Nothing Then OutlookSMTP.Dispose()
+            If ClientSMTP IsNot Nothing Then ClientSMTP.Dispose()
         End Try
     End Function
 
