@@ -95,9 +95,7 @@ Friend Class FrmCreaRelance
             'à ne pas utiliser si le mail n'est pas un alias
             'Emouvoir l'expediteur originale n'a pas les droits équivalents au nouvel expediteur
             If vgEmailUtil <> "" Then
-                Dim ExpeMessageSMTP As System.Net.Mail.MailAddress
-                ExpeMessageSMTP = New MailAddress(vgEmailUtil)
-                MessageSMTP.From = ExpeMessageSMTP
+                MessageSMTP.From = New MailAddress(vgEmailUtil)
             End If
             MessageSMTP.IsBodyHtml = False
             MessageSMTP.Body = TxtRel3.Text
