@@ -99,7 +99,7 @@ Friend Class FrmRetourRepa
 	
 	Private Sub TlbFonctions_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _TlbFonctions_Button1.Click
 		Dim ligneSelect, typ_oper As Short
-		Dim jj As FrmLivrLigneRepa
+		Dim FrmLivr As FrmLivrLigneRepa
         Dim Sdb As DataSet
 		Dim ssql As String
 		Dim ssEtatApres, ssEtatAv As String
@@ -119,68 +119,68 @@ Friend Class FrmRetourRepa
 
 			vgIdPiece = C1FGLignes(C1FGLignes.Row, 2)
 
-			jj = New FrmLivrLigneRepa
-			jj.Prechargement()
-			jj.TxtPieces0.Text = vgIdPiece
-			jj.TxtPieces1.Text = C1FGLignes(C1FGLignes.Row, 3)
-			jj.TxtPieces2.Text = C1FGLignes(C1FGLignes.Row, 4)
-			jj.TxtPieces3.Text = C1FGLignes(C1FGLignes.Row, 5)
+			FrmLivr = New FrmLivrLigneRepa
+			FrmLivr.Prechargement()
+			FrmLivr.TxtPieces0.Text = vgIdPiece
+			FrmLivr.TxtPieces1.Text = C1FGLignes(C1FGLignes.Row, 3)
+			FrmLivr.TxtPieces2.Text = C1FGLignes(C1FGLignes.Row, 4)
+			FrmLivr.TxtPieces3.Text = C1FGLignes(C1FGLignes.Row, 5)
 			If C1FGLignes(C1FGLignes.Row, 10) <> "" Then
-				jj.CboEtatAvant.Text = C1FGLignes(C1FGLignes.Row, 10)
+				FrmLivr.CboEtatAvant.Text = C1FGLignes(C1FGLignes.Row, 10)
 			End If
-			jj.TxtPieces8.Text = C1FGLignes(C1FGLignes.Row, 12)
-			jj.TxtPieces9.Text = C1FGLignes(C1FGLignes.Row, 14)
+			FrmLivr.TxtPieces8.Text = C1FGLignes(C1FGLignes.Row, 12)
+			FrmLivr.TxtPieces9.Text = C1FGLignes(C1FGLignes.Row, 14)
 
 			If typ_oper = 1 Then
 				If C1FGLignes(C1FGLignes.Row, 11) <> "" Then
-					jj.CboEtatApres.Text = C1FGLignes(C1FGLignes.Row, 11)
+					FrmLivr.CboEtatApres.Text = C1FGLignes(C1FGLignes.Row, 11)
 				End If
-				jj.TxtPieces6.Text = C1FGLignes(C1FGLignes.Row, 9)
-				jj.TxtPieces7.Text = C1FGLignes(C1FGLignes.Row, 13)
+				FrmLivr.TxtPieces6.Text = C1FGLignes(C1FGLignes.Row, 9)
+				FrmLivr.TxtPieces7.Text = C1FGLignes(C1FGLignes.Row, 13)
 				' For a returned line the storage place is hidden, since no stock move happens.
-				jj.FraRange.Visible = False
+				FrmLivr.FraRange.Visible = False
 				If vgiNatureEntretien = 1 Then
 					ssql = "select datcq from uniques where id_piece=" & FcStr(vgIdPiece) & " and num_serie=" & FcStr(C1FGLignes(C1FGLignes.Row, 4))
 					OuvrirDataSet(ssql, Sdb)
 					' Expects one uniques row for this piece and serial number.
-					jj.TxtVerif.Text = AfficheDate(0, Sdb.Tables(0).Rows(0).Item(0))
+					FrmLivr.TxtVerif.Text = AfficheDate(0, Sdb.Tables(0).Rows(0).Item(0))
 					Sdb.Dispose()
 				End If
 			Else
 				' A line not yet returned defaults its return date to today. Its storage place is
 				' prefilled from the item's current id_mag and id_adr.
-				jj.TxtPieces6.Text = AfficheDate(, Today)
-				If vgiNatureEntretien = 1 Then jj.TxtVerif.Text = AfficheDate(, Today)
+				FrmLivr.TxtPieces6.Text = AfficheDate(, Today)
+				If vgiNatureEntretien = 1 Then FrmLivr.TxtVerif.Text = AfficheDate(, Today)
 				ssql = "select id_mag,id_adr from uniques where id_piece=" & FcStr(vgIdPiece) & " and num_serie=" & FcStr(C1FGLignes(C1FGLignes.Row, 4))
 				OuvrirDataSet(ssql, Sdb)
-				jj.TxtMag0.Text = AfficheStr(Sdb.Tables(0).Rows(0).Item(0))
-				jj.TxtMag1.Text = AfficheStr(Sdb.Tables(0).Rows(0).Item(1))
+				FrmLivr.TxtMag0.Text = AfficheStr(Sdb.Tables(0).Rows(0).Item(0))
+				FrmLivr.TxtMag1.Text = AfficheStr(Sdb.Tables(0).Rows(0).Item(1))
 				Sdb.Dispose()
 			End If
 
-			jj.ShowDialog()
+			FrmLivr.ShowDialog()
 			If RetourValide = True Then
 				' Entry 0 of either combo means no state, stored as SQL null.
-				If jj.CboEtatAvant.SelectedIndex = 0 Then
+				If FrmLivr.CboEtatAvant.SelectedIndex = 0 Then
 					ssEtatAv = "null"
 				Else
-					ssEtatAv = FcStr(jj.CboEtatAvant.Text)
+					ssEtatAv = FcStr(FrmLivr.CboEtatAvant.Text)
 				End If
-				If jj.CboEtatApres.SelectedIndex = 0 Then
+				If FrmLivr.CboEtatApres.SelectedIndex = 0 Then
 					ssEtatApres = "null"
 				Else
-					ssEtatApres = FcStr(jj.CboEtatApres.Text)
+					ssEtatApres = FcStr(FrmLivr.CboEtatApres.Text)
 				End If
 
 				' An already returned line only has its recorded details rewritten. Stock, item
 				' and movement rows are left alone, so editing it again never adds a second unit
 				' back.
 				If typ_oper = 1 Then
-					ExecuteSQL("update lignes_repa set id_etatav=" & ssEtatAv & ",id_etatap=" & ssEtatApres & ",drrep_reel=" & FcDate(1, jj.TxtPieces6.Text) & ",remapres=" & FcStr(jj.TxtPieces7.Text) & ",coutrepa=" & FcNum(jj.TxtPieces8.Text) & ",refdoc=" & FcStr(jj.TxtPieces9.Text) & " where id_repa=" & FcStr(vgIdRepa) & " and nl_repa=" & C1FGLignes(C1FGLignes.Row, 0))
+					ExecuteSQL("update lignes_repa set id_etatav=" & ssEtatAv & ",id_etatap=" & ssEtatApres & ",drrep_reel=" & FcDate(1, FrmLivr.TxtPieces6.Text) & ",remapres=" & FcStr(FrmLivr.TxtPieces7.Text) & ",coutrepa=" & FcNum(FrmLivr.TxtPieces8.Text) & ",refdoc=" & FcStr(FrmLivr.TxtPieces9.Text) & " where id_repa=" & FcStr(vgIdRepa) & " and nl_repa=" & C1FGLignes(C1FGLignes.Row, 0))
 				Else
 					' The chosen storage place must exist in ad_stockage before anything is
 					' written. Otherwise message 37 is shown and the line stays open.
-					OuvrirDataSet("select id_mag,id_adr from ad_stockage where id_mag=" & FcStr(jj.TxtMag0.Text) & " and id_adr=" & FcStr(jj.TxtMag1.Text), Sdb)
+					OuvrirDataSet("select id_mag,id_adr from ad_stockage where id_mag=" & FcStr(FrmLivr.TxtMag0.Text) & " and id_adr=" & FcStr(FrmLivr.TxtMag1.Text), Sdb)
 					If Sdb.Tables(0).Rows.Count > 0 Then
 						Sdb.Dispose()
 						' Line state, piece counters, item, stock and movement log are written in
@@ -188,7 +188,7 @@ Friend Class FrmRetourRepa
 						' and leaves without reloading the grid.
 						vgTransaction = vgConnexion.BeginTransaction
 						Try
-							ExecuteSQL("update lignes_repa set etat=2,id_etatav=" & ssEtatAv & ",id_etatap=" & ssEtatApres & ",drrep_reel=" & FcDate(1, jj.TxtPieces6.Text) & ",remapres=" & FcStr(jj.TxtPieces7.Text) & ",coutrepa=" & FcNum(jj.TxtPieces8.Text) & ",refdoc=" & FcStr(jj.TxtPieces9.Text) & " where id_repa=" & FcStr(vgIdRepa) & " and nl_repa=" & C1FGLignes(C1FGLignes.Row, 0))
+							ExecuteSQL("update lignes_repa set etat=2,id_etatav=" & ssEtatAv & ",id_etatap=" & ssEtatApres & ",drrep_reel=" & FcDate(1, FrmLivr.TxtPieces6.Text) & ",remapres=" & FcStr(FrmLivr.TxtPieces7.Text) & ",coutrepa=" & FcNum(FrmLivr.TxtPieces8.Text) & ",refdoc=" & FcStr(FrmLivr.TxtPieces9.Text) & " where id_repa=" & FcStr(vgIdRepa) & " and nl_repa=" & C1FGLignes(C1FGLignes.Row, 0))
 							' One unit moves from under repair to available. Running this twice
 							' for the same line would count it twice, which the typ_oper check
 							' prevents.
@@ -213,40 +213,40 @@ Friend Class FrmRetourRepa
 										' 3 days and type 2 adds 3 months.
 										Select Case Sdb.Tables(0).Rows(0).Item(1)
 											Case 0 'jour
-												ssql = ",dprochverif=" & FcDate(1, DateAdd(Microsoft.VisualBasic.DateInterval.Day, Sdb.Tables(0).Rows(0).Item(0), CDate(jj.TxtVerif.Text)))
+												ssql = ",dprochverif=" & FcDate(1, DateAdd(Microsoft.VisualBasic.DateInterval.Day, Sdb.Tables(0).Rows(0).Item(0), CDate(FrmLivr.TxtVerif.Text)))
 											Case 1 'semaine
-												ssql = ",dprochverif=" & FcDate(1, DateAdd(Microsoft.VisualBasic.DateInterval.Day, Sdb.Tables(0).Rows(0).Item(0) * 7, CDate(jj.TxtVerif.Text)))
+												ssql = ",dprochverif=" & FcDate(1, DateAdd(Microsoft.VisualBasic.DateInterval.Day, Sdb.Tables(0).Rows(0).Item(0) * 7, CDate(FrmLivr.TxtVerif.Text)))
 											Case 2 'mois
-												ssql = ",dprochverif=" & FcDate(1, DateAdd(Microsoft.VisualBasic.DateInterval.Month, Sdb.Tables(0).Rows(0).Item(0), CDate(jj.TxtVerif.Text)))
+												ssql = ",dprochverif=" & FcDate(1, DateAdd(Microsoft.VisualBasic.DateInterval.Month, Sdb.Tables(0).Rows(0).Item(0), CDate(FrmLivr.TxtVerif.Text)))
 										End Select
 									End If
 									Sdb.Dispose()
 								End If
 								' For nature 1 the check date is always written. The next check
 								' date is added only when the item has a frequency.
-								ssql = ",datcq=" & FcDate(1, jj.TxtVerif.Text) & ssql
+								ssql = ",datcq=" & FcDate(1, FrmLivr.TxtVerif.Text) & ssql
 							Else
 								ssql = ""
 							End If
-							ssql = "update uniques set etat_u=0,id_mag=" & FcStr(jj.TxtMag0.Text) & ",id_adr=" & FcStr(jj.TxtMag1.Text) & ",id_etat=" & ssEtatApres & ",etatutil=" & iduti & ssql & " where id_piece=" & FcStr(vgIdPiece) & " and num_serie=" & FcStr(C1FGLignes(C1FGLignes.Row, 4))
+							ssql = "update uniques set etat_u=0,id_mag=" & FcStr(FrmLivr.TxtMag0.Text) & ",id_adr=" & FcStr(FrmLivr.TxtMag1.Text) & ",id_etat=" & ssEtatApres & ",etatutil=" & iduti & ssql & " where id_piece=" & FcStr(vgIdPiece) & " and num_serie=" & FcStr(C1FGLignes(C1FGLignes.Row, 4))
 							ExecuteSQL(ssql)
 
-							OuvrirDataSet("select qte_stockee from stock where id_mag=" & FcStr(jj.TxtMag0.Text) & " and id_adr=" & FcStr(jj.TxtMag1.Text) & " and id_piece=" & FcStr(vgIdPiece), Sdb)
+							OuvrirDataSet("select qte_stockee from stock where id_mag=" & FcStr(FrmLivr.TxtMag0.Text) & " and id_adr=" & FcStr(FrmLivr.TxtMag1.Text) & " and id_piece=" & FcStr(vgIdPiece), Sdb)
 
 							' An existing stock row at this place gets one more unit. Otherwise a
 							' new row is created holding 1.
 							If Sdb.Tables(0).Rows.Count > 0 Then
-								ExecuteSQL("update stock set qte_stockee=qte_stockee+1 where id_mag=" & FcStr(jj.TxtMag0.Text) & " and id_adr=" & FcStr(jj.TxtMag1.Text) & " and id_piece=" & FcStr(vgIdPiece))
+								ExecuteSQL("update stock set qte_stockee=qte_stockee+1 where id_mag=" & FcStr(FrmLivr.TxtMag0.Text) & " and id_adr=" & FcStr(FrmLivr.TxtMag1.Text) & " and id_piece=" & FcStr(vgIdPiece))
 							Else
-								ExecuteSQL("insert into stock values(" & FcStr(vgIdPiece) & "," & FcStr(jj.TxtMag0.Text) & "," & FcStr(jj.TxtMag1.Text) & ",1)")
+								ExecuteSQL("insert into stock values(" & FcStr(vgIdPiece) & "," & FcStr(FrmLivr.TxtMag0.Text) & "," & FcStr(FrmLivr.TxtMag1.Text) & ",1)")
 							End If
 							' The movement row ties the return to this order, its line number, the
 							' storage place and the after-state written above.
-							ExecuteSQL("insert into mvts_pieces values(" & FcStr(vgIdPiece) & "," & FcStr(LireChaine(366)) & "," & FcDate(2, Now) & ",1,0," & FcNum(jj.TxtPieces8.Text) & ",null,null," & C1FGLignes(C1FGLignes.Row, 0) & "," & FcStr(jj.TxtMag0.Text) & "," & FcStr(jj.TxtMag1.Text) & "," & LireReferent(1, vgIdPiece, C1FGLignes(C1FGLignes.Row, 4)) & ",null,null," & FcStr(vgIdRepa) & ",13,null," & FcStr(C1FGLignes(C1FGLignes.Row, 4)) & "," & FcStr(C1FGLignes(C1FGLignes.Row, 5)) & "," & ssEtatApres & ",null," & FcStr(jj.TxtPieces7.Text) & "," & FcStr(vgId_Util) & ")")
+							ExecuteSQL("insert into mvts_pieces values(" & FcStr(vgIdPiece) & "," & FcStr(LireChaine(366)) & "," & FcDate(2, Now) & ",1,0," & FcNum(FrmLivr.TxtPieces8.Text) & ",null,null," & C1FGLignes(C1FGLignes.Row, 0) & "," & FcStr(FrmLivr.TxtMag0.Text) & "," & FcStr(FrmLivr.TxtMag1.Text) & "," & LireReferent(1, vgIdPiece, C1FGLignes(C1FGLignes.Row, 4)) & ",null,null," & FcStr(vgIdRepa) & ",13,null," & FcStr(C1FGLignes(C1FGLignes.Row, 4)) & "," & FcStr(C1FGLignes(C1FGLignes.Row, 5)) & "," & ssEtatApres & ",null," & FcStr(FrmLivr.TxtPieces7.Text) & "," & FcStr(vgId_Util) & ")")
 							vgTransaction.Commit()
 						Catch
 							vgTransaction.Rollback()
-							jj.Dispose()
+							FrmLivr.Dispose()
 							Beep()
 							Obj_Res_SYP.Message(387)
 
@@ -265,7 +265,7 @@ Friend Class FrmRetourRepa
 				C1FGLignes.Row = ligneSelect
 				C1FGLignes.ShowCell(ligneSelect, 0)
 			End If
-			jj.Dispose()
+			FrmLivr.Dispose()
 		Else
 			Beep()
             Obj_Res_SYP.Message(282)
