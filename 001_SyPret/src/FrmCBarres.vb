@@ -260,15 +260,15 @@ Friend Class FrmCBarres
         ' in mod_cb.
         If (dsModeles.Tables(0).Rows(0).Item(0) > 0) Or (dsModeles.Tables(0).Rows(0).Item(1) > 0) Then boolVoirNS = True Else boolVoirNS = False
         dsModeles.Dispose()
-        Dim Sentence As String
+        Dim strCond As String
         If RdbFiltre0.Checked Then
             If TxtFam0.Text <> "*" Then
-                ' Group "*" leaves Sentence empty, so all parts are listed. Otherwise a family
+                ' Group "*" leaves strCond empty, so all parts are listed. Otherwise a family
                 ' other than "*" filters on group and family. A family of "*" filters on the group
                 ' alone, or on parts with no group when the group box is empty.
-                If TxtFam1.Text <> "*" Then Sentence = "where id_grfp=" & FcStr(TxtFam0.Text) & " and id_fp=" & FcStr(TxtFam1.Text) Else If TxtFam0.Text <> "" Then Sentence = "where id_grfp=" & FcStr(TxtFam0.Text) Else Sentence = "where id_grfp is null"
+                If TxtFam1.Text <> "*" Then strCond = "where id_grfp=" & FcStr(TxtFam0.Text) & " and id_fp=" & FcStr(TxtFam1.Text) Else If TxtFam0.Text <> "" Then strCond = "where id_grfp=" & FcStr(TxtFam0.Text) Else strCond = "where id_grfp is null"
             End If
-            str_Select = "select id_piece,cbarres,des_piece,qte_stock,defmag,defadr,ref_fab,champ_cb from pieces " & Sentence & " order by id_piece"
+            str_Select = "select id_piece,cbarres,des_piece,qte_stock,defmag,defadr,ref_fab,champ_cb from pieces " & strCond & " order by id_piece"
         Else
             If RdbFiltre1.Checked Then
                 If C1Cbo_Cdes.Text <> "" Then
@@ -291,8 +291,8 @@ Friend Class FrmCBarres
                         If TxtMag0.Text <> "*" Then
                             ' An address of "*" filters on the warehouse only. The quantity,
                             ' warehouse and address from stock replace the part defaults.
-                            If TxtMag1.Text = "*" Then Sentence = "and id_mag=" & FcStr(TxtMag0.Text) Else Sentence = " and id_mag=" & FcStr(TxtMag0.Text) & " and id_adr=" & FcStr(TxtMag1.Text)
-                            str_Select = "select stock.id_piece,cbarres,des_piece,qte_stockee,id_mag,id_adr,ref_fab,champ_cb from pieces,stock where stock.id_piece = pieces.id_piece " & Sentence & " order by stock.id_piece"
+                            If TxtMag1.Text = "*" Then strCond = "and id_mag=" & FcStr(TxtMag0.Text) Else strCond = " and id_mag=" & FcStr(TxtMag0.Text) & " and id_adr=" & FcStr(TxtMag1.Text)
+                            str_Select = "select stock.id_piece,cbarres,des_piece,qte_stockee,id_mag,id_adr,ref_fab,champ_cb from pieces,stock where stock.id_piece = pieces.id_piece " & strCond & " order by stock.id_piece"
                         Else
                             ' Warehouse "*" lists every part with its default location.
                             str_Select = "select id_piece,cbarres,des_piece,qte_stock,defmag,defadr,ref_fab,champ_cb from pieces order by id_piece"

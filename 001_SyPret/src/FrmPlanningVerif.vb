@@ -63,7 +63,7 @@ Friend Class FrmPlanningVerif
     Private Sub AffichePlanning()
 
         Dim StrEtat As String
-        Dim Act1 As String
+        Dim strCond As String
         Dim RsAdo As DataSet
         Dim j As Integer
         Dim CellTmp As C1.Win.C1FlexGrid.CellRange
@@ -90,37 +90,37 @@ Friend Class FrmPlanningVerif
         ' Row 0 of the combo never filters. The combo text is compared with uniques.idinterv, so
         ' it must carry the id.
         If C1Cbo_Referent.SelectedIndex > 0 Then
-            Act1 = " and uniques.idinterv=" & FcStr(C1Cbo_Referent.Text)
+            strCond = " and uniques.idinterv=" & FcStr(C1Cbo_Referent.Text)
         Else
-            Act1 = ""
+            strCond = ""
         End If
 
         If C1Cbo_Prestataire.SelectedIndex > 0 Then
-            Act1 = Act1 & " and uniques.id_tiers=" & FcStr(C1Cbo_Prestataire.Text)
+            strCond = strCond & " and uniques.id_tiers=" & FcStr(C1Cbo_Prestataire.Text)
         End If
 
         ' TxtFam0 empty means pieces with no group, "*" means no family filter, and any other
         ' value is a group id. TxtFam1 "*" then means the whole group, otherwise one family in it.
         If TxtFam0.Text = "" Then
             'Les pieces sans famille ni sous famille
-            Act1 = Act1 & " and pieces.id_grfp is null"
+            strCond = strCond & " and pieces.id_grfp is null"
         ElseIf TxtFam0.Text <> "*" Then
             If TxtFam1.Text = "*" Then
                 'La totalité d'un groupe
-                Act1 = Act1 & " and pieces.id_grfp=" & FcStr(TxtFam0.Text)
+                strCond = strCond & " and pieces.id_grfp=" & FcStr(TxtFam0.Text)
             Else
                 'Sélection ligne par ligne
-                Act1 = Act1 & " and pieces.id_grfp=" & FcStr(TxtFam0.Text) & " and pieces.id_fp=" & FcStr(TxtFam1.Text)
+                strCond = strCond & " and pieces.id_grfp=" & FcStr(TxtFam0.Text) & " and pieces.id_fp=" & FcStr(TxtFam1.Text)
             End If
         End If
 
         ' The bound is inclusive, so items due on the chosen date are listed.
         If ChkDate.Checked Then
-            Act1 = Act1 & " and dprochverif <=" & FcDate(1, TxtDate.Text)
+            strCond = strCond & " and dprochverif <=" & FcDate(1, TxtDate.Text)
         End If
 
         'la requete
-        OuvrirDataSet("select uniques.id_piece,des_piece,num_serie,configuration,etat_u,id_etat,datcq," & "dprochverif,uniques.id_freq,remunique,etatutil,uniques.id_tiers,id_mag,id_adr,uniques.idinterv,dateacq" & " from pieces,uniques" & " where pieces.id_piece=uniques.id_piece" & " and verifactive=1 and uniques.id_freq is not null " & Act1 & " order by dprochverif asc", RsAdo)
+        OuvrirDataSet("select uniques.id_piece,des_piece,num_serie,configuration,etat_u,id_etat,datcq," & "dprochverif,uniques.id_freq,remunique,etatutil,uniques.id_tiers,id_mag,id_adr,uniques.idinterv,dateacq" & " from pieces,uniques" & " where pieces.id_piece=uniques.id_piece" & " and verifactive=1 and uniques.id_freq is not null " & strCond & " order by dprochverif asc", RsAdo)
 
         'Initialisation de la grille
         C1FGPieces.Rows.Count = 1
@@ -416,16 +416,16 @@ Err_Modif_Piece:
     Private Function OnPeutRelancer() As Boolean
 
         Dim RsAdo As DataSet
-        Dim Act1 As String
+        Dim strSql As String
 
         'Si l'unique est en pret
         If RetourneEtat_U(C1FGPieces.Item(C1FGPieces.Row, 0), C1FGPieces.Item(C1FGPieces.Row, 2)) = 1 Then
 
             'A-t-on un prêt ?
-            Act1 = "select id_elem,num_pr from lignes_prets where id_piece=" & FcStr(C1FGPieces.Item(C1FGPieces.Row, 0)) & " and numserie=" & FcStr(C1FGPieces.Item(C1FGPieces.Row, 2))
+            strSql = "select id_elem,num_pr from lignes_prets where id_piece=" & FcStr(C1FGPieces.Item(C1FGPieces.Row, 0)) & " and numserie=" & FcStr(C1FGPieces.Item(C1FGPieces.Row, 2))
 
             'Vérification État / Le pret
-            OuvrirDataSet(Act1 & " and etat=1", RsAdo)
+            OuvrirDataSet(strSql & " and etat=1", RsAdo)
 
             If RsAdo.Tables(0).Rows.Count = 1 Then
                 vgIdElem = RsAdo.Tables(0).Rows(0)(0)
