@@ -55,7 +55,7 @@ Friend Class FrmCBAperPap
 	
 	Private Sub PictPapier_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictPapier.Paint
 		
-		Dim Grafic As System.Drawing.Graphics
+		Dim Graphique As System.Drawing.Graphics
 		Dim i As Short
 		Dim Posligne As Single
 		Dim Poscolonne As Single
@@ -66,7 +66,7 @@ Friend Class FrmCBAperPap
 		Dim lh As Single ' hauteur des étiquettes
 		Dim nbLignes As Integer ' lignes d'étiquettes restant à dessiner
 		
-		Grafic = e.Graphics
+		Graphique = e.Graphics
 		
 		' compteur is set to 1 while the sheet is drawn and back to 0 after, so every Paint redraws it.
 		If compteur = 0 Then
@@ -97,7 +97,7 @@ Friend Class FrmCBAperPap
 				
 				For i = 1 To NbColEtiq
 					
-					Grafic.DrawRectangle(System.Drawing.Pens.Green, Poscolonne, Posligne, lw, lh)
+					Graphique.DrawRectangle(System.Drawing.Pens.Green, Poscolonne, Posligne, lw, lh)
 					Poscolonne = Poscolonne + ((LargeurEtiquette + EspaceInterColonnes) * ratio_y)
 					
 				Next i
@@ -111,8 +111,8 @@ Friend Class FrmCBAperPap
 			
 			
 			' Red guides mark the chosen left and top margins.
-			Grafic.DrawLine(System.Drawing.Pens.Red, MargeGaucheChoisie * ratio_y, 0, MargeGaucheChoisie * ratio_y, HauteurPapier)
-			Grafic.DrawLine(System.Drawing.Pens.Red, 0, MargeHauteChoisie * ratio_x, LargeurPapier, MargeHauteChoisie * ratio_x)
+			Graphique.DrawLine(System.Drawing.Pens.Red, MargeGaucheChoisie * ratio_y, 0, MargeGaucheChoisie * ratio_y, HauteurPapier)
+			Graphique.DrawLine(System.Drawing.Pens.Red, 0, MargeHauteChoisie * ratio_x, LargeurPapier, MargeHauteChoisie * ratio_x)
 			compteur = 0
 		End If
 		
