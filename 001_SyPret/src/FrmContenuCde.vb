@@ -150,7 +150,7 @@ Friend Class FrmContenuCde
 
         ' The six columns load as two text and four numeric, in the order of the select list
         ' above.
-        RemplirC1FG_DS(C1FGPGene, adoRs, 1, 0, 6, New Short() {0, 1, 2, 3, 4, 5}, New Char() {CType("T", Char), CType("T", Char), CType("N", Char), CType("N", Char), CType("N", Char), CType("N", Char)}, True)
+        RemplirC1FG_DS(C1FGPGene, adoRs, 1, 0, 6, New Short() {0, 1, 2, 3, 4, 5}, New Char() {"T"c, "T"c, "N"c, "N"c, "N"c, "N"c}, True)
         adoRs.Dispose()
 
         Cursor.Current = Cursors.Default
