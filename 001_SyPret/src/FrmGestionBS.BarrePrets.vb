@@ -287,7 +287,7 @@ Partial Friend Class FrmGestionBS
                 If C1FGPrets.Rows.Count > 1 And C1FGPrets.Row > 0 Then
                     ' This button acts as a toggle: checked shows the signature, unchecked closes
                     ' the window.
-                    If CBool(TlbPrets_Button22.Checked) Then
+                    If TlbPrets_Button22.Checked Then
                         ' Closing a window opened with Show disposes it, so a new one is created
                         ' when the last one was closed. Otherwise the open window is reused and
                         ' shows the current row's loan.
