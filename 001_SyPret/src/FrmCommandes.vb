@@ -51,6 +51,11 @@ Friend Class FrmCommandes
         ' Called directly so the grids are re-laid out for the new visibility of the lines frame.
         FrmCommandes_Resize(Me, New System.EventArgs())
     End Sub
+    ' With no state box checked, AfficheCommandes lists every state.
+    Private Function AucunEtatCoche() As Boolean
+        Return ChkEtat0.CheckState <> CheckState.Checked And ChkEtat1.CheckState <> CheckState.Checked And ChkEtat2.CheckState <> CheckState.Checked And ChkEtat3.CheckState <> CheckState.Checked And ChkEtat4.CheckState <> CheckState.Checked And ChkEtat5.CheckState <> CheckState.Checked
+    End Function
+
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     ' Routine de remplissage du FG des Lignes
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -517,10 +522,7 @@ Friend Class FrmCommandes
                             ' The row is updated in place only if its new state is still listed
                             ' under the state filters. Otherwise it is removed, so the list still matches
                             ' the filters without a reload.
-                            If ChkEtat1.CheckState = CheckState.Checked OrElse _
-                               (ChkEtat0.CheckState <> CheckState.Checked And ChkEtat2.CheckState <> CheckState.Checked And _
-                                ChkEtat3.CheckState <> CheckState.Checked And ChkEtat4.CheckState <> CheckState.Checked And _
-                                ChkEtat5.CheckState <> CheckState.Checked) Then
+                            If ChkEtat1.CheckState = CheckState.Checked Or AucunEtatCoche() Then
                                 ' ModifÈe
                                 C1FGCdes(C1FGCdes.Row, 6) = LireChaine(455) ' 455 --> attente BL         ' mets ‡ jour l'affichage de l'Ètat de la commande
                             Else
@@ -536,10 +538,7 @@ Friend Class FrmCommandes
                         Else
                             If Obj_Res_SYP.Dialogue(491, 492, "", "", "", "") Then   ' La commande est-elle rÈellement complËte ?", "Souhaitez-vous clÙturer cette commande ?"
                                 SoldeCommande(C1FGCdes(C1FGCdes.Row, 1))
-                                If ChkEtat5.CheckState = CheckState.Checked OrElse _
-                                   (ChkEtat0.CheckState <> CheckState.Checked And ChkEtat1.CheckState <> CheckState.Checked And _
-                                    ChkEtat2.CheckState <> CheckState.Checked And ChkEtat3.CheckState <> CheckState.Checked And _
-                                    ChkEtat4.CheckState <> CheckState.Checked) Then
+                                If ChkEtat5.CheckState = CheckState.Checked Or AucunEtatCoche() Then
                                     ' ClÙturÈe
                                     C1FGCdes(C1FGCdes.Row, 6) = LireChaine(454)        ' mets ‡ jour l'affichage de l'Ètat de la commande
                                 Else
