@@ -617,9 +617,7 @@ Friend Class FrmPrincipale
                 End If
             Loop
             TxtOuvrirFichRequetes.close()
-            TxtMdP0.Text = "SYP"
             MdPStr2 = "<DB_PASSWORD_PART2>"
-            TxtMdP1.Text = "SYP"
             MdPStr4 = "<DB_PASSWORD_PART4>"
 
             Me.Text = Me.Text + " - v" + My.Application.Info.Version.ToString

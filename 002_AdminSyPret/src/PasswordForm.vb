@@ -16,8 +16,6 @@ Friend Class PasswordForm
         Me.CmdVA1.Cursor = System.Windows.Forms.Cursors.Hand
         Me.PasswordLabel0.Text = LireChaine(8)
         Me.PasswordLabel1.Text = LireChaine(21)
-        Me.PasswordTextBox0.Text = "SYP"
-        Me.PasswordTextBox1.Text = "SYP"
         ' The INI file is opened by a relative name, so it resolves against the same current
         ' directory stored above.
         OuvertureSyPretIni()

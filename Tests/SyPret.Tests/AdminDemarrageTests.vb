@@ -14,6 +14,8 @@ Public Class AdminDemarrageTests
     Public Sub A1_MauvaisMotDePasse_Message28()
         Using p As New Pilote(GetType(Admin_SyPret.PasswordForm))
             Dim f = p.Fenetre("PasswordForm")
+            ' Aucun compte n'est proposé : les deux champs sont vides au démarrage.
+            Assert.Equal("", p.Lire(f, Function() Pilote.Ctl(f, "PasswordTextBox0").Text & Pilote.Ctl(f, "PasswordTextBox1").Text))
             p.Saisir(f, "PasswordTextBox0", "SYP")
             p.Saisir(f, "PasswordTextBox1", "FAUX")
             p.Cliquer(f, "CmdVA0")

@@ -15,6 +15,9 @@ Public Class DemarrageTests
     Public Sub J1_MauvaisMotDePasse_Message11()
         Using p As New Pilote(GetType(SyPret.FrmPrincipale))
             Dim f = p.Fenetre("FrmPrincipale")
+            ' Aucun compte n'est proposé : les deux champs sont vides au démarrage.
+            Assert.Equal("", p.Lire(f, Function() Pilote.Ctl(f, "TxtMdP0").Text & Pilote.Ctl(f, "TxtMdP1").Text))
+            p.Saisir(f, "TxtMdP0", "SYP")
             p.Saisir(f, "TxtMdP1", "FAUX")
             p.Cliquer(f, "CmdVA0")
             Dim texte = p.Repondre()

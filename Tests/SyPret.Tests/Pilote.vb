@@ -190,6 +190,8 @@ Public Class Pilote
     Public Shared Function SyPretConnecte(ByRef p As Pilote) As Form
         p = New Pilote(GetType(SyPret.FrmPrincipale))
         Dim f = p.Fenetre("FrmPrincipale")
+        p.Saisir(f, "TxtMdP0", "SYP")
+        p.Saisir(f, "TxtMdP1", "SYP")
         p.Cliquer(f, "CmdVA0")
         If Not p.Attendre(f, Function() Ctl(f, "CmdPiec1").Visible) Then Throw New TimeoutException("connexion SYP")
         Return f

@@ -411,6 +411,8 @@ Public Class PretsTests
         p = New Pilote(GetType(SyPret.FrmPrincipale))
         If signatures Then Directory.CreateDirectory(Path.Combine(p.Dossier, "signatures"))
         Dim f = p.Fenetre("FrmPrincipale")
+        p.Saisir(f, "TxtMdP0", "SYP")
+        p.Saisir(f, "TxtMdP1", "SYP")
         p.Cliquer(f, "CmdVA0")
         If Not p.Attendre(f, Function() Pilote.Ctl(f, "CmdPiec1").Visible) Then Throw New TimeoutException("connexion SYP")
         p.Cliquer(f, "CmdAcqui1")
