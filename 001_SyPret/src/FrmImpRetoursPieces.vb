@@ -460,7 +460,7 @@ RetourModifLivraison:
             ' For other parts the open lines' remaining quantity (qs_pr - qretour) must cover the
             ' return. Example: lines of 5-2 and 3-0 leave 6, so a return of 7 fails.
             OuvrirDataSet("select sum(qs_pr-qretour) from lignes_prets where num_pr= " & FcStr(C1FGPieces.Item(iLigne, 2)) & " and id_piece=" & FcStr(strc) & " and etat <=1", DSet)
-            If DSet.Tables(0).Rows.Count = 0 Then
+            If DSet.Tables(0).Rows.Count = 0 OrElse IsDBNull(DSet.Tables(0).Rows(0).Item(0)) Then
                 cr = C1FGPieces.GetCellRange(iLigne, 1, iLigne, 11)
                 cr.Style = PbStyle
                 TestLigne = False
@@ -589,8 +589,6 @@ RetourModifLivraison:
                                 FcStr(vgNumPret) & ",null,6,null," & FcStr(C1FGPieces.Item(iLigne, 6)) & ",null," & _
                                 ID_ET & ",null," & FcStr(C1FGPieces.Item(iLigne, 11)) & "," & FcStr(vgId_Util) & ")")
 
-                    vgTransaction.Commit()
-
                     ExecuteSQL("update lignes_prets set etat=" & CStr(iEtatLigne) & ",id_etat_apr=" & ID_ET & _
                            ",dr_pr_reel=" & FcDate(1, C1FGPieces.Item(iLigne, 1)) & ",comret=" & FcStr(C1FGPieces.Item(iLigne, 11)) & _
                            ",qretour=qretour+" & FcNum(sngQ1) & _
@@ -610,7 +608,6 @@ RetourModifLivraison:
                            " and nl_pr=" & CStr(iNlPr) & " and id_mag=" & FcStr(DataSet2.Tables(0).Rows(j).Item(1)) & _
                            " and id_adr=" & FcStr(DataSet2.Tables(0).Rows(j).Item(2)))
                     End If
-                    vgTransaction = vgConnexion.BeginTransaction
 
                     'Pour les pieces struct
                     If C1FGPieces.Item(iLigne, 12) = 1 Then

@@ -398,6 +398,12 @@ Public Class MouvementsTests
             Assert.Contains(SyPret.LireChaine(11), p.Repondre())
             Assert.Equal(1L, Pilote.Valeur("select count(*) from retours where idpr='MVT39-2'"))
             Assert.Equal(10D, Pilote.Valeur("select qte_stockee from stock where id_piece='MVT39R'"))
+            ' Plus aucune ligne ouverte de la pièce sur ce prêt : même refus.
+            Pilote.Executer("update lignes_prets set etat=3 where num_pr='MVT39-2'")
+            p.Cliquer(r, "_TlbPlan_Button7")
+            p.Repondre("BtnOui")
+            Assert.Contains(SyPret.LireChaine(11), p.Repondre())
+            Assert.Equal(1L, Pilote.Valeur("select count(*) from retours where idpr='MVT39-2'"))
         End Using
     End Sub
 
