@@ -189,11 +189,16 @@ Public Class Pilote
     ''' <summary>Démarre SyPret et se connecte en SYP/SYP ; rend FrmPrincipale avec ses modules affichés.</summary>
     Public Shared Function SyPretConnecte(ByRef p As Pilote) As Form
         p = New Pilote(GetType(SyPret.FrmPrincipale))
-        Dim f = p.Fenetre("FrmPrincipale")
-        p.Saisir(f, "TxtMdP0", "SYP")
-        p.Saisir(f, "TxtMdP1", "SYP")
-        p.Cliquer(f, "CmdVA0")
-        If Not p.Attendre(f, Function() Ctl(f, "CmdPiec1").Visible) Then Throw New TimeoutException("connexion SYP")
+        Return p.ConnecterSyPret()
+    End Function
+
+    ''' <summary>Connexion en SYP/SYP dans FrmPrincipale déjà ouverte ; la rend avec ses modules affichés.</summary>
+    Public Function ConnecterSyPret() As Form
+        Dim f = Fenetre("FrmPrincipale")
+        Saisir(f, "TxtMdP0", "SYP")
+        Saisir(f, "TxtMdP1", "SYP")
+        Cliquer(f, "CmdVA0")
+        If Not Attendre(f, Function() Ctl(f, "CmdPiec1").Visible) Then Throw New TimeoutException("connexion SYP")
         Return f
     End Function
 

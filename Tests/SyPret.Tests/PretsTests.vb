@@ -410,11 +410,7 @@ Public Class PretsTests
     Private Shared Function Gestion(ByRef p As Pilote, Optional signatures As Boolean = False) As Form
         p = New Pilote(GetType(SyPret.FrmPrincipale))
         If signatures Then Directory.CreateDirectory(Path.Combine(p.Dossier, "signatures"))
-        Dim f = p.Fenetre("FrmPrincipale")
-        p.Saisir(f, "TxtMdP0", "SYP")
-        p.Saisir(f, "TxtMdP1", "SYP")
-        p.Cliquer(f, "CmdVA0")
-        If Not p.Attendre(f, Function() Pilote.Ctl(f, "CmdPiec1").Visible) Then Throw New TimeoutException("connexion SYP")
+        Dim f = p.ConnecterSyPret()
         p.Cliquer(f, "CmdAcqui1")
         Return p.Fenetre("FrmGestionBS")
     End Function
